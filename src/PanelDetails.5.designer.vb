@@ -1,0 +1,55 @@
+Partial Class PanelDetails
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents ssPanel As System.Windows.Forms.TabControl
+    Public WithEvents ssPanel_Tab_Details As System.Windows.Forms.TabPage
+    Public WithEvents gbPanelDetails As System.Windows.Forms.GroupBox
+    Public WithEvents cboDateFormat As System.Windows.Forms.ComboBox
+    Public WithEvents txtUser_Access_Code As System.Windows.Forms.TextBox
+    Public WithEvents cboLanguage As System.Windows.Forms.ComboBox
+    Public WithEvents ssPanel_Tab_Inputs As System.Windows.Forms.TabPage
+    Public WithEvents ssPanel_Tab_Outputs As System.Windows.Forms.TabPage
+    Public WithEvents ssPanel_Tab_Zones As System.Windows.Forms.TabPage
+    Public WithEvents gbZone As System.Windows.Forms.GroupBox
+    Public WithEvents cboZoneType4 As System.Windows.Forms.ComboBox
+    Public WithEvents cboZoneType3 As System.Windows.Forms.ComboBox
+    Public WithEvents cboZoneType2 As System.Windows.Forms.ComboBox
+    Public WithEvents cboZoneType1 As System.Windows.Forms.ComboBox
+    Public WithEvents Label17 As System.Windows.Forms.Label
+    Public WithEvents txtZoneName1 As System.Windows.Forms.TextBox
+    Public WithEvents txtZoneName2 As System.Windows.Forms.TextBox
+    Public WithEvents txtZoneName3 As System.Windows.Forms.TextBox
+    Public WithEvents txtZoneName4 As System.Windows.Forms.TextBox
+    Public WithEvents _Label2_29 As System.Windows.Forms.Label
+    Public WithEvents _Label2_20 As System.Windows.Forms.Label
+    Public WithEvents _Label2_21 As System.Windows.Forms.Label
+    Public WithEvents _Label2_22 As System.Windows.Forms.Label
+    Public WithEvents _Label2_23 As System.Windows.Forms.Label
+    Friend WithEvents ssPanel_Tab_Relays As System.Windows.Forms.TabPage
+    Public WithEvents gbRelay As System.Windows.Forms.GroupBox
+    Public WithEvents Label40 As System.Windows.Forms.Label
+    Public WithEvents Label41 As System.Windows.Forms.Label
+    Public WithEvents cboRelayFollow1 As System.Windows.Forms.ComboBox
+    Public WithEvents cboRelayInput1 As System.Windows.Forms.ComboBox
+    Public WithEvents txtRelayName1 As System.Windows.Forms.TextBox
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents cboRelayState1 As System.Windows.Forms.ComboBox
+    Public WithEvents Label8 As System.Windows.Forms.Label
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents cboRelayState4 As System.Windows.Forms.ComboBox
+    Public WithEvents txtRelayName4 As System.Windows.Forms.TextBox
+    Public WithEvents cboRelayFollow4 As System.Windows.Forms.ComboBox
+    Public WithEvents cboRelayInput4 As System.Windows.Forms.ComboBox
+    Public WithEvents Label11 As System.Windows.Forms.Label
+    Public WithEvents cboRelayState3 As System.Windows.Forms.ComboBox
+    Public WithEvents txtRelayName3 As System.Windows.Forms.TextBox
+    Public WithEvents cboRelayFollow3 As System.Windows.Forms.ComboBox
+    Public WithEvents cboRelayInput3 As System.Windows.Forms.ComboBox
+    Public WithEvents Label10 As System.Windows.Forms.Label
+    Public WithEvents cboRelayState2 As System.Windows.Forms.ComboBox
+    Public WithEvents txtRelayName2 As System.Windows.Forms.TextBox
+    Public WithEvents cboRelayFollow2 As System.Windows.Forms.ComboBox
+    Public WithEvents cboRelayInput2 As System.Windows.Forms.ComboBox
+    Public WithEvents Label13 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,50 @@
+Partial Class PanelDetails
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents gbPanelOutput As System.Windows.Forms.GroupBox
+    Public WithEvents cboOutputPatternType3 As System.Windows.Forms.ComboBox
+    Public WithEvents cboOutputSilencingType3 As System.Windows.Forms.ComboBox
+    Public WithEvents cboOutputState3 As System.Windows.Forms.ComboBox
+    Public WithEvents txtOutputName3 As System.Windows.Forms.TextBox
+    Public WithEvents Label14 As System.Windows.Forms.Label
+    Public WithEvents cboOutputPatternType2 As System.Windows.Forms.ComboBox
+    Public WithEvents cboOutputFunction1 As System.Windows.Forms.ComboBox
+    Public WithEvents Label69 As System.Windows.Forms.Label
+    Public WithEvents cboOutputSilencingType2 As System.Windows.Forms.ComboBox
+    Public WithEvents cboOutputPatternType1 As System.Windows.Forms.ComboBox
+    Public WithEvents cboOutputState2 As System.Windows.Forms.ComboBox
+    Public WithEvents Label68 As System.Windows.Forms.Label
+    Public WithEvents txtOutputName2 As System.Windows.Forms.TextBox
+    Public WithEvents cboOutputSilencingType1 As System.Windows.Forms.ComboBox
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents cboOutputState1 As System.Windows.Forms.ComboBox
+    Public WithEvents txtOutputName1 As System.Windows.Forms.TextBox
+    Public WithEvents Label67 As System.Windows.Forms.Label
+    Public WithEvents Label27 As System.Windows.Forms.Label
+    Public WithEvents Label29 As System.Windows.Forms.Label
+    Public WithEvents Label28 As System.Windows.Forms.Label
+    Public WithEvents cboOutputFunction3 As System.Windows.Forms.ComboBox
+    Public WithEvents cboOutputFunction2 As System.Windows.Forms.ComboBox
+    Public WithEvents gbMonInput As System.Windows.Forms.GroupBox
+    Public WithEvents txtMonInputName3 As System.Windows.Forms.TextBox
+    Public WithEvents txtMonInputName2 As System.Windows.Forms.TextBox
+    Public WithEvents txtMonInputName1 As System.Windows.Forms.TextBox
+    Public WithEvents Label30 As System.Windows.Forms.Label
+    Public WithEvents Label31 As System.Windows.Forms.Label
+    Public WithEvents Label32 As System.Windows.Forms.Label
+    Public WithEvents txtMonInputName5 As System.Windows.Forms.TextBox
+    Public WithEvents txtMonInputName4 As System.Windows.Forms.TextBox
+    Public WithEvents Label37 As System.Windows.Forms.Label
+    Public WithEvents Label36 As System.Windows.Forms.Label
+    Public WithEvents Label35 As System.Windows.Forms.Label
+    Public WithEvents Label34 As System.Windows.Forms.Label
+    Public WithEvents Label33 As System.Windows.Forms.Label
+    Public WithEvents cboMonInputConn1 As System.Windows.Forms.ComboBox
+    Public WithEvents cboMonInputConn5 As System.Windows.Forms.ComboBox
+    Public WithEvents cboMonInputConn4 As System.Windows.Forms.ComboBox
+    Public WithEvents cboMonInputConn3 As System.Windows.Forms.ComboBox
+    Public WithEvents cboMonInputConn2 As System.Windows.Forms.ComboBox
+    Public WithEvents Label23 As System.Windows.Forms.Label
+    Public WithEvents cboHeatDetSetting As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class PanelDetails
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents cboMonInputType1 As System.Windows.Forms.ComboBox
+    Public WithEvents cboMonInputType2 As System.Windows.Forms.ComboBox
+    Public WithEvents cboMonInputType5 As System.Windows.Forms.ComboBox
+    Public WithEvents cboMonInputType4 As System.Windows.Forms.ComboBox
+    Public WithEvents cboMonInputType3 As System.Windows.Forms.ComboBox
+    Public WithEvents txtDisplayLine2 As System.Windows.Forms.TextBox
+    Public WithEvents txtDisplayLine3 As System.Windows.Forms.TextBox
+    Public WithEvents _Label1_6 As System.Windows.Forms.Label
+    Public WithEvents _Label1_7 As System.Windows.Forms.Label
+    Public WithEvents Label38 As System.Windows.Forms.Label
+    Public WithEvents cboDSTOnOff As System.Windows.Forms.ComboBox
+    Public WithEvents txtSupr_Access_Code As System.Windows.Forms.TextBox
+    Public WithEvents Label39 As System.Windows.Forms.Label
+    Public WithEvents txtEngr_Access_Code As System.Windows.Forms.TextBox
+    Public WithEvents Label42 As System.Windows.Forms.Label
+    Public WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents gbDSTForward As System.Windows.Forms.GroupBox
+    Public WithEvents Label47 As System.Windows.Forms.Label
+    Public WithEvents Label46 As System.Windows.Forms.Label
+    Public WithEvents Label45 As System.Windows.Forms.Label
+    Public WithEvents Label44 As System.Windows.Forms.Label
+    Public WithEvents cboDSTForwWeekNum As System.Windows.Forms.ComboBox
+    Public WithEvents cboDSTForwDay As System.Windows.Forms.ComboBox
+    Public WithEvents cboDSTForwMonth As System.Windows.Forms.ComboBox
+    Friend WithEvents gbDSTBack As System.Windows.Forms.GroupBox
+    Public WithEvents Label49 As System.Windows.Forms.Label
+    Public WithEvents Label50 As System.Windows.Forms.Label
+    Public WithEvents Label51 As System.Windows.Forms.Label
+    Public WithEvents Label52 As System.Windows.Forms.Label
+    Public WithEvents cboDSTBackWeekNum As System.Windows.Forms.ComboBox
+    Public WithEvents cboDSTBackDay As System.Windows.Forms.ComboBox
+    Public WithEvents cboDSTBackMonth As System.Windows.Forms.ComboBox
+    Public WithEvents txtPanelName As System.Windows.Forms.TextBox
+    Public WithEvents Label54 As System.Windows.Forms.Label
+    Public WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents ssPanel_Tab_Release As System.Windows.Forms.TabPage
+    Public WithEvents gbRelease As System.Windows.Forms.GroupBox
+    Friend WithEvents gbReleasePatternOnTime As System.Windows.Forms.GroupBox
+    Friend WithEvents rbReleasePatternOnTimeForever As System.Windows.Forms.CheckBox
+    Friend WithEvents rbReleasePatternOnTimeNever As System.Windows.Forms.CheckBox
+    Friend WithEvents gbReleasePatternOffTime As System.Windows.Forms.GroupBox
+    Friend WithEvents rbReleasePatternOffTimeForever As System.Windows.Forms.CheckBox
+    Friend WithEvents rbReleasePatternOffTimeNever As System.Windows.Forms.CheckBox
+    Public WithEvents Label19 As System.Windows.Forms.Label
+    Public WithEvents Label21 As System.Windows.Forms.Label
+    Public WithEvents Label20 As System.Windows.Forms.Label
+    Public WithEvents Label15 As System.Windows.Forms.Label
+    Public WithEvents cboManualReleaseType As System.Windows.Forms.ComboBox
+    Public WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents txtReleasePatternOffTime As System.Windows.Forms.NumericUpDown
+End Class

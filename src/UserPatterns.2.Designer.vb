@@ -1,0 +1,59 @@
+Partial Class UserPatterns
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Label56 As System.Windows.Forms.Label
+    Public WithEvents Label57 As System.Windows.Forms.Label
+    Public WithEvents Label61 As System.Windows.Forms.Label
+    Public WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents gbUsers As System.Windows.Forms.GroupBox
+    Friend WithEvents pnScroll As System.Windows.Forms.Panel
+    Public WithEvents lblUser As System.Windows.Forms.Label
+    Public WithEvents cboSelectedPattern As System.Windows.Forms.ComboBox
+    Friend WithEvents btnAdd As System.Windows.Forms.Button
+    Friend WithEvents btnRemove As System.Windows.Forms.Button
+    Friend WithEvents pnHeaders As System.Windows.Forms.Panel
+    Friend WithEvents gbPatt As System.Windows.Forms.GroupBox
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape1 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents gbUser1Patterns As System.Windows.Forms.Panel
+    Friend WithEvents gbU1P14 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbU1P14OffTime As System.Windows.Forms.CheckBox
+    Friend WithEvents rbU1P14OnTime As System.Windows.Forms.CheckBox
+    Public WithEvents txtU1P14Iter As System.Windows.Forms.NumericUpDown
+    Public WithEvents txtU1P14OffTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents cboU1P14StartState As System.Windows.Forms.ComboBox
+    Public WithEvents txtU1P14OnTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents Label121 As System.Windows.Forms.Label
+    Friend WithEvents gbU1P1 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbU1P1OffTime As System.Windows.Forms.CheckBox
+    Friend WithEvents rbU1P1OnTime As System.Windows.Forms.CheckBox
+    Public WithEvents txtU1P1Iter As System.Windows.Forms.NumericUpDown
+    Public WithEvents txtU1P1OffTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents cboU1P1StartState As System.Windows.Forms.ComboBox
+    Public WithEvents txtU1P1OnTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents gbU1P2 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbU1P2OffTime As System.Windows.Forms.CheckBox
+    Friend WithEvents rbU1P2OnTime As System.Windows.Forms.CheckBox
+    Public WithEvents txtU1P2Iter As System.Windows.Forms.NumericUpDown
+    Public WithEvents txtU1P2OffTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents cboU1P2StartState As System.Windows.Forms.ComboBox
+    Public WithEvents txtU1P2OnTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents gbU1P3 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbU1P3OffTime As System.Windows.Forms.CheckBox
+    Friend WithEvents rbU1P3OnTime As System.Windows.Forms.CheckBox
+    Public WithEvents txtU1P3Iter As System.Windows.Forms.NumericUpDown
+    Public WithEvents txtU1P3OffTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents cboU1P3StartState As System.Windows.Forms.ComboBox
+    Public WithEvents txtU1P3OnTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents gbU1P4 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbU1P4OffTime As System.Windows.Forms.CheckBox
+    Friend WithEvents rbU1P4OnTime As System.Windows.Forms.CheckBox
+    Public WithEvents txtU1P4Iter As System.Windows.Forms.NumericUpDown
+    Public WithEvents txtU1P4OffTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents cboU1P4StartState As System.Windows.Forms.ComboBox
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class UserPatterns
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents txtU1P4OnTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents gbU1P5 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbU1P5OffTime As System.Windows.Forms.CheckBox
+    Friend WithEvents rbU1P5OnTime As System.Windows.Forms.CheckBox
+    Public WithEvents txtU1P5Iter As System.Windows.Forms.NumericUpDown
+    Public WithEvents txtU1P5OffTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents cboU1P5StartState As System.Windows.Forms.ComboBox
+    Public WithEvents txtU1P5OnTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents gbU1P6 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbU1P6OffTime As System.Windows.Forms.CheckBox
+    Friend WithEvents rbU1P6OnTime As System.Windows.Forms.CheckBox
+    Public WithEvents txtU1P6Iter As System.Windows.Forms.NumericUpDown
+    Public WithEvents txtU1P6OffTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents cboU1P6StartState As System.Windows.Forms.ComboBox
+    Public WithEvents txtU1P6OnTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents gbU1P7 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbU1P7OffTime As System.Windows.Forms.CheckBox
+    Friend WithEvents rbU1P7OnTime As System.Windows.Forms.CheckBox
+    Public WithEvents txtU1P7Iter As System.Windows.Forms.NumericUpDown
+    Public WithEvents txtU1P7OffTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents cboU1P7StartState As System.Windows.Forms.ComboBox
+    Public WithEvents txtU1P7OnTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents gbU1P8 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbU1P8OffTime As System.Windows.Forms.CheckBox
+    Friend WithEvents rbU1P8OnTime As System.Windows.Forms.CheckBox
+    Public WithEvents txtU1P8Iter As System.Windows.Forms.NumericUpDown
+    Public WithEvents txtU1P8OffTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents cboU1P8StartState As System.Windows.Forms.ComboBox
+    Public WithEvents txtU1P8OnTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents gbU1P9 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbU1P9OffTime As System.Windows.Forms.CheckBox
+    Friend WithEvents rbU1P9OnTime As System.Windows.Forms.CheckBox
+    Public WithEvents txtU1P9Iter As System.Windows.Forms.NumericUpDown
+    Public WithEvents txtU1P9OffTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents cboU1P9StartState As System.Windows.Forms.ComboBox
+    Public WithEvents txtU1P9OnTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents gbU1P10 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbU1P10OffTime As System.Windows.Forms.CheckBox
+    Friend WithEvents rbU1P10OnTime As System.Windows.Forms.CheckBox
+    Public WithEvents txtU1P10Iter As System.Windows.Forms.NumericUpDown
+    Public WithEvents txtU1P10OffTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents cboU1P10StartState As System.Windows.Forms.ComboBox
+    Public WithEvents txtU1P10OnTime As System.Windows.Forms.NumericUpDown
+    Public WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents gbU1P11 As System.Windows.Forms.GroupBox
+End Class
