@@ -188,6 +188,7 @@ SubLabel:
 		' populated list.
 		getCOMPort()
 		timerSerialPort.Enabled = True
+		enable_communication_links(True)
 		DefaultScreen.Show()
 	End Sub
     Private Function CreateNewSite() As Boolean
