@@ -207,7 +207,7 @@ SubLabel:
 
 			Dim MyArray() As String
 			strPath = Explorer_File.FileName
-			MyArray = strPath.Split("\")
+			MyArray = strPath.Split("\"c, "/"c)
 			strName = Trim(MyArray(MyArray.GetUpperBound(0)))
 			' This splits the chosen path into bare name and folder, then rebuilds the full path.
 			' "C:\Sites\Plant.SRP" gives name "Plant", folder "C:\Sites" and path
@@ -453,7 +453,7 @@ SubLabel:
 
                 Dim MyArray() As String
                 strName = Explorer_File.FileName
-                MyArray = strName.Split("\")
+                MyArray = strName.Split("\"c, "/"c)
                 strName = MyArray(MyArray.GetUpperBound(0))
                 strPath = Mid(Explorer_File.FileName, 1, Len(Explorer_File.FileName) - Len(strName) - 1)
                 strName = Trim(strName)
