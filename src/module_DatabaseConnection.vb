@@ -139,7 +139,8 @@ L0:
     ''' <summary>
     ''' Brings the open site (selected_site_path) to the current layout: the Panel and Pattern tables
     ''' and columns it lacks are added, holding the defaults, panels without user patterns get
-    ''' their four rows, and DatabaseVersion becomes cst_DatabaseVersion. False when it cannot.
+    ''' their four rows, and DatabaseVersion becomes cst_DatabaseVersion. False when it cannot. The
+    ''' old version number is not needed, as what the file lacks is looked up.
     ''' </summary>
     Friend Function UpgradeDB(ByVal version As String) As Boolean
         Dim con As New OleDbConnection
