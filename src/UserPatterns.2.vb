@@ -27,6 +27,13 @@ Partial Friend Class UserPatterns
     Public WithEvents txtU1P16OnTime As System.Windows.Forms.NumericUpDown
     Public WithEvents Label129 As System.Windows.Forms.Label
 
+    ''' <summary>
+    ''' The match used by sortPatterns: a pattern counts when its patt_status is True.
+    ''' </summary>
+    Private Function ActivePattern(ByVal patt As PatternStructure) As Boolean
+        Return patt.patt_status
+    End Function
+
     Private Sub sortPatterns()
         Dim vertical As Integer = 6
         Dim horizontal As Integer = 3
