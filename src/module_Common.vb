@@ -1141,7 +1141,7 @@ L0:
         Dim appDirName As String
         Dim appInstallFilePath As String
         ConfigFileString = Application.StartupPath.ToString
-        VarArray = Split(ConfigFileString, "\")
+        VarArray = Split(ConfigFileString, IO.Path.DirectorySeparatorChar)
         appDirName = VarArray(VarArray.Length - 3)
         If appDirName.Contains("JALTANIX") Then
             appInstallFilePath = VarArray(0) & "\" & VarArray(1) & "\" & appDirName & "\PRITALIO SRP Data Logger\v1.00\Pritalio_SRP_Data_Logger.exe"
