@@ -8,7 +8,7 @@ Imports System.Threading
 ''' Runs the program on one thread of its own, started as My.MyApplication starts it, and plays
 ''' the user at its modal boxes: each message box's text is kept in Messages and answered with
 ''' the next queued button text (else its first button); a file dialog takes the next queued path
-''' (else it is cancelled); one of the program's own dialogs is handed to the next queued action.
+''' (else it is cancelled, also when it stays open); one of the program's own dialogs is handed to the next queued action.
 ''' </summary>
 Friend Module Ui
     Friend ReadOnly Answers As New Queue(Of Object)
@@ -33,6 +33,11 @@ Friend Module Ui
             uiThread.SetApartmentState(ApartmentState.STA)
             uiThread.IsBackground = True
             uiThread.Start()
+            ' The program reads its language file under Application.StartupPath, which for a test
+            ' run is the test host's folder: the file is put there first.
+            IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "Files"))
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Files", "language_template.lang"),
+                         IO.Path.Combine(Application.StartupPath, "Files", "language_template.lang"), True)
             Run(Sub()
                     Dim main As Form = New Start().CreateMainForm()
                     main.Show()
@@ -50,7 +55,10 @@ Friend Module Ui
                      End Try
                  End Sub)
         If Not done.Wait(seconds * 1000) Then Throw New TimeoutException("the program did not come back; messages: " & String.Join(" | ", Messages))
-        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        Do While TypeOf failure Is TargetInvocationException
+            failure = failure.InnerException
+        Loop
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
     End Sub
 
     ''' <summary>Lets the program's timers and the serial port's events run for a while.</summary>
@@ -93,6 +101,7 @@ Friend Module Ui
                 Else
                     CType(field("cancelButton"), Button).PerformClick()
                 End If
+                handled.Remove(box)
             ElseIf Answers.Count > 0 AndAlso TypeOf Answers.Peek() Is Action(Of Form) Then
                 CType(Answers.Dequeue(), Action(Of Form))(box)
             End If
@@ -104,6 +113,24 @@ Friend Module Ui
         Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
         Dim type As Type = If(TypeOf target Is Type, CType(target, Type), target.GetType())
         Return type.GetMethod(name, flags).Invoke(If(TypeOf target Is Type, Nothing, target), args)
+    End Function
+
+    ''' <summary>Makes a site through File > Create Site, as a user does; returns its file.</summary>
+    Friend Function CreateSite(ByVal name As String) As String
+        Dim path As String = IO.Path.Combine(NewFolder(), name & ".SRP")
+        Answers.Enqueue(path)
+        Invoke(EllaRix.My.Forms.MainScreen, "mnuFileNew_Click", Nothing, EventArgs.Empty)
+        Return path
+    End Function
+
+    ''' <summary>Runs sql on the database file at path; returns the first value it finds.</summary>
+    Friend Function Query(ByVal path As String, ByVal sql As String) As Object
+        Using connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & path)
+            connection.Open()
+            Using command As New Mono.Data.Sqlite.SqliteCommand(sql, connection)
+                Return command.ExecuteScalar()
+            End Using
+        End Using
     End Function
 
     ''' <summary>A new empty folder for one test's files.</summary>
