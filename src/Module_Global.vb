@@ -146,6 +146,7 @@ err_readConfigValues:
                 End If
 
                 .cmdOptions_4.Enabled = True 'Help screen
+                .mnuDiagnosticTools.Enabled = True
 
                 'Disables all the functions until  file is created or opened
 
@@ -218,7 +219,7 @@ err_readConfigValues:
 
             ' About stays enabled and the COMM port option still follows the permission. The File
             ' New, Open, Exit and Save As menus are not touched here and keep their previous
-            ' state. mnuDiagnosticTools is never set back to True in this sub.
+            ' state.
             With MainScreen
                 .mnuAbout.Enabled = True
                 .Toolbar1_btnNew.Enabled = False
