@@ -183,9 +183,9 @@ cmdDownload_ClickErr:
 
                 ' Each output record is 4 setting bytes, a 14-character nickname and one skipped
                 ' byte, 19 bytes in all: output 1 at 0, output 2 at 19, output 3 at 38.
-                ' Encoding.Default is the ANSI code page, which gives one byte per character on a
+                ' The ANSI code page, which Asc also uses, gives one byte per character on a
                 ' single-byte page.
-                byteData = System.Text.Encoding.Default.GetBytes(.Item("Output_" + CStr(i) + "_Nickname").ToString.TrimEnd.PadRight(14, " "c))
+                byteData = System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage).GetBytes(.Item("Output_" + CStr(i) + "_Nickname").ToString.TrimEnd.PadRight(14, " "c))
                 index = index + 4
                 For j = 0 To byteData.Length - 1
                     Read_Outputs(index) = byteData(j)
@@ -200,7 +200,7 @@ cmdDownload_ClickErr:
                 Read_Inputs(index) = CInt(.Item("Input_" + CStr(i) + "_Type").ToString.Trim)
                 Read_Inputs(index + 1) = CInt(.Item("Input_" + CStr(i) + "_Connection_type").ToString.Trim)
 
-                byteData = System.Text.Encoding.Default.GetBytes(.Item("Input_" + CStr(i) + "_Nickname").ToString.TrimEnd.PadRight(14, " "c))
+                byteData = System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage).GetBytes(.Item("Input_" + CStr(i) + "_Nickname").ToString.TrimEnd.PadRight(14, " "c))
                 index = index + 2
                 For j = 0 To byteData.Length - 1
                     Read_Inputs(index) = byteData(j)
@@ -262,7 +262,7 @@ cmdDownload_ClickErr:
                 Read_Relays(index + 1) = CInt(.Item("Relay_" + CStr(i) + "_Input_To_Follow").ToString.Trim)
                 Read_Relays(index + 2) = CInt(.Item("Relay_" + CStr(i) + "_Follow_Logic_Function").ToString.Trim)
 
-                byteData = System.Text.Encoding.Default.GetBytes(.Item("Relay_" + CStr(i) + "_Nickname").ToString.TrimEnd.PadRight(14, " "c))
+                byteData = System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage).GetBytes(.Item("Relay_" + CStr(i) + "_Nickname").ToString.TrimEnd.PadRight(14, " "c))
                 index = index + 3
                 For j = 0 To byteData.Length - 1
                     Read_Relays(index) = byteData(j)
@@ -277,7 +277,7 @@ cmdDownload_ClickErr:
                 ' heat detector setting.
                 Read_Zones(index) = CInt(.Item("Zone_" + CStr(i) + "_Type").ToString.Trim)
 
-                byteData = System.Text.Encoding.Default.GetBytes(.Item("Zone_" + CStr(i) + "_Nickname").ToString.TrimEnd.PadRight(14, " "c))
+                byteData = System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage).GetBytes(.Item("Zone_" + CStr(i) + "_Nickname").ToString.TrimEnd.PadRight(14, " "c))
                 index = index + 1
                 For j = 0 To byteData.Length - 1
                     Read_Zones(index) = byteData(j)
@@ -327,13 +327,13 @@ cmdDownload_ClickErr:
             Read_General(20) = theString(1)
 
             i = 21
-            byteData = System.Text.Encoding.Default.GetBytes(.Item("Main_Display_Line2").ToString.TrimEnd.PadRight(20, " "c))
+            byteData = System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage).GetBytes(.Item("Main_Display_Line2").ToString.TrimEnd.PadRight(20, " "c))
             For j = 0 To byteData.Length - 1
                 Read_General(i) = byteData(j)
                 i = i + 1
             Next
             i = i + 1
-            byteData = System.Text.Encoding.Default.GetBytes(.Item("Main_Display_Line3").ToString.TrimEnd.PadRight(20, " "c))
+            byteData = System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage).GetBytes(.Item("Main_Display_Line3").ToString.TrimEnd.PadRight(20, " "c))
             For j = 0 To byteData.Length - 1
                 Read_General(i) = byteData(j)
                 i = i + 1

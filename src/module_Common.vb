@@ -302,7 +302,7 @@ L0:
                 ' SerialPort uses this encoding for text reads and writes. validePacket turns
                 ' buffered characters back into bytes with Asc, so the two conversions must stay
                 ' matched.
-                MainScreen.SerialPort1.Encoding = System.Text.Encoding.Default
+                MainScreen.SerialPort1.Encoding = System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage)
                 MainScreen.SerialPort1.Parity = IO.Ports.Parity.None
                 MainScreen.SerialPort1.Open()
                 PortStatus = True
