@@ -1,5 +1,5 @@
 #!/bin/sh
-# Starts, in the working directory given (default: the current one), a socat pseudo-terminal pair whose
+# Starts, in the working directory given (default: the program's folder, as in the README's start), a socat pseudo-terminal pair whose
 # near end is linked as COM<port> (for the program) and far end as PANEL<port>, the panel stand-in on
 # PANEL<port> (state in panel-state.txt, events from panel-events.txt, both in that directory) and the
 # program. Needs an X display: xvfb-run stubs/run-with-panel.sh, or DISPLAY set.
@@ -7,11 +7,11 @@
 set -e
 stubs=$(cd "$(dirname "$0")" && pwd)
 port=${1:-5}
-cd "${2:-.}"
 panel=$stubs/PanelDevice/bin/Debug/net48/PanelDevice.exe
 program=$stubs/../src/bin/Debug/net48/EllaRix.exe
 [ -f "$panel" ] || dotnet build "$stubs/PanelDevice" -v q
 [ -f "$program" ] || dotnet build "$stubs/../src" -v q
+cd "${2:-$(dirname "$program")}"
 rm -f "COM$port" "PANEL$port"
 socat "pty,link=COM$port,raw,echo=0" "pty,link=PANEL$port,raw,echo=0" &
 socat_pid=$!
