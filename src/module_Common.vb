@@ -762,8 +762,7 @@ L0:
         If serial_buffer.ToString.IndexOf("U"c) = -1 Then
             Return Nothing
         End If
-        ' Trim affects only this length test; the bytes are taken from the untrimmed text.
-        If Trim(serial_buffer.ToString).Length >= packetLength Then
+        If serial_buffer.ToString.Length >= packetLength Then
             Dim dataPacket(packetLength - 1) As Byte
             For inc As Integer = 0 To packetLength - 1
                 dataPacket(inc) = Asc(serial_buffer.ToString.Substring(inc, 1))
