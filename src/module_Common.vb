@@ -302,7 +302,7 @@ L0:
                 ' SerialPort uses this encoding for text reads and writes. validePacket turns
                 ' buffered characters back into bytes with Asc, so the two conversions must stay
                 ' matched.
-                MainScreen.SerialPort1.Encoding = System.Text.Encoding.Default
+                MainScreen.SerialPort1.Encoding = System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage)
                 MainScreen.SerialPort1.Parity = IO.Ports.Parity.None
                 MainScreen.SerialPort1.Open()
                 PortStatus = True
@@ -762,8 +762,7 @@ L0:
         If serial_buffer.ToString.IndexOf("U"c) = -1 Then
             Return Nothing
         End If
-        ' Trim affects only this length test; the bytes are taken from the untrimmed text.
-        If Trim(serial_buffer.ToString).Length >= packetLength Then
+        If serial_buffer.ToString.Length >= packetLength Then
             Dim dataPacket(packetLength - 1) As Byte
             For inc As Integer = 0 To packetLength - 1
                 dataPacket(inc) = Asc(serial_buffer.ToString.Substring(inc, 1))
