@@ -30,7 +30,7 @@ Public Class SiteTests
                    Dim path As String = Ui.CreateSite("Twice")
                    Ui.Messages.Clear()
                    Ui.Answers.Enqueue(path)
-                   Ui.Answers.Enqueue("Yes")
+                   Ui.Answers.Enqueue("OK")
                    Ui.Invoke(Main, "mnuFileNew_Click", Nothing, EventArgs.Empty)
                    Assert.Contains("Duplicate Site Name.", Ui.Messages)
                    Ui.Answers.Enqueue(IO.Path.Combine(IO.Path.GetDirectoryName(path), "Bad|Name.SRP"))

@@ -14,7 +14,7 @@ Friend Module Ui
     Friend ReadOnly Answers As New Queue(Of Object)
     Friend ReadOnly Messages As New List(Of String)
     Private ReadOnly work As New BlockingCollection(Of Action)
-    Private ReadOnly handled As New HashSet(Of Form)
+    Private ReadOnly handled As New Dictionary(Of Form, Date)
     Private uiThread As Thread
     Private ReadOnly hidden As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
 
@@ -81,29 +81,33 @@ Friend Module Ui
         Loop
     End Sub
 
+    ''' <summary>
+    ''' Each answer is posted, so that the timer goes on ticking for a box that the answer opens.
+    ''' </summary>
     Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
         For Each box As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not box.Visible OrElse Not box.Modal OrElse handled.Contains(box) Then Continue For
-            handled.Add(box)
+            If Not box.Visible OrElse Not box.Modal OrElse (handled.ContainsKey(box) AndAlso handled(box) > Now) Then Continue For
+            handled(box) = Date.MaxValue
             Dim kind As String = box.GetType().Name
             If kind = "MessageBoxForm" Then
                 Messages.Add(CStr(box.GetType().GetField("msgbox_text", hidden).GetValue(box)))
                 Dim buttons() As Button = box.GetType().GetField("buttons", hidden).GetValue(box)
                 Dim wanted As String = If(Answers.Count > 0 AndAlso TypeOf Answers.Peek() Is String, CStr(Answers.Dequeue()), Nothing)
-                Dim chosen As Button = buttons.FirstOrDefault(Function(b) b IsNot Nothing AndAlso (wanted Is Nothing OrElse b.Text.Replace("&", "") = wanted))
-                chosen.PerformClick()
+                Dim chosen As Button = If(buttons.FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.Text.Replace("&", "") = wanted), buttons(0))
+                box.BeginInvoke(New Action(AddressOf chosen.PerformClick))
             ElseIf kind = "DialogForm" AndAlso TypeOf box.GetType().GetField("owner", hidden).GetValue(box) Is FileDialog Then
                 Dim dialog As FileDialog = box.GetType().GetField("owner", hidden).GetValue(box)
                 Dim field = Function(name As String) GetType(FileDialog).GetField(name, hidden).GetValue(dialog)
                 If Answers.Count > 0 AndAlso TypeOf Answers.Peek() Is String Then
                     CType(field("fileNameComboBox"), ComboBox).Text = CStr(Answers.Dequeue())
-                    CType(field("openSaveButton"), Button).PerformClick()
+                    box.BeginInvoke(New Action(AddressOf CType(field("openSaveButton"), Button).PerformClick))
                 Else
-                    CType(field("cancelButton"), Button).PerformClick()
+                    box.BeginInvoke(New Action(AddressOf CType(field("cancelButton"), Button).PerformClick))
                 End If
-                handled.Remove(box)
+                handled(box) = Now.AddSeconds(1)
             ElseIf Answers.Count > 0 AndAlso TypeOf Answers.Peek() Is Action(Of Form) Then
-                CType(Answers.Dequeue(), Action(Of Form))(box)
+                Dim act As Action(Of Form) = Answers.Dequeue()
+                box.BeginInvoke(New Action(Sub() act(box)))
             End If
         Next
     End Sub
