@@ -20,17 +20,20 @@ Public Class PanelLinkTests
 
     ''' <summary>The open screen closed by toolbar Close (not saved), the port closed, the panel and socat stopped.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Run(Sub()
-                   Ui.Answers.Enqueue("No")
-                   Press("cmdClose_Click")
-                   Ui.Answers.Clear()
-                   Main.SerialPort1.Close()
-               End Sub)
-        For Each child As Process In Enumerable.Reverse(children)
-            child.Kill()
-            child.WaitForExit()
-        Next
-        Directory.SetCurrentDirectory(home)
+        Try
+            Ui.Run(Sub()
+                       Ui.Answers.Enqueue("No")
+                       Press("cmdClose_Click")
+                       Ui.Answers.Clear()
+                       Main.SerialPort1.Close()
+                   End Sub)
+        Finally
+            For Each child As Process In Enumerable.Reverse(children)
+                child.Kill()
+                child.WaitForExit()
+            Next
+            Directory.SetCurrentDirectory(home)
+        End Try
     End Sub
 
     Private Function Start(ByVal file As String, ByVal arguments As String) As Process
