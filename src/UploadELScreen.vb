@@ -385,6 +385,7 @@ timerLoggerFrame_error:
         ' Per-record updates stop one short of Maximum, so this fills the bar.
         pbEvents.Value = pbEvents.Maximum
         blnStart = False
+        MainScreen.uploading = False
         MainScreen.Toolbar1_btnClose.Enabled = True
         cmdCancelUpload.Enabled = False
 

@@ -153,6 +153,7 @@ Public Class PanelLinkTests
                    Press("cmdUploadData_Click", screen:=EllaRix.My.Forms.UploadELScreen)
                    Ui.Wait(20000, Function() currentOpenScreen = "")
                    Assert.Single(Ui.Messages)
+                   Assert.False(Main.uploading)
                    Dim csv As String = Directory.GetFiles(Path.Combine(Path.GetDirectoryName(site), "Alpha", "EventLogs")).Single()
                    Assert.Equal({"1,15-Jun-2025,14:30:05,Set,Fire event,Monitored Input 1,1,Input 1 fire        ,",
                                  "2,15-Jun-2025,14:31:00,Clear,Fault event,Monitored Output 2,2,Output 2 fault      ,",
