@@ -177,7 +177,7 @@ Partial Class PanelDetails
         Me.txtExtractOnTime.Size = New System.Drawing.Size(58, 21)
         Me.txtExtractOnTime.TabIndex = 15
         Me.txtExtractOnTime.Tag = "Extract On Time"
-        Me.txtExtractOnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtExtractOnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.txtExtractOnTime.Value = New Decimal(New Integer() {20, 0, 0, 0})
         '
         'cboExtractActivationType
@@ -305,7 +305,7 @@ Partial Class PanelDetails
         Me.txtReleasePatternOffTime.Size = New System.Drawing.Size(58, 21)
         Me.txtReleasePatternOffTime.TabIndex = 7
         Me.txtReleasePatternOffTime.Tag = "Release Pattern Off Time"
-        Me.txtReleasePatternOffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtReleasePatternOffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtReleasePatternOnTime
         '
@@ -320,7 +320,7 @@ Partial Class PanelDetails
         Me.txtReleasePatternOnTime.Size = New System.Drawing.Size(58, 21)
         Me.txtReleasePatternOnTime.TabIndex = 4
         Me.txtReleasePatternOnTime.Tag = "Release Pattern On Time"
-        Me.txtReleasePatternOnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtReleasePatternOnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.txtReleasePatternOnTime.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'Label1
@@ -407,7 +407,7 @@ Partial Class PanelDetails
         Me.txtResetInhibitTime.Size = New System.Drawing.Size(58, 21)
         Me.txtResetInhibitTime.TabIndex = 12
         Me.txtResetInhibitTime.Tag = "Reset Inhibit Time"
-        Me.txtResetInhibitTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtResetInhibitTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtReleaseDelayTime
         '
@@ -422,7 +422,7 @@ Partial Class PanelDetails
         Me.txtReleaseDelayTime.Size = New System.Drawing.Size(58, 21)
         Me.txtReleaseDelayTime.TabIndex = 11
         Me.txtReleaseDelayTime.Tag = "Release Delay Time"
-        Me.txtReleaseDelayTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtReleaseDelayTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.txtReleaseDelayTime.Value = New Decimal(New Integer() {30, 0, 0, 0})
         '
         'Label26

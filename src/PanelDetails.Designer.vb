@@ -424,7 +424,7 @@ Partial Friend Class PanelDetails
 		Me.txtDSTBackHour.Size = New System.Drawing.Size(43, 21)
 		Me.txtDSTBackHour.TabIndex = 16
 		Me.txtDSTBackHour.Tag = "DST Back Hour"
-		Me.txtDSTBackHour.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtDSTBackHour.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label54
 		'
@@ -572,7 +572,7 @@ Partial Friend Class PanelDetails
 		Me.txtDSTForwHour.Size = New System.Drawing.Size(43, 21)
 		Me.txtDSTForwHour.TabIndex = 12
 		Me.txtDSTForwHour.Tag = "DST Forward Hour"
-		Me.txtDSTForwHour.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtDSTForwHour.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label53
 		'

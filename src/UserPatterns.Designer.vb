@@ -318,7 +318,7 @@ Partial Class UserPatterns
 		Me.txtU1P14Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P14Iter.TabIndex = 86
 		Me.txtU1P14Iter.Tag = "Pulse 14 Iterations"
-		Me.txtU1P14Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P14Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P14OffTime
 		'
@@ -333,7 +333,7 @@ Partial Class UserPatterns
 		Me.txtU1P14OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P14OffTime.TabIndex = 83
 		Me.txtU1P14OffTime.Tag = "Pulse 14 Off Time"
-		Me.txtU1P14OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P14OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P14StartState
 		'
@@ -362,7 +362,7 @@ Partial Class UserPatterns
 		Me.txtU1P14OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P14OnTime.TabIndex = 81
 		Me.txtU1P14OnTime.Tag = "Pulse 14 On Time"
-		Me.txtU1P14OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P14OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label121
 		'
@@ -431,7 +431,7 @@ Partial Class UserPatterns
 		Me.txtU1P1Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P1Iter.TabIndex = 8
 		Me.txtU1P1Iter.Tag = "Pulse 1 Iterations"
-		Me.txtU1P1Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P1Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P1OffTime
 		'
@@ -446,7 +446,7 @@ Partial Class UserPatterns
 		Me.txtU1P1OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P1OffTime.TabIndex = 5
 		Me.txtU1P1OffTime.Tag = "Pulse 1 Off Time"
-		Me.txtU1P1OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P1OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P1StartState
 		'
@@ -475,7 +475,7 @@ Partial Class UserPatterns
 		Me.txtU1P1OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P1OnTime.TabIndex = 3
 		Me.txtU1P1OnTime.Tag = "Pulse 1 On Time"
-		Me.txtU1P1OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P1OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label62
 		'
@@ -544,7 +544,7 @@ Partial Class UserPatterns
 		Me.txtU1P2Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P2Iter.TabIndex = 14
 		Me.txtU1P2Iter.Tag = "Pulse 2 Iterations"
-		Me.txtU1P2Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P2Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P2OffTime
 		'
@@ -559,7 +559,7 @@ Partial Class UserPatterns
 		Me.txtU1P2OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P2OffTime.TabIndex = 11
 		Me.txtU1P2OffTime.Tag = "Pulse 2 Off Time"
-		Me.txtU1P2OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P2OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P2StartState
 		'
@@ -588,7 +588,7 @@ Partial Class UserPatterns
 		Me.txtU1P2OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P2OnTime.TabIndex = 9
 		Me.txtU1P2OnTime.Tag = "Pulse 2 On Time"
-		Me.txtU1P2OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P2OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label77
 		'
@@ -657,7 +657,7 @@ Partial Class UserPatterns
 		Me.txtU1P3Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P3Iter.TabIndex = 20
 		Me.txtU1P3Iter.Tag = "Pulse 3 Iterations"
-		Me.txtU1P3Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P3Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P3OffTime
 		'
@@ -672,7 +672,7 @@ Partial Class UserPatterns
 		Me.txtU1P3OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P3OffTime.TabIndex = 17
 		Me.txtU1P3OffTime.Tag = "Pulse 3 Off Time"
-		Me.txtU1P3OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P3OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P3StartState
 		'
@@ -701,7 +701,7 @@ Partial Class UserPatterns
 		Me.txtU1P3OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P3OnTime.TabIndex = 15
 		Me.txtU1P3OnTime.Tag = "Pulse 3 On Time"
-		Me.txtU1P3OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P3OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label81
 		'
@@ -770,7 +770,7 @@ Partial Class UserPatterns
 		Me.txtU1P4Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P4Iter.TabIndex = 26
 		Me.txtU1P4Iter.Tag = "Pulse 4 Iterations"
-		Me.txtU1P4Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P4Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P4OffTime
 		'
@@ -785,7 +785,7 @@ Partial Class UserPatterns
 		Me.txtU1P4OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P4OffTime.TabIndex = 23
 		Me.txtU1P4OffTime.Tag = "Pulse 4 Off Time"
-		Me.txtU1P4OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P4OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P4StartState
 		'
@@ -814,7 +814,7 @@ Partial Class UserPatterns
 		Me.txtU1P4OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P4OnTime.TabIndex = 21
 		Me.txtU1P4OnTime.Tag = "Pulse 4 On Time"
-		Me.txtU1P4OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P4OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label97
 		'
@@ -883,7 +883,7 @@ Partial Class UserPatterns
 		Me.txtU1P5Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P5Iter.TabIndex = 32
 		Me.txtU1P5Iter.Tag = "Pulse 5 Iterations"
-		Me.txtU1P5Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P5Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P5OffTime
 		'
@@ -898,7 +898,7 @@ Partial Class UserPatterns
 		Me.txtU1P5OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P5OffTime.TabIndex = 29
 		Me.txtU1P5OffTime.Tag = "Pulse 5 Off Time"
-		Me.txtU1P5OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P5OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P5StartState
 		'
@@ -927,7 +927,7 @@ Partial Class UserPatterns
 		Me.txtU1P5OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P5OnTime.TabIndex = 27
 		Me.txtU1P5OnTime.Tag = "Pulse 5 On Time"
-		Me.txtU1P5OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P5OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label85
 		'
@@ -996,7 +996,7 @@ Partial Class UserPatterns
 		Me.txtU1P6Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P6Iter.TabIndex = 38
 		Me.txtU1P6Iter.Tag = "Pulse 6 Iterations"
-		Me.txtU1P6Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P6Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P6OffTime
 		'
@@ -1011,7 +1011,7 @@ Partial Class UserPatterns
 		Me.txtU1P6OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P6OffTime.TabIndex = 35
 		Me.txtU1P6OffTime.Tag = "Pulse 6 Off Time"
-		Me.txtU1P6OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P6OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P6StartState
 		'
@@ -1040,7 +1040,7 @@ Partial Class UserPatterns
 		Me.txtU1P6OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P6OnTime.TabIndex = 33
 		Me.txtU1P6OnTime.Tag = "Pulse 6 On Time"
-		Me.txtU1P6OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P6OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label93
 		'
@@ -1109,7 +1109,7 @@ Partial Class UserPatterns
 		Me.txtU1P7Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P7Iter.TabIndex = 44
 		Me.txtU1P7Iter.Tag = "Pulse 7 Iterations"
-		Me.txtU1P7Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P7Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P7OffTime
 		'
@@ -1124,7 +1124,7 @@ Partial Class UserPatterns
 		Me.txtU1P7OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P7OffTime.TabIndex = 41
 		Me.txtU1P7OffTime.Tag = "Pulse 7 Off Time"
-		Me.txtU1P7OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P7OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P7StartState
 		'
@@ -1153,7 +1153,7 @@ Partial Class UserPatterns
 		Me.txtU1P7OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P7OnTime.TabIndex = 39
 		Me.txtU1P7OnTime.Tag = "Pulse 7 On Time"
-		Me.txtU1P7OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P7OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label89
 		'
@@ -1222,7 +1222,7 @@ Partial Class UserPatterns
 		Me.txtU1P8Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P8Iter.TabIndex = 50
 		Me.txtU1P8Iter.Tag = "Pulse 8 Iterations"
-		Me.txtU1P8Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P8Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P8OffTime
 		'
@@ -1237,7 +1237,7 @@ Partial Class UserPatterns
 		Me.txtU1P8OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P8OffTime.TabIndex = 47
 		Me.txtU1P8OffTime.Tag = "Pulse 8 Off Time"
-		Me.txtU1P8OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P8OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P8StartState
 		'
@@ -1266,7 +1266,7 @@ Partial Class UserPatterns
 		Me.txtU1P8OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P8OnTime.TabIndex = 45
 		Me.txtU1P8OnTime.Tag = "Pulse 8 On Time"
-		Me.txtU1P8OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P8OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label73
 		'
@@ -1335,7 +1335,7 @@ Partial Class UserPatterns
 		Me.txtU1P9Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P9Iter.TabIndex = 56
 		Me.txtU1P9Iter.Tag = "Pulse 9 Iterations"
-		Me.txtU1P9Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P9Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P9OffTime
 		'
@@ -1350,7 +1350,7 @@ Partial Class UserPatterns
 		Me.txtU1P9OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P9OffTime.TabIndex = 53
 		Me.txtU1P9OffTime.Tag = "Pulse 9 Off Time"
-		Me.txtU1P9OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P9OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P9StartState
 		'
@@ -1379,7 +1379,7 @@ Partial Class UserPatterns
 		Me.txtU1P9OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P9OnTime.TabIndex = 51
 		Me.txtU1P9OnTime.Tag = "Pulse 9 On Time"
-		Me.txtU1P9OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P9OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label66
 		'
@@ -1448,7 +1448,7 @@ Partial Class UserPatterns
 		Me.txtU1P10Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P10Iter.TabIndex = 62
 		Me.txtU1P10Iter.Tag = "Pulse 10 Iterations"
-		Me.txtU1P10Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P10Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P10OffTime
 		'
@@ -1463,7 +1463,7 @@ Partial Class UserPatterns
 		Me.txtU1P10OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P10OffTime.TabIndex = 59
 		Me.txtU1P10OffTime.Tag = "Pulse 10 Off Time"
-		Me.txtU1P10OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P10OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P10StartState
 		'
@@ -1492,7 +1492,7 @@ Partial Class UserPatterns
 		Me.txtU1P10OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P10OnTime.TabIndex = 57
 		Me.txtU1P10OnTime.Tag = "Pulse 10 On Time"
-		Me.txtU1P10OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P10OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label105
 		'
@@ -1561,7 +1561,7 @@ Partial Class UserPatterns
 		Me.txtU1P11Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P11Iter.TabIndex = 68
 		Me.txtU1P11Iter.Tag = "Pulse 11 Iterations"
-		Me.txtU1P11Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P11Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P11OffTime
 		'
@@ -1576,7 +1576,7 @@ Partial Class UserPatterns
 		Me.txtU1P11OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P11OffTime.TabIndex = 65
 		Me.txtU1P11OffTime.Tag = "Pulse 11 Off Time"
-		Me.txtU1P11OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P11OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P11StartState
 		'
@@ -1605,7 +1605,7 @@ Partial Class UserPatterns
 		Me.txtU1P11OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P11OnTime.TabIndex = 63
 		Me.txtU1P11OnTime.Tag = "Pulse 11 On Time"
-		Me.txtU1P11OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P11OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label109
 		'
@@ -1674,7 +1674,7 @@ Partial Class UserPatterns
 		Me.txtU1P12Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P12Iter.TabIndex = 74
 		Me.txtU1P12Iter.Tag = "Pulse 12 Iterations"
-		Me.txtU1P12Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P12Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P12OffTime
 		'
@@ -1689,7 +1689,7 @@ Partial Class UserPatterns
 		Me.txtU1P12OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P12OffTime.TabIndex = 71
 		Me.txtU1P12OffTime.Tag = "Pulse 12 Off Time"
-		Me.txtU1P12OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P12OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P12StartState
 		'
@@ -1718,7 +1718,7 @@ Partial Class UserPatterns
 		Me.txtU1P12OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P12OnTime.TabIndex = 69
 		Me.txtU1P12OnTime.Tag = "Pulse 12 On Time"
-		Me.txtU1P12OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P12OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label113
 		'
@@ -1787,7 +1787,7 @@ Partial Class UserPatterns
 		Me.txtU1P13Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P13Iter.TabIndex = 80
 		Me.txtU1P13Iter.Tag = "Pulse 13 Iterations"
-		Me.txtU1P13Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P13Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P13OffTime
 		'
@@ -1802,7 +1802,7 @@ Partial Class UserPatterns
 		Me.txtU1P13OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P13OffTime.TabIndex = 77
 		Me.txtU1P13OffTime.Tag = "Pulse 13 Off Time"
-		Me.txtU1P13OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P13OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P13StartState
 		'
@@ -1831,7 +1831,7 @@ Partial Class UserPatterns
 		Me.txtU1P13OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P13OnTime.TabIndex = 75
 		Me.txtU1P13OnTime.Tag = "Pulse 13 On Time"
-		Me.txtU1P13OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P13OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label117
 		'
@@ -1900,7 +1900,7 @@ Partial Class UserPatterns
 		Me.txtU1P15Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P15Iter.TabIndex = 92
 		Me.txtU1P15Iter.Tag = "Pulse 15 Iterations"
-		Me.txtU1P15Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P15Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P15OffTime
 		'
@@ -1915,7 +1915,7 @@ Partial Class UserPatterns
 		Me.txtU1P15OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P15OffTime.TabIndex = 89
 		Me.txtU1P15OffTime.Tag = "Pulse 15 Off Time"
-		Me.txtU1P15OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P15OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P15StartState
 		'
@@ -1944,7 +1944,7 @@ Partial Class UserPatterns
 		Me.txtU1P15OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P15OnTime.TabIndex = 87
 		Me.txtU1P15OnTime.Tag = "Pulse 15 On Time"
-		Me.txtU1P15OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P15OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label125
 		'
@@ -2013,7 +2013,7 @@ Partial Class UserPatterns
 		Me.txtU1P16Iter.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P16Iter.TabIndex = 98
 		Me.txtU1P16Iter.Tag = "Pulse 16 Iterations"
-		Me.txtU1P16Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P16Iter.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'txtU1P16OffTime
 		'
@@ -2028,7 +2028,7 @@ Partial Class UserPatterns
 		Me.txtU1P16OffTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P16OffTime.TabIndex = 95
 		Me.txtU1P16OffTime.Tag = "Pulse 16 Off Time"
-		Me.txtU1P16OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P16OffTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'cboU1P16StartState
 		'
@@ -2057,7 +2057,7 @@ Partial Class UserPatterns
 		Me.txtU1P16OnTime.Size = New System.Drawing.Size(80, 21)
 		Me.txtU1P16OnTime.TabIndex = 93
 		Me.txtU1P16OnTime.Tag = "Pulse 16 On Time"
-		Me.txtU1P16OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.txtU1P16OnTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		'
 		'Label129
 		'
