@@ -231,6 +231,9 @@ Public Class MainWindowTests
                    EllaRix.My.Forms.PanelDetails.txtDisplayLine2.Text = "CHANGED"
                    EllaRix.My.Forms.PanelDetails.txtDisplayLine2.Modified = True
                    Ui.Answers.Enqueue("No")
+                   Dim field As TextBox = EllaRix.My.Forms.PanelDetails.txtDisplayLine2
+                   Ui.Invoke(field, "ProcessCmdKey", Message.Create(field.Handle, &H100, New IntPtr(Keys.X), IntPtr.Zero), Keys.Control Or Keys.X)
+                   Assert.Single(Ui.Answers) ' Ctrl+X, the cut key, asks nothing
                    Click(Main.Toolbar1_btnExit)
                    Ui.Answers.Enqueue("No")
                    Click(Main.Toolbar1_btnClose)
