@@ -192,7 +192,7 @@ SubLabel:
 		DefaultScreen.Show()
 	End Sub
     Private Function CreateNewSite() As Boolean
-		Dim strPath, strName As String
+		Dim strPath, strName, siteName, sitePath As String
 		Dim lanuages() As lang_info
 		Dim Explorer_File As New Windows.Forms.SaveFileDialog()
 
@@ -212,12 +212,11 @@ SubLabel:
 			strName = Trim(MyArray(MyArray.GetUpperBound(0)))
 			' This splits the chosen path into bare name and folder, then rebuilds the full path.
 			' "C:\Sites\Plant.SRP" gives name "Plant", folder "C:\Sites" and path
-			' "C:\Sites\Plant.SRP".
-			selected_site_name = Mid(MyArray(MyArray.GetUpperBound(0)), 1, Len(MyArray(MyArray.GetUpperBound(0))) - 4)
-			selected_site_path = Mid(Explorer_File.FileName, 1, Len(Explorer_File.FileName) - Len(MyArray(MyArray.GetUpperBound(0))) - 1)
-			selected_site_path = selected_site_path & "\" & selected_site_name
-			selected_site_path = selected_site_path & ".SRP"
-			selected_panel_no = 0
+			' "C:\Sites\Plant.SRP". The open site changes only once the name has passed the checks.
+			siteName = Mid(MyArray(MyArray.GetUpperBound(0)), 1, Len(MyArray(MyArray.GetUpperBound(0))) - 4)
+			sitePath = Mid(Explorer_File.FileName, 1, Len(Explorer_File.FileName) - Len(MyArray(MyArray.GetUpperBound(0))) - 1)
+			sitePath = sitePath & "\" & siteName
+			sitePath = sitePath & ".SRP"
 			If strName = "" Then
 				MsgBox("Action Cancelled.", MsgBoxStyle.Exclamation, "Pritalio SRP OSP")
 				Exit Function
@@ -229,13 +228,16 @@ SubLabel:
 			If Not (InStr(1, strName, "*") = 0) Or Not (InStr(1, strName, "/") = 0) Or Not (InStr(1, strName, "\") = 0) Or Not (InStr(1, strName, "|") = 0) Or Not (InStr(1, strName, ":") = 0) Or Not (InStr(1, strName, "'") = 0) Or Not (InStr(1, strName, """") = 0) Or Not (InStr(1, strName, "<") = 0) Or Not (InStr(1, strName, ">") = 0) Or Not (InStr(1, strName, "?") = 0) Then
 				MsgBox("Invalid site name. Action Cancelled.", MsgBoxStyle.Critical, "Pritalio SRP OSP")
 				Exit Function
-			ElseIf Dir(selected_site_path, FileAttribute.Normal) <> "" Then
+			ElseIf Dir(sitePath, FileAttribute.Normal) <> "" Then
 				MsgBox("Duplicate Site Name.", MsgBoxStyle.Critical, "Pritalio SRP OSP")
 				Exit Function
 			ElseIf StrConv(Mid(strName, 1, 6), VbStrConv.Uppercase) = "PANEL " And IsNumeric(Mid(strName, 7, 3)) Then
 				MsgBox("Invalid use of restricted name.", MsgBoxStyle.Critical, "Pritalio SRP OSP")
 				Exit Function
 			End If
+			selected_site_name = siteName
+			selected_site_path = sitePath
+			selected_panel_no = 0
 
 			' The first language returned becomes the new site's language, so the list must hold
 			' at least one entry.

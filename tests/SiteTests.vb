@@ -37,6 +37,8 @@ Public Class SiteTests
                    Ui.Invoke(Main, "mnuFileNew_Click", Nothing, EventArgs.Empty)
                    Assert.Contains("Invalid site name. Action Cancelled.", Ui.Messages)
                    Assert.False(IO.File.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(path), "Bad|Name.SRP")))
+                   Assert.Equal("Twice", selected_site_name)
+                   Assert.EndsWith("Twice.SRP", selected_site_path)
                End Sub)
     End Sub
 
