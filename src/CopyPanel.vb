@@ -19,18 +19,17 @@ Friend Class CopyPanel
         Dim newPanelID As module_DatabaseConnection.PanelTable
 
         ' This needs the "Panel NNN" text that SearchPanels builds. Substring(6, 3) takes the
-        ' three digits after "Panel ", so "Panel 007" gives 7. If the text has fewer than nine
-        ' characters, Substring throws.
-        If Validate_Panel_No(CInt(cboFromPanel.Text.Substring(6, 3))) = False Then
+        ' three digits after "Panel ", so "Panel 007" gives 7. A shorter text, such as an empty
+        ' combo, skips this check and is stopped by isValidData.
+        If cboFromPanel.Text.Length >= 9 AndAlso Validate_Panel_No(CInt(cboFromPanel.Text.Substring(6, 3))) = False Then
             Exit Sub
         End If
 
-        If Validate_Panel_No(CInt(cboToPanel.Text.Substring(6, 3))) = False Then
+        If cboToPanel.Text.Length >= 9 AndAlso Validate_Panel_No(CInt(cboToPanel.Text.Substring(6, 3))) = False Then
             Exit Sub
         End If
 
-        ' This runs after the panel-number checks, so those parse the combo text before the
-        ' empty-selection test here.
+        ' This runs after the panel-number checks, which skip an empty combo; it is stopped here.
         If isValidData() Then
             Exit Sub
         End If
@@ -235,7 +234,7 @@ Friend Class CopyPanel
             isValidData = True
             cboFromPanel.Focus()
             Exit Function
-        ElseIf Dir(Mid(selected_site_path, 1, Len(selected_site_path) - 4) & "\" & cboFromPanel.Text, FileAttribute.Directory) <> "" Then
+        ElseIf Dir(Mid(selected_site_path, 1, Len(selected_site_path) - 4) & "\" & cboToPanel.Text, FileAttribute.Directory) <> "" Then
             MsgBox("The Panel already exists. Select a different Panel.", MsgBoxStyle.Critical, "Pritalio SRP OSP")
             isValidData = True
             cboToPanel.Focus()
@@ -368,6 +367,8 @@ Friend Class CopyPanel
     Private Sub cboFromPanel_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFromPanel.Leave
         'This procedure is used to validate the From panel number from the dropdown list
 
+        ' An empty combo has no "Panel NNN" text to read.
+        If cboFromPanel.Text.Length < 9 Then Exit Sub
         Validate_Panel_No(CInt(cboFromPanel.Text.Substring(6, 3)))
 
     End Sub
@@ -375,6 +376,7 @@ Friend Class CopyPanel
     Private Sub cbotoPanel_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboToPanel.Leave
         'This procedure is used to validate the To panel number from the dropdown list
 
+        If cboToPanel.Text.Length < 9 Then Exit Sub
         Validate_Panel_No(CInt(cboToPanel.Text.Substring(6, 3)))
 
     End Sub
