@@ -24,12 +24,13 @@ Friend Class ImportPanel
                 txtSite.Text = .FileName
                 'IMPORTED SRP FILE NAME (FILE LOCATION MODIFICATION)
                 imp_SRP_file = StrReverse(Mid(StrReverse(txtSite.Text), 1, InStr(1, StrReverse(txtSite.Text), "\") - 1))
-                ' Checks the last four characters, so "Site1.SRP" (length 9) gives ".SRP" from
-                ' position 6, and "Site1" is kept once the extension is stripped.
-                If Mid(imp_SRP_file, Len(imp_SRP_file) - 3) = ".SRP" Then
+                ' Checks the last four characters in any case, so "Site1.SRP" (length 9) gives ".SRP"
+                ' from position 6, and "Site1" is kept once the extension is stripped.
+                If UCase(Mid(imp_SRP_file, Len(imp_SRP_file) - 3)) = ".SRP" Then
                     imp_SRP_file = Mid(imp_SRP_file, 1, Len(imp_SRP_file) - 4)
                 Else
                     MsgBox("Invalid file source.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Pritalio SRP OSP")
+                    Exit Sub
                 End If
                 ' Trimmed so it can be compared with the trimmed current site path below.
                 txtSite.Text = Trim(txtSite.Text)
@@ -159,8 +160,8 @@ Friend Class ImportPanel
         Else
             'IMPORTED SRP FILE NAME (FILE LOCATION MODIFICATION)
             imp_SRP_file = StrReverse(Mid(StrReverse(txtSite.Text), 1, InStr(1, StrReverse(txtSite.Text), "\") - 1))
-            ' Compares the last four characters of the file name with ".SRP".
-            If StrReverse(Mid$(StrReverse(imp_SRP_file), 1, 4)) <> ".SRP" Then
+            ' Compares the last four characters of the file name with ".SRP", in any case.
+            If UCase(StrReverse(Mid$(StrReverse(imp_SRP_file), 1, 4))) <> ".SRP" Then
                 MsgBox("Invalid file source", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Pritalio SRP OSP")
                 isValidData = True
                 cmdBrowse.Focus()
@@ -253,6 +254,8 @@ Friend Class ImportPanel
         Me.Close()
         Exit Sub
 S_Error:
+        If Not IsNothing(objDataReader) Then objDataReader.Close()
+        ExistingPanelDB.Close()
         MsgBox("Cannot import selected panel.", MsgBoxStyle.Critical, "Pritalio SRP OSP")
         Me.Close()
 EvenHandler:
