@@ -80,6 +80,8 @@ Friend Class DefaultScreen
         MainScreen.showHideSelectedOption()
         Exit Sub
 Errhand:
+        If Not IsNothing(tmpRd) Then tmpRd.Close()
+        tmpCon.Close()
         MsgBox("Database file missing or invalid file name ", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Application Loading Error")
         MainScreen.Toolbar1_lblSelectedSiteName.Text = ""
         MainScreen.cmdOptions_0.Enabled = False

@@ -260,6 +260,7 @@ SubLabel:
 				Exit Function
 			End If
 			cmd_site.Connection = conn_site
+			conn_site.Close()
 
 			' blnUpload decides the destination. Both branches of the Upload option set it, so the
 			' site choice continues straight into the upload screen.
@@ -280,6 +281,8 @@ SubLabel:
 	Private Sub OpenSite(Optional ByVal siteName As String = "", Optional ByVal sitePath As String = "")
 		On Error GoTo SubLabel
 		Dim Explorer_File As New Windows.Forms.OpenFileDialog()
+		Dim conn_site As New OleDbConnection
+		Dim dr_site As OleDbDataReader
 
 		If siteName.Trim.Length = 0 And sitePath.Trim.Length = 0 Then
 			With Explorer_File
@@ -308,9 +311,7 @@ SubLabel:
 		If selected_site_name <> "" Then
 			' A missing file jumps to the error message rather than opening.
 			If Dir(selected_site_path, FileAttribute.Normal) = "" Then GoTo SubLabel
-			Dim conn_site As New OleDbConnection
 			Dim cmd_site As New OleDbCommand
-			Dim dr_site As OleDbDataReader
 			Dim siteLanguageId As Integer
 			Dim databaseVersion As Double
 			conn_site.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Persist Security Info=False;Data Source=" & selected_site_path & ";Jet OLEDB:Database Password=YOUR_DATABASE_PASSWORD"
@@ -369,6 +370,8 @@ SubLabel:
         selected_panel_no = 10
         Exit Sub
 SubLabel:
+        If Not IsNothing(dr_site) Then dr_site.Close()
+        conn_site.Close()
         MsgBox("Database file missing or invalid file name.", MsgBoxStyle.Critical, "Application Loading Error")
         ErrorProcedure(Err, "OpenSite", Erl, "FrmMain")
     End Sub

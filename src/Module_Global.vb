@@ -646,11 +646,16 @@ err_readConfigValues:
 
             MsgBox("Panel data expored successfully", MsgBoxStyle.Information, "Pritalio SRP OSP")
 
+        Else
+            DataReader1.Close()
+            conn.Close()
         End If
 
         Return True
 ' This is reached only through On Error; the Return True above skips it on success.
 err_get_export_data:
+        If Not IsNothing(DataReader1) Then DataReader1.Close()
+        conn.Close()
         ErrorProcedure(Err, "get_export_data", Erl, "Module_Global")
         Return False
     End Function

@@ -141,6 +141,10 @@ Module module_multilanguage
                 cmd.Dispose()
                 Return groupTable
             Else
+                dataReader.Close()
+                conn_language.Close()
+                conn_language.Dispose()
+                cmd.Dispose()
                 ' No rows gives Nothing rather than an empty table, so callers must check before
                 ' calling Select.
                 Return Nothing
