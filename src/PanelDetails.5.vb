@@ -321,7 +321,9 @@ ErrorHandler:
 
         'For Other relays changed values
         If Not FollowField Then
-            If (State_Value >= 0 Or Input_Value >= 0) And Follow_Value > 0 Then
+            ' With State and Input BOTH selected, a Follow value other than NONE is what the rule
+            ' asks for, so it is kept.
+            If (State_Value >= 0 Or Input_Value >= 0) And Follow_Value > 0 And Not (State_Value > 0 And Input_Value > 0) Then
                 ' Setting SelectedIndex here raises cboRelayFollow SelectedIndexChanged at once,
                 ' which runs this method again with FollowField True. That happens before Enabled
                 ' is set and before the messages below appear.

@@ -76,15 +76,19 @@ Public Class PanelDetailsTests
     <Fact>
     Public Sub DisplayConfigFillsEveryTabAndSavedEditsStandAfterReopening()
         Ui.Run(Sub()
-                   Dim panel As EllaRix.PanelDetails = NewSitePanel()
+                   NewSite()
+                   Dim site As String = EllaRix.selected_site_path
+                   Ui.Query(site, "UPDATE Panel SET Relay_2_State_To_Follow = '1', Relay_2_Input_To_Follow = '2', Relay_2_Follow_Logic_Function = '2'")
+                   Dim panel As EllaRix.PanelDetails = DisplayConfig()
                    Assert.All(Descendants(panel.ssPanel).OfType(Of ComboBox)(), Sub(combo) Assert.True(combo.SelectedIndex >= 0, combo.Name))
                    Assert.Equal(30D, panel.txtReleaseDelayTime.Value)
                    Type(panel.txtDisplayLine2, "NEW LINE TWO")
                    Type(panel.txtOutputName1, "OUT ONE")
                    panel.cboZoneType2.SelectedIndex = 3
                    panel.cboRelayState1.SelectedIndex = 2
+                   panel.cboRelayState2.SelectedIndex = 3
                    Press("cmdOK_Click")
-                   Assert.Contains("Panel information saved successfully!", Ui.Messages)
+                   Assert.Equal({"Panel information saved successfully!"}, Ui.Messages)
                    Press("cmdClose_Click")
                    Assert.True(panel.IsDisposed)
                    panel = DisplayConfig()
@@ -92,6 +96,7 @@ Public Class PanelDetailsTests
                    Assert.Equal("OUT ONE       ", panel.txtOutputName1.Text)
                    Assert.Equal("Zone Type 3", panel.cboZoneType2.Text)
                    Assert.Equal("State 2", panel.cboRelayState1.Text)
+                   Assert.Equal({"State 3", "OR"}, {panel.cboRelayState2.Text, panel.cboRelayFollow2.Text})
                End Sub)
     End Sub
 
