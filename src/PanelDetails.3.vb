@@ -252,12 +252,15 @@ ErrProc:
         cboManualReleaseType.Text = get_Field_String("Manual_Release_Type", dtrSite("Manual_Release_Type").ToString.Trim)
         cboExtractActivationType.Text = get_Field_String("Extract_Activation_Type", dtrSite("Extract_Activation_Type").ToString.Trim)
 
-        ' A stored 0 ticks "never" and 9999 ticks "forever". Any other value leaves both check
-        ' boxes as they already were.
+        ' A stored 0 ticks "never" and 9999 ticks "forever". Any other value clears both on time
+        ' check boxes; the off time ones follow the value set below (its ValueChanged handler).
         If CInt(dtrSite("Release_Pattern_On_Time").ToString.Trim) = 0 Then
             rbReleasePatternOnTimeNever.Checked = True
         ElseIf CInt(dtrSite("Release_Pattern_On_Time").ToString.Trim) = 9999 Then
             rbReleasePatternOnTimeForever.Checked = True
+        Else
+            rbReleasePatternOnTimeNever.Checked = False
+            rbReleasePatternOnTimeForever.Checked = False
         End If
 
 

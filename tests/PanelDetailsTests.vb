@@ -97,6 +97,16 @@ Public Class PanelDetailsTests
                    Assert.Equal("Zone Type 3", panel.cboZoneType2.Text)
                    Assert.Equal("State 2", panel.cboRelayState1.Text)
                    Assert.Equal({"State 3", "OR"}, {panel.cboRelayState2.Text, panel.cboRelayFollow2.Text})
+
+                   ' Another panel of the site, loaded after one whose release on time is 0 (never).
+                   Ui.Query(site, "UPDATE Panel SET Release_Pattern_On_Time = '0'")
+                   EllaRix.AddDefaultPanel(site, 20)
+                   panel.FillPanels()
+                   panel.cboSelectedPanels.SelectedIndex = 0
+                   Assert.True(panel.rbReleasePatternOnTimeNever.Checked)
+                   panel.cboSelectedPanels.SelectedIndex = 1
+                   Assert.Equal(1D, panel.txtReleasePatternOnTime.Value)
+                   Assert.False(panel.rbReleasePatternOnTimeNever.Checked)
                End Sub)
     End Sub
 
