@@ -10,7 +10,7 @@ Partial Class PanelDetails
     Public WithEvents fraSelectedPanels As System.Windows.Forms.GroupBox
     Public WithEvents frmResize As System.Windows.Forms.Panel
 
-    Dim frmName As String = Me.Name & ": "
+    Dim frmName As String = Me.GetType.Name & ": "
     ''' <summary>
     ''' Character codes counted as forbidden special characters when names are checked.
     ''' </summary>

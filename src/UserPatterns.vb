@@ -34,7 +34,7 @@ Partial Friend Class UserPatterns
     Friend WithEvents rbU1P16OffTime As System.Windows.Forms.CheckBox
     Friend WithEvents rbU1P16OnTime As System.Windows.Forms.CheckBox
 
-    Private frmName As String = Me.Name & ": "
+    Private frmName As String = Me.GetType.Name & ": "
 
     ''' <summary>
     ''' Friend, so other forms in the assembly can read or set it. It starts as False.
