@@ -249,7 +249,7 @@ ErrorHandler:
 
     Private Sub txtDisplayLine2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) _
          Handles txtOutputName1.KeyPress, txtOutputName2.KeyPress, txtOutputName3.KeyPress, _
-        txtZoneName1.KeyPress, txtZoneName3.KeyPress, txtZoneName4.KeyPress, _
+        txtZoneName1.KeyPress, txtZoneName2.KeyPress, txtZoneName3.KeyPress, txtZoneName4.KeyPress, _
         txtRelayName1.KeyPress, txtRelayName2.KeyPress, txtRelayName3.KeyPress, txtRelayName4.KeyPress, _
         txtMonInputName1.KeyPress, txtMonInputName2.KeyPress, txtMonInputName3.KeyPress, txtMonInputName4.KeyPress, txtMonInputName5.KeyPress, _
         txtDisplayLine2.KeyPress, txtDisplayLine3.KeyPress
@@ -368,7 +368,7 @@ ErrorHandler:
 
     Private Sub txtTitles_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
        Handles txtOutputName1.Leave, txtOutputName2.Leave, txtOutputName3.Leave, _
-       txtZoneName1.Leave, txtZoneName3.Leave, txtZoneName4.Leave, _
+       txtZoneName1.Leave, txtZoneName2.Leave, txtZoneName3.Leave, txtZoneName4.Leave, _
        txtRelayName1.Leave, txtRelayName2.Leave, txtRelayName3.Leave, txtRelayName4.Leave, _
        txtMonInputName1.Leave, txtMonInputName2.Leave, txtMonInputName3.Leave, txtMonInputName4.Leave, txtMonInputName5.Leave, _
        txtDisplayLine2.Leave, txtDisplayLine3.Leave
