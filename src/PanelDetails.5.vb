@@ -262,16 +262,16 @@ ErrorHandler:
     Private Sub cboOutputState_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboOutputState1.SelectedIndexChanged, _
         cboOutputState2.SelectedIndexChanged, cboOutputState3.SelectedIndexChanged
 
-        ' The output number is the control name's last character, so these combos must end in a
-        ' single digit 1-3. The string is converted to Integer because Option Strict is Off.
-        visibleHold_Pattern(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1).ToString())
+        ' All three outputs are checked, so the Hold Pattern stays shown while any one of them
+        ' still asks for it.
+        visiblecheckHold_Pattern()
 
     End Sub
 
     Private Sub cboOutputFunction1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboOutputFunction1.SelectedIndexChanged, _
         cboOutputFunction2.SelectedIndexChanged, cboOutputFunction3.SelectedIndexChanged
         outputsFieldsGrey(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1).ToString(), DirectCast(sender, System.Windows.Forms.ComboBox).SelectedIndex)
-        visibleHold_Pattern(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1).ToString())
+        visiblecheckHold_Pattern()
     End Sub
 
     Private Sub outputsFieldsGrey(ByVal Fno As Integer, ByVal IndexNo As Integer)
