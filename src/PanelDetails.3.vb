@@ -326,6 +326,8 @@ ErrProc:
 
 ErrProc:
         ErrorProcedure(Err, frmName & "DisplayData", Erl, Me.Text)
+        If dtrSite IsNot Nothing Then dtrSite.Close()
+        cnSite.Close()
     End Sub
 
     ''' <summary>

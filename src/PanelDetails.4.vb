@@ -513,6 +513,7 @@ ErrorHandler: 'come here on error
 ' values.
 ErrorHandler: 'come here on error
         ErrorProcedure(Err(), frmName & "SaveData", Erl(), Me.Text)
+        If myConn IsNot Nothing Then myConn.Close()
     End Sub
 
 End Class

@@ -48,6 +48,8 @@ Partial Friend Class PanelDetails
         Exit Sub
 ErrorHandler:
         ErrorProcedure(Err(), frmName & "cboSelectedPanels_IndexChanged", Erl(), Me.Text)
+        If rdrGetEmp IsNot Nothing Then rdrGetEmp.Close()
+        cnGetEmp.Close()
     End Sub
 
     Private Sub cmdAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)

@@ -224,6 +224,8 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         ErrorProcedure(Err, frmName & "DisplayData", Erl, Me.Text)
+        If SQLreader IsNot Nothing Then SQLreader.Close()
+        SQLcon.Close()
     End Sub
 
 End Class

@@ -121,6 +121,7 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         ErrorProcedure(Err, frmName & "Save Data", Erl, Me.Text)
+        con.Close()
     End Sub
 
     Private Sub clearOnOffTimeValues()
