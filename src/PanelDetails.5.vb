@@ -48,6 +48,8 @@ Partial Friend Class PanelDetails
         Exit Sub
 ErrorHandler:
         ErrorProcedure(Err(), frmName & "cboSelectedPanels_IndexChanged", Erl(), Me.Text)
+        If rdrGetEmp IsNot Nothing Then rdrGetEmp.Close()
+        cnGetEmp.Close()
     End Sub
 
     Private Sub cmdAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -262,16 +264,16 @@ ErrorHandler:
     Private Sub cboOutputState_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboOutputState1.SelectedIndexChanged, _
         cboOutputState2.SelectedIndexChanged, cboOutputState3.SelectedIndexChanged
 
-        ' The output number is the control name's last character, so these combos must end in a
-        ' single digit 1-3. The string is converted to Integer because Option Strict is Off.
-        visibleHold_Pattern(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1).ToString())
+        ' All three outputs are checked, so the Hold Pattern stays shown while any one of them
+        ' still asks for it.
+        visiblecheckHold_Pattern()
 
     End Sub
 
     Private Sub cboOutputFunction1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboOutputFunction1.SelectedIndexChanged, _
         cboOutputFunction2.SelectedIndexChanged, cboOutputFunction3.SelectedIndexChanged
         outputsFieldsGrey(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1).ToString(), DirectCast(sender, System.Windows.Forms.ComboBox).SelectedIndex)
-        visibleHold_Pattern(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1).ToString())
+        visiblecheckHold_Pattern()
     End Sub
 
     Private Sub outputsFieldsGrey(ByVal Fno As Integer, ByVal IndexNo As Integer)
@@ -321,7 +323,9 @@ ErrorHandler:
 
         'For Other relays changed values
         If Not FollowField Then
-            If (State_Value >= 0 Or Input_Value >= 0) And Follow_Value > 0 Then
+            ' With State and Input BOTH selected, a Follow value other than NONE is what the rule
+            ' asks for, so it is kept.
+            If (State_Value >= 0 Or Input_Value >= 0) And Follow_Value > 0 And Not (State_Value > 0 And Input_Value > 0) Then
                 ' Setting SelectedIndex here raises cboRelayFollow SelectedIndexChanged at once,
                 ' which runs this method again with FollowField True. That happens before Enabled
                 ' is set and before the messages below appear.
