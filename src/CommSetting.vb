@@ -85,8 +85,9 @@ Friend Class CommSetting
 
             Else
 
-                cboPort.SelectedItem = str
-                selected_COMM_port = CInt(str.Substring(3, str.Length - 3))
+                ' The entry names the port's file; its name is the port, for example "COM5".
+                cboPort.SelectedItem = Path.GetFileName(str)
+                selected_COMM_port = CInt(Path.GetFileName(str).Substring(3))
 
             End If
 

@@ -93,6 +93,15 @@ Public Class PanelLinkTests
                    Ui.Invoke(Main, "getCOMPort")
                    Assert.Equal(5, selected_COMM_port)
                    Assert.Equal("COM5", Main.Toolbar_cmbPorts.Text)
+                   ' A port's own entry naming its file: the port settings box shows that port.
+                   get_Config_Values(settings, "COM5", Path.GetFullPath("COM5"))
+                   Dim shown As String = Nothing
+                   Ui.Answers.Enqueue(New Action(Of Form)(Sub(box)
+                                                              shown = CType(box, CommSetting).cboPort.Text
+                                                              box.Close()
+                                                          End Sub))
+                   Ui.Invoke(Main, "mnuToolsCOMMPort_Click", Nothing, EventArgs.Empty)
+                   Assert.Equal("COM5", shown)
                End Sub)
     End Sub
 
