@@ -102,6 +102,7 @@ err_cmdCancelUpload:
         If Not PortStatus("Open", selected_COMM_port, 115200) Then Exit Sub
         response_type = MsgBox("This operation will overwrite the selected site configuration data." + vbCrLf + "Do you want to continue?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Pritalio SRP OSP")
         If response_type = MsgBoxResult.No Then
+            PortStatus("Close", selected_COMM_port, 115200)
             cmdClose_Click()
             Exit Sub
         End If
@@ -454,7 +455,6 @@ get_read_config_frame_error:
         packet = get_read_config_packet(frameno, packetNumber)
 
         MainScreen.SerialPort1.Write(packet, 0, packet.Length)
-        trycount = 0
         current_action = "ACKNAK"
 
         timerData.Enabled = True
@@ -539,6 +539,8 @@ err_accept_uploadData:
         frame_number = 1
         packet_number = 1
         frame_number = &H80
+        trycount = 0
+        upload_data_try_count = 0
 
     End Sub
 
@@ -639,6 +641,8 @@ err_accept_uploadData:
         Exit Sub
 ErrFillPanels:
         ErrorProcedure(Err, "FillPanels", Erl, Me.Text)
+        If Not IsNothing(rd) Then rd.Close()
+        db.Close()
 
     End Sub
 
@@ -940,6 +944,7 @@ ErrFillPanels:
         Exit Sub
 err_updateToDB:
         ErrorProcedure(Err, "accept_UploadData", Erl, Me.Text)
+        dbupdate.Close()
     End Sub
 
     Private Sub timerCommsDone_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerCommsDone.Tick

@@ -193,26 +193,33 @@ Public Class PanelLinkTests
 
     ''' <summary>
     ''' With no panel at the far end, each of the three ends in the code's communication failure
-    ''' message. The send and read-events screens' reply timeouts are shortened (5100 and 8000 ms to
-    ''' 500), their counts kept.
+    ''' message, a second read again after three timeouts (2100 ms each). The send and read-events
+    ''' screens' reply timeouts are shortened (5100 and 8000 ms to 500), their counts kept.
     ''' </summary>
     <Fact>
     Public Sub WithNoPanelEachEndsInItsCommunicationFailureMessage()
         Ui.Run(Sub()
                    AlphaOnCom5()
-                   ReadConfig()
+                   Dim screen As UploadScreen = ReadConfig()
                    Ui.Wait(10000, Function() Ui.Messages.Count = 2)
+                   Ui.Wait(5000, Function() screen.cmdUploadData.Enabled)
+                   Ui.Answers.Enqueue("Yes")
+                   Press("cmdUploadData_Click", screen:=screen)
+                   Ui.Wait(4500)
+                   Assert.Equal(3, Ui.Messages.Count)
+                   Ui.Wait(5000, Function() Ui.Messages.Count = 4)
                    Press("cmdClose_Click")
                    Press("cmdOptions_Click", Main.cmdOptions_3)
                    EllaRix.My.Forms.DownloadScreen.timerTimeOut.Interval = 500
                    Press("cmdDownload_Click", screen:=EllaRix.My.Forms.DownloadScreen)
-                   Ui.Wait(10000, Function() Ui.Messages.Count = 3)
+                   Ui.Wait(10000, Function() Ui.Messages.Count = 5)
                    Press("cmdClose_Click")
                    Press("cmdOptions_Click", Main.cmdOptions_2)
                    EllaRix.My.Forms.UploadELScreen.tmrTimeOut.Interval = 500
                    Press("cmdUploadData_Click", screen:=EllaRix.My.Forms.UploadELScreen)
-                   Ui.Wait(10000, Function() Ui.Messages.Count = 4)
-                   Assert.Equal({"Read Data Communication Failed.", "Send Data Communication Failed", "Communication Failed!"}, Ui.Messages.Skip(1))
+                   Ui.Wait(10000, Function() Ui.Messages.Count = 6)
+                   Dim question As String = Ui.Messages(0)
+                   Assert.Equal({question, "Read Data Communication Failed.", question, "Read Data Communication Failed.", "Send Data Communication Failed", "Communication Failed!"}, Ui.Messages)
                End Sub)
     End Sub
 End Class
