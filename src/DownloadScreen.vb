@@ -422,11 +422,14 @@ cmdDownload_ClickErr:
             End If
         End With
         data_reader.Close()
+        Cnn.Close()
 
         Return True
 
 prepare_download_data_Error:
         ErrorProcedure(Err, "prepare_download_data", Erl, Me.Text)
+        If Not IsNothing(data_reader) Then data_reader.Close()
+        Cnn.Close()
         Return False
     End Function
 
@@ -515,6 +518,8 @@ StopDownload_Error:
         If writeConfigCommandsfailed.Trim.Length > 1 Then
             VB.MsgBox("Panel has sent NACK for below Config Class(es)" + vbCrLf + writeConfigCommandsfailed.Trim, MsgBoxStyle.Information, "Pritalio SRP OSP")
             Me.lblNackMessage.Text = "Panel has sent NACK. Send Operation unsuccessfully"
+            MainScreen.Toolbar1_btnClose.Enabled = True
+            MainScreen.COMPortDriverToolStripMenuItem.Enabled = True
         Else
             Me.lblNackMessage.Text = "Configuration data successfully sent"
             VB.MsgBox("Configuration data successfully sent", MsgBoxStyle.Information, "Pritalio SRP OSP")
@@ -639,8 +644,8 @@ FillPanels_Error:
             End If
 
             timerTimeOut.Enabled = False
-            ' reply(1) is 0 for ACK and 1 to &HA for the NACK codes passed to handleNACKs. Any
-            ' other value is ignored and polling goes on.
+            ' reply(1) is 0 for ACK and 1 to &HA for the NACK codes passed to handleNACKs. An ACK
+            ' whose checksum fails and any other value are dropped, and the timeout resends.
             Select Case reply(1)
 
                 Case 0
@@ -687,6 +692,9 @@ FillPanels_Error:
                             Exit Sub
                         End If
 
+                    Else
+                        resetSerialBuffer()
+                        timerTimeOut.Enabled = True
                     End If
 
                 Case &H1 To &HA
@@ -726,6 +734,9 @@ FillPanels_Error:
                         Exit Sub
                     End If
 
+                Case Else
+                    resetSerialBuffer()
+                    timerTimeOut.Enabled = True
             End Select
 
         End If

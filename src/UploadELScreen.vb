@@ -238,6 +238,7 @@ FillPanels_error:
         Dim commandString As String
         Dim activityText As String
         Dim pollerCode As Byte
+        Dim command_out() As Byte
         ' The timer turns itself off first so a tick cannot re-enter while a packet is handled,
         ' including while endofELs shows modal dialogs. Every path that should keep polling must
         ' turn it back on; the fatal branch and the end-of-log branch leave it off.
@@ -295,7 +296,11 @@ FillPanels_error:
                 ' that reason.
                 If trycount < 3 Then
                     'resend the para frame
-                    send_logger_request_frame(commRequestCode, 1)
+                    command_out = send_logger_request_frame(commRequestCode, 1)
+                    If Not IsNothing(command_out) Then
+                        MainScreen.SerialPort1.Write(command_out, 0, command_out.Length)
+                    End If
+                    trycount = trycount + 1
                 End If
                 tmrTimeOut.Enabled = True
                 tmrLoggerFrame.Enabled = True
@@ -303,9 +308,9 @@ FillPanels_error:
                 Exit Sub
 
             Case 11 To 20
-                If Asc(validate_packet(1).ToString) = 11 Then
+                If validate_packet(1) = 11 Then
                     activityText = "General Fatal failure"
-                ElseIf Asc(validate_packet(1).ToString) = 12 Then
+                ElseIf validate_packet(1) = 12 Then
                     activityText = "Memory corrupt"
                 Else
                     activityText = "Unknown Fatal Error"

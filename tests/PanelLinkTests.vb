@@ -73,6 +73,11 @@ Public Class PanelLinkTests
         Return EllaRix.My.Forms.UploadScreen
     End Function
 
+    ''' <summary>A reply frame as the panel sends it (code, packet 1 of 1, no payload), put where the program reads it.</summary>
+    Private Shared Sub Reply(ByVal code As Integer, Optional ByVal checksumOK As Boolean = True)
+        serial_buffer = "U" & ChrW(code) & ChrW(1) & ChrW(10) & ChrW(1) & ChrW(1) & New String(ChrW(0), 259) & ChrW(If(checksumOK, 98 + code, 0))
+    End Sub
+
     ''' <summary>The payload kept in the panel's state file under key ("class packet").</summary>
     Private Shared Function PanelState(ByVal key As String, ByVal offset As Integer, ByVal count As Integer) As String
         Dim line As String = File.ReadAllLines("panel-state.txt").First(Function(l) l.StartsWith(key & " "))
@@ -193,8 +198,9 @@ Public Class PanelLinkTests
 
     ''' <summary>
     ''' With no panel at the far end, each of the three ends in the code's communication failure
-    ''' message, a second read again after three timeouts (2100 ms each). The send and read-events
-    ''' screens' reply timeouts are shortened (5100 and 8000 ms to 500), their counts kept.
+    ''' message; a second read again after three timeouts (2100 ms each), a send also after an ACK
+    ''' whose checksum fails. The send and read-events screens' reply timeouts are shortened (5100
+    ''' and 8000 ms to 500), their counts kept.
     ''' </summary>
     <Fact>
     Public Sub WithNoPanelEachEndsInItsCommunicationFailureMessage()
@@ -210,8 +216,10 @@ Public Class PanelLinkTests
                    Ui.Wait(5000, Function() Ui.Messages.Count = 4)
                    Press("cmdClose_Click")
                    Press("cmdOptions_Click", Main.cmdOptions_3)
-                   EllaRix.My.Forms.DownloadScreen.timerTimeOut.Interval = 500
                    Press("cmdDownload_Click", screen:=EllaRix.My.Forms.DownloadScreen)
+                   Reply(0, checksumOK:=False)
+                   Ui.Wait(1000, Function() serial_buffer.ToString = "")
+                   EllaRix.My.Forms.DownloadScreen.timerTimeOut.Interval = 500
                    Ui.Wait(10000, Function() Ui.Messages.Count = 5)
                    Press("cmdClose_Click")
                    Press("cmdOptions_Click", Main.cmdOptions_2)
@@ -220,6 +228,36 @@ Public Class PanelLinkTests
                    Ui.Wait(10000, Function() Ui.Messages.Count = 6)
                    Dim question As String = Ui.Messages(0)
                    Assert.Equal({question, "Read Data Communication Failed.", question, "Read Data Communication Failed.", "Send Data Communication Failed", "Communication Failed!"}, Ui.Messages)
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Replies put where the program reads them: a send whose first packet the panel refuses
+    ''' (NACK 3) twice ends naming it, with toolbar Close and the port driver item enabled again; a
+    ''' read of events answered with NACK 1 (checksum error) sends its request again, to the panel
+    ''' started after the first.
+    ''' </summary>
+    <Fact>
+    Public Sub RefusedFramesAreReportedAndANackedEventRequestIsSentAgain()
+        Ui.Run(Sub()
+                   AlphaOnCom5()
+                   Press("cmdOptions_Click", Main.cmdOptions_3)
+                   Press("cmdDownload_Click", screen:=EllaRix.My.Forms.DownloadScreen)
+                   For Each code As Integer In {3, 3, 0, 0, 0, 0, 0, 0}
+                       Ui.Wait(3000, Function() serial_buffer.ToString = "")
+                       Reply(code)
+                   Next
+                   Ui.Wait(3000, Function() Ui.Messages.Count = 1)
+                   Assert.Equal("Panel has sent NACK for below Config Class(es)" & vbCrLf & "Monitored Output config data", Ui.Messages.Single())
+                   Assert.True(Main.Toolbar1_btnClose.Enabled And Main.COMPortDriverToolStripMenuItem.Enabled)
+                   Press("cmdClose_Click")
+                   Press("cmdOptions_Click", Main.cmdOptions_2)
+                   Press("cmdUploadData_Click", screen:=EllaRix.My.Forms.UploadELScreen)
+                   StartPanel()
+                   Reply(1)
+                   Ui.Answers.Enqueue("No")
+                   Ui.Wait(10000, Function() Ui.Messages.Count = 2)
+                   Assert.StartsWith("Events saved successfully", Ui.Messages.Last())
                End Sub)
     End Sub
 End Class
