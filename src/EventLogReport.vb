@@ -25,6 +25,7 @@ Friend Class EventLogReport
         Dim LogFile, EventLogFilename As String
         Dim arrFile() As String
         Dim idx As Integer
+        Dim EventLogRead As System.IO.StreamReader
 
         EventLogFilename = ""
 
@@ -52,7 +53,7 @@ Friend Class EventLogReport
             ' name that is characters 29 to 36.
             System.IO.File.AppendAllText(LogFile, "Log Time: " & StrReverse(StrReverse(selectedLogFile).Substring(4, 8)) & vbNewLine & vbNewLine)
 
-            Dim EventLogRead As New System.IO.StreamReader(sSelectedPath & selectedLogFile)
+            EventLogRead = New System.IO.StreamReader(sSelectedPath & selectedLogFile)
             Dim strRecord As String = ""
             Dim strCSV() As String
             Dim Data As String = ""
@@ -84,6 +85,7 @@ Friend Class EventLogReport
                 System.IO.File.AppendAllText(LogFile, Data & vbNewLine)
                 Data = ""
             Loop
+            EventLogRead.Close()
             System.IO.File.AppendAllText(LogFile, vbNewLine & vbNewLine)
             System.IO.File.AppendAllText(LogFile, "Printing Date: " & Format(Today, "dd-MMM-yyyy") & vbNewLine)
             System.IO.File.AppendAllText(LogFile, "Printing Time: " & Format(TimeOfDay, "hh:mm:ss tt") & vbNewLine & vbNewLine)
@@ -114,6 +116,7 @@ Friend Class EventLogReport
 
 ErrorHandler:
         ErrorProcedure(Err, "LoadEventLog", Erl(), Me.Text)
+        If Not IsNothing(EventLogRead) Then EventLogRead.Close()
 
     End Sub
 
@@ -148,6 +151,8 @@ ErrorHandler:
             PrintAreaHeight = PrintArewidth
             PrintArewidth = TempPaperHeight
         End If
+        ' The text starts PageTop below the top of the paper, so only the rest is filled.
+        PrintAreaHeight = PrintAreaHeight - PageTop
 
         RTBLinesFilled = CInt(PrintAreaHeight / Pagefont.Height)
         Pagebounds = New RectangleF(PageLeft, PageTop, PrintArewidth, PrintAreaHeight)

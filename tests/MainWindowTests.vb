@@ -63,6 +63,7 @@ Public Class MainWindowTests
                    Assert.Contains("1           05-Jan-2024    10:11:12       Set               Fire              Port 1              3              " & chosen & " EVENT", shown)
                    Assert.DoesNotContain(unchosen, shown)
                    Assert.Equal(shown, IO.File.ReadAllText(saved), ignoreLineEndingDifferences:=True)
+                   IO.File.Open(EllaRix.sSelectedPath & listed(1), IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose() ' the shown log was closed
                    Assert.Equal("Some other report", opened)
                    Assert.Empty(Ui.Messages)
                End Sub)
