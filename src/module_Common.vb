@@ -206,7 +206,7 @@ Module module_Common
         For Each strColumnName In [Enum].GetNames(GetType(EventLogTable))
             If strColumnName = "Event_LogSrNo" Then
                 CmdObj.CommandText = CmdObj.CommandText
-            ElseIf strColumnName = "Event_Date" Or strColumnName = "EventTime" Then
+            ElseIf strColumnName = "Event_Date" Or strColumnName = "Event_Time" Then
                 CmdObj.CommandText = CmdObj.CommandText & "," & strColumnName & " Date"
             Else
                 CmdObj.CommandText = CmdObj.CommandText & "," & strColumnName & " Text(50)"
@@ -449,7 +449,7 @@ L0:
             i = i + 1
             CalcNumber = CInt(Fix(CalcNumber / 256))
             If CalcNumber < 256 Then ConvertedByte(i) = CalcNumber.ToString.PadLeft(2, "0")
-        Loop Until CalcNumber <= 256
+        Loop Until CalcNumber < 256
         For i = 0 To ConvertedByte.Length - 1
             If ConvertedByte(i) Is Nothing Or ConvertedByte(i) = "00" Then
                 ConvertedByte(i) = "0"
@@ -491,7 +491,7 @@ L0:
             i = i + 1
             lngcheckSUm = CInt(Fix(lngcheckSUm / 256))
             If lngcheckSUm < 256 Then frame(frame.Length - i) = lngcheckSUm
-        Loop Until lngcheckSUm <= 256
+        Loop Until lngcheckSUm < 256
         getCheckSum = frame
         Exit Function
 L0:
@@ -966,8 +966,8 @@ L0:
     End Sub
     ''' <summary>
     ''' Writes one CSV line per filled entry, in the column order of Header1-Header8. Entries whose
-    ''' Event_Timestamp_Date is Nothing are skipped, as is an entry repeating the Event_Number just
-    ''' written; a repeat that is not adjacent is written again. Returns True even when the file
+    ''' Event_Timestamp_Date is Nothing or empty are skipped, as is an entry repeating the
+    ''' Event_Number just written; a repeat that is not adjacent is written again. Returns True even when the file
     ''' write fails, since writeInTextFile reports its own errors.
     ''' </summary>
     Friend Function saveEventLogs() As Boolean
@@ -977,7 +977,7 @@ L0:
         Dim txtline As String = ""
         Dim lastEvent As String = ""
         For i As Integer = 0 To EL_Data_All.Length - 1
-            If Not IsNothing(EL_Data_All(i).Event_Timestamp_Date) Then
+            If EL_Data_All(i).Event_Timestamp_Date <> "" Then
                 If lastEvent <> EL_Data_All(i).Event_Number Then
                     lbltimestamp = EL_Data_All(i).Event_Timestamp_Hour.PadLeft(2, "0"c) & ":" & EL_Data_All(i).Event_Timestamp_Minute.PadLeft(2, "0"c) & ":" & EL_Data_All(i).Event_Timestamp_Second.PadLeft(2, "0"c)
                     ' The year byte is prefixed with "20". MonthName needs a month of 1-12;

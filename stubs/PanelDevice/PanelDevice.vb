@@ -148,7 +148,7 @@ Module PanelDevice
             k += 1
             sum \= 256
             If sum < 256 Then frame(frame.Length - k) = sum
-        Loop Until sum <= 256
+        Loop Until sum < 256
         Return frame
     End Function
 
