@@ -967,8 +967,8 @@ L0:
     ''' <summary>
     ''' Writes one CSV line per filled entry, in the column order of Header1-Header8. Entries whose
     ''' Event_Timestamp_Date is Nothing or empty are skipped, as is an entry repeating the
-    ''' Event_Number just written; a repeat that is not adjacent is written again. Returns True even when the file
-    ''' write fails, since writeInTextFile reports its own errors.
+    ''' Event_Number just written; a repeat that is not adjacent is written again. Returns True
+    ''' even when the file write fails, since writeInTextFile reports its own errors.
     ''' </summary>
     Friend Function saveEventLogs() As Boolean
         On Error GoTo L0
