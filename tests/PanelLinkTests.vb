@@ -196,6 +196,17 @@ Public Class PanelLinkTests
                End Sub)
     End Sub
 
+    ''' <summary>A frame whose bytes sum to 65536 (257 times 0xFF and a 1) gets all three checksum digits.</summary>
+    <Fact>
+    Public Sub ChecksumOfASumPastTwoDigitsHasItsThirdDigit()
+        Dim frame(265) As Byte
+        For i As Integer = 0 To 256
+            frame(i) = &HFF
+        Next
+        frame(257) = 1
+        Assert.Equal({0, 1, 0, 0}, getCheckSum(frame).Skip(262).Select(Function(b) CInt(b)))
+    End Sub
+
     ''' <summary>
     ''' With no panel at the far end, each of the three ends in the code's communication failure
     ''' message; a second read again after three timeouts (2100 ms each), a send also after an ACK
