@@ -193,7 +193,7 @@ SubLabel:
 	End Sub
     Private Function CreateNewSite() As Boolean
 		Dim strPath, strName, siteName, sitePath As String
-		Dim lanuages() As lang_info
+		Dim languages() As lang_info
 		Dim Explorer_File As New Windows.Forms.SaveFileDialog()
 
         CreateNewSite = False
@@ -241,12 +241,12 @@ SubLabel:
 
 			' The first language returned becomes the new site's language, so the list must hold
 			' at least one entry.
-			lanuages = get_languages()
+			languages = get_languages()
 
-			currentLanguageInfo.LanguageId = lanuages(0).LanguageId
-			currentLanguageInfo.LanguageName = lanuages(0).LanguageName
-			currentLanguageInfo.RightToLeft = lanuages(0).RightToLeft
-			currentLanguageInfo.FontName = lanuages(0).FontName
+			currentLanguageInfo.LanguageId = languages(0).LanguageId
+			currentLanguageInfo.LanguageName = languages(0).LanguageName
+			currentLanguageInfo.RightToLeft = languages(0).RightToLeft
+			currentLanguageInfo.FontName = languages(0).FontName
 
 			' The site file is created before language strings are read and before the connection
 			' is tested. A failed open below leaves the new file in place.

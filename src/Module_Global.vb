@@ -56,7 +56,7 @@ Module Module_Global
         Dim RightToLeft As Boolean
         Dim FontName As String
     End Structure
-    Friend panelSoftwarVersion As String
+    Friend panelSoftwareVersion As String
     Friend panelDataChanged As Boolean
     Friend Function saveConfigValues() As Boolean
         Dim ini_path As String
@@ -315,7 +315,7 @@ err_readConfigValues:
         Dim Hyperlink1 As String
 
         Dim PB_mess_rate As String
-        Dim PB_baut_rate As String
+        Dim PB_baud_rate As String
         Dim PB_IsOn As String
         Dim PB_RDU As String
         '**********opening database connections******************
@@ -578,7 +578,7 @@ err_readConfigValues:
             '*************Panel Bus Start*********************
 
             PB_IsOn = ""
-            PB_baut_rate = ""
+            PB_baud_rate = ""
             PB_mess_rate = ""
             PB_RDU = ""
 
@@ -596,16 +596,16 @@ err_readConfigValues:
                     ' The field is the enum member name with its "BR_" prefix cut off, so
                     ' BR_028800 is written as "028800". An index that matches no member leaves the
                     ' field empty.
-                    PB_baut_rate = moduleConstants.PB_BaudRate.BR_028800.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_028800.ToString.Length - 3))
+                    PB_baud_rate = moduleConstants.PB_BaudRate.BR_028800.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_028800.ToString.Length - 3))
                 Case moduleConstants.PB_BaudRate.BR_038400
-                    PB_baut_rate = moduleConstants.PB_BaudRate.BR_038400.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_038400.ToString.Length - 3))
+                    PB_baud_rate = moduleConstants.PB_BaudRate.BR_038400.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_038400.ToString.Length - 3))
                 Case moduleConstants.PB_BaudRate.BR_057600
-                    PB_baut_rate = moduleConstants.PB_BaudRate.BR_057600.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_057600.ToString.Length - 3))
+                    PB_baud_rate = moduleConstants.PB_BaudRate.BR_057600.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_057600.ToString.Length - 3))
                 Case moduleConstants.PB_BaudRate.BR_115200
-                    PB_baut_rate = moduleConstants.PB_BaudRate.BR_115200.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_115200.ToString.Length - 3))
+                    PB_baud_rate = moduleConstants.PB_BaudRate.BR_115200.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_115200.ToString.Length - 3))
             End Select
 
-            ExportText = ExportText & (PB_baut_rate & vbTab)
+            ExportText = ExportText & (PB_baud_rate & vbTab)
 
 
             Select Case CInt(DataReader1("RS485_Mess_Rate_Index").ToString)

@@ -191,12 +191,12 @@ ErrProc:
         ' The version is padded to five digits so that both Substring calls below always have
         ' enough characters. For example, a stored "1203" becomes "01203". Only the first five
         ' characters are shown.
-        panelSoftwarVersion = dtrSite.Item("Firmware_Version").ToString.Trim.PadLeft(5, "0"c)
+        panelSoftwareVersion = dtrSite.Item("Firmware_Version").ToString.Trim.PadLeft(5, "0"c)
 
         ' The first two digits become the major part and the next three the minor part, so "01203"
         ' displays as "01.203".
-        txtSoftwareVersion.Text = panelSoftwarVersion.Trim.Substring(0, 2) & "." & panelSoftwarVersion.TrimStart().Substring(2, 3)
-        lblSoftwareVersion.Text = panelSoftwarVersion.Trim.Substring(0, 2) & "." & panelSoftwarVersion.TrimStart().Substring(2, 3)
+        txtSoftwareVersion.Text = panelSoftwareVersion.Trim.Substring(0, 2) & "." & panelSoftwareVersion.TrimStart().Substring(2, 3)
+        lblSoftwareVersion.Text = panelSoftwareVersion.Trim.Substring(0, 2) & "." & panelSoftwareVersion.TrimStart().Substring(2, 3)
 
         ' A version that reads as zero, such as "00.000", hides the group of fields that are not
         ' configured here. Any other version shows it.

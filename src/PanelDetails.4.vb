@@ -386,7 +386,7 @@ ErrorHandler: 'come here on error
                                             & "DST_Back_Day = '" & dstbday & "', " _
                                             & "DST_Back_Week = '" & dstbwnum & "', " _
                                             & "DST_Back_Hour = '" & Me.txtDSTBackHour.Value.ToString.Trim & "', " _
-                                            & "Firmware_Version = '" & panelSoftwarVersion & "', " _
+                                            & "Firmware_Version = '" & panelSoftwareVersion & "', " _
                                             & "User_Access_Code = '" & Me.txtUser_Access_Code.Text.Trim & "', " _
                                             & "Supr_Access_Code = '" & Me.txtSupr_Access_Code.Text.Trim & "', " _
                                             & "Engr_Access_Code = '" & Me.txtEngr_Access_Code.Text.Trim & "', " _
