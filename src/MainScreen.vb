@@ -553,7 +553,7 @@ SubLabel:
 	''' list is rebuilt only when the number of ports changes, so swapping one port for another
 	''' leaves it as is.
 	''' </summary>
-	Private Sub timerLogger_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles timerSerialPort.Tick
+	Private Sub timerSerialPort_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles timerSerialPort.Tick
 		timerSerialPort.Enabled = False
 		If SerialPort.GetPortNames.Length <> Me.Toolbar_cmbPorts.Items.Count Then
 			Toolbar_cmbPorts_DropDown(Toolbar_cmbPorts, New System.EventArgs)
