@@ -157,19 +157,19 @@ Module module_multilanguage
     End Function
     Friend Sub set_fields_old()
         Try
-            Dim num As Integer = languageStrings.AsEnumerable.Count(Function(totals) totals("Group_name").ToString = "Output_State")
-            Dim num1 As Integer = languageStrings.AsEnumerable.Count(Function(totals) totals("Group_name").ToString = "Output_Silencing_Type")
-            Dim num2 As Integer = languageStrings.AsEnumerable.Count(Function(totals) totals("Group_name").ToString = "Output_Pattern_Type")
+            Dim outputStateCount As Integer = languageStrings.AsEnumerable.Count(Function(row) row("Group_name").ToString = "Output_State")
+            Dim silencingTypeCount As Integer = languageStrings.AsEnumerable.Count(Function(row) row("Group_name").ToString = "Output_Silencing_Type")
+            Dim patternTypeCount As Integer = languageStrings.AsEnumerable.Count(Function(row) row("Group_name").ToString = "Output_Pattern_Type")
             ' A count of zero gives ReDim(-1), which is a valid empty array. Only Output_State is
             ' filled below; the other two are only sized here.
-            ReDim Output_State(num - 1)
-            ReDim Output_Silencing_Type(num1 - 1)
-            ReDim Output_Pattern_Type(num2 - 1)
-            Dim val As EnumerableRowCollection = From infoValues In languageStrings
+            ReDim Output_State(outputStateCount - 1)
+            ReDim Output_Silencing_Type(silencingTypeCount - 1)
+            ReDim Output_Pattern_Type(patternTypeCount - 1)
+            Dim outputStateRows As EnumerableRowCollection = From infoValues In languageStrings
                                                  Where infoValues("Group_name").ToString = "Output_State"
                                                  Select infoValues
             Dim cntr As Integer = 0
-            For Each row As DataRow In val
+            For Each row As DataRow In outputStateRows
                 Output_State(cntr).Fname = row(0).ToString
                 ' Language 1 shows column 1 (software_string); other languages show column 2
                 ' (trans_text).
