@@ -1059,12 +1059,12 @@ err_validateConfigData:
         For All_outputs_Count = 1 To 3
             If ipos >= 255 Or ipos >= (19 * 3) Then Exit For
 
-            If Not checkValue(Read_Outputs(ipos), &H0, &H1) Then Return False
-            If Not checkValue(Read_Outputs(ipos + 1), &H0, &H3) Then Return False
+            If Not checkValue(Read_Outputs(ipos), mOutput_Function_Min, mOutput_Function_Max) Then Return False
+            If Not checkValue(Read_Outputs(ipos + 1), mOutput_State_Min, mOutput_State_Max) Then Return False
 
 
-            If Not checkValue(Read_Outputs(ipos + 2), &H0, &H7) Then Return False
-            If Not checkValue(Read_Outputs(ipos + 3), &H0, &H1) Then Return False
+            If Not checkValue(Read_Outputs(ipos + 2), mOutput_Pattern_Min, mOutput_Pattern_Max) Then Return False
+            If Not checkValue(Read_Outputs(ipos + 3), mOutput_Silencing_Min, mOutput_Silencing_Max) Then Return False
 
 
             ipos = ipos + 19
@@ -1091,11 +1091,11 @@ err_validateRead_Outputs_Data:
             For iCurrent = 1 To 16
                 If ipos >= 255 Or ipos >= (13 * 16) Then Exit For
 
-                If Not checkValue(getNumTextfromBytes(Read_Outputs, ipos, ipos + 3), 0, 1000000) Then Return False
-                If Not checkValue(getNumTextfromBytes(Read_Outputs, ipos + 4, ipos + 7), 0, 1000000) Then Return False
-                If Not checkValue(Read_Outputs(ipos + 8), &H55, &H55) Then Return False
+                If Not checkValue(getNumTextfromBytes(Read_Outputs, ipos, ipos + 3), mPulse_On_Time_Min, mPulse_On_Time_Max) Then Return False
+                If Not checkValue(getNumTextfromBytes(Read_Outputs, ipos + 4, ipos + 7), mPulse_Off_Time_Min, mPulse_Off_Time_Max) Then Return False
+                If Not checkValue(Read_Outputs(ipos + 8), mPulse_Starting_State_Min, mPulse_Starting_State_Max) Then Return False
 
-                If Not checkValue(getNumTextfromBytes(Read_Outputs, ipos + 9, ipos + 12), 0, 1000000) Then Return False
+                If Not checkValue(getNumTextfromBytes(Read_Outputs, ipos + 9, ipos + 12), mPulse_Iterations_Min, mPulse_Iterations_Max) Then Return False
                 ipos = ipos + 13
 
             Next iCurrent
@@ -1123,8 +1123,8 @@ err_validateRead_Outputs_Data:
         For All_inputs_Count = 1 To 5
             If ipos >= 255 Or ipos >= (17 * 5) Then Exit For
 
-            If Not checkValue(Read_Inputs(ipos), 0, &HF) Then Return False
-            If Not checkValue(Read_Inputs(ipos + 1), 0, &H1) Then Return False
+            If Not checkValue(Read_Inputs(ipos), mInput_Type_Min, mInput_Type_Max) Then Return False
+            If Not checkValue(Read_Inputs(ipos + 1), mInput_Conn_Type_Min, mInput_Conn_Type_Max) Then Return False
 
             ipos = ipos + 17
         Next All_inputs_Count
@@ -1143,21 +1143,21 @@ err_validateRead_Inputs_Data:
 
         ' One fixed record. Single bytes sit at 0–2, 11 and 20, and four-byte values at 3–6, 7–10,
         ' 12–15, 16–19 and 21–24.
-        If Not checkValue(Read_Release(ipos), 0, 4) Then Return False
-        If Not checkValue(Read_Release(ipos + 1), 5, 6) Then Return False
-        If Not checkValue(Read_Release(ipos + 2), 0, 8) Then Return False
+        If Not checkValue(Read_Release(ipos), mRelease_Type_Min, mRelease_Type_Max) Then Return False
+        If Not checkValue(Read_Release(ipos + 1), mHold_Type_Min, mHold_Type_Max) Then Return False
+        If Not checkValue(Read_Release(ipos + 2), mHold_Pattern_Min, mHold_Pattern_Max) Then Return False
 
-        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 3, ipos + 6), 0, 60) Then Return False
-        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 7, ipos + 10), 0, 1800) Then Return False
+        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 3, ipos + 6), mRelease_Delay_Time_Min, mRelease_Delay_Time_Max) Then Return False
+        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 7, ipos + 10), mReset_Inhibit_Time_Min, mReset_Inhibit_Time_Max) Then Return False
 
 
-        If Not checkValue(Read_Release(ipos + 11), 0, 1) Then Return False
+        If Not checkValue(Read_Release(ipos + 11), mManual_Release_Type_Min, mManual_Release_Type_Max) Then Return False
 
-        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 12, ipos + 15), 0, 9999) Then Return False
-        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 16, ipos + 19), 0, 9999) Then Return False
+        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 12, ipos + 15), mRelease_Pattern_On_Time_Min, mRelease_Pattern_On_Time_Max) Then Return False
+        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 16, ipos + 19), mRelease_Pattern_Off_Time_Min, mRelease_Pattern_Off_Time_Max) Then Return False
 
-        If Not checkValue(Read_Release(ipos + 20), 0, 1) Then Return False
-        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 21, ipos + 24), 0, 999) Then Return False
+        If Not checkValue(Read_Release(ipos + 20), mExtract_Activation_Type_Min, mExtract_Activation_Type_Max) Then Return False
+        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 21, ipos + 24), mExtract_On_Time_Min, mExtract_On_Time_Max) Then Return False
 
         Return True
 
@@ -1179,9 +1179,9 @@ err_validateRead_ReleaseHold_Data:
         For All_relays_Count = 1 To 4
             If ipos >= 255 Or ipos >= (18 * 4) Then Exit For
 
-            If Not checkValue(Read_Relays(ipos), 0, 9) Then Return False
-            If Not checkValue(Read_Relays(ipos + 1), 0, 5) Then Return False
-            If Not checkValue(Read_Relays(ipos + 2), 0, 2) Then Return False
+            If Not checkValue(Read_Relays(ipos), mRelay_State_To_Follow_Min, mRelay_State_To_Follow_Max) Then Return False
+            If Not checkValue(Read_Relays(ipos + 1), mRelay_Input_To_Follow_Min, mRelay_Input_To_Follow_Max) Then Return False
+            If Not checkValue(Read_Relays(ipos + 2), mRelay_Follow_Logic_Function_Min, mRelay_Follow_Logic_Function_Max) Then Return False
 
             ipos = ipos + 18
         Next All_relays_Count
@@ -1207,7 +1207,7 @@ err_validateRead_Relays_Data:
         For All_zones_Count = 1 To 4
             If ipos >= 255 Or ipos >= 63 Then Exit For
 
-            If Not checkValue(Read_Zones(ipos), 0, 4) Then Return False
+            If Not checkValue(Read_Zones(ipos), mZone_Type_Min, mZone_Type_Max) Then Return False
 
             ipos = ipos + 16
         Next All_zones_Count
@@ -1224,19 +1224,19 @@ err_validateRead_Zones_Data:
         On Error GoTo err_validateRead_General_Data
 
         ' Bytes 3–6 and 7–10 form two groups with the same ranges. Bytes 21 to 62 are not checked.
-        If Not checkValue(Read_General(0), 0, 1) Then Return False
-        If Not checkValue(Read_General(1), 0, 2) Then Return False
-        If Not checkValue(Read_General(2), 0, 1) Then Return False
-        If Not checkValue(Read_General(3), 1, 12) Then Return False
-        If Not checkValue(Read_General(4), 1, 7) Then Return False
-        If Not checkValue(Read_General(5), 0, 4) Then Return False
-        If Not checkValue(Read_General(6), 0, 23) Then Return False
-        If Not checkValue(Read_General(7), 1, 12) Then Return False
-        If Not checkValue(Read_General(8), 1, 7) Then Return False
-        If Not checkValue(Read_General(9), 0, 4) Then Return False
-        If Not checkValue(Read_General(10), 0, 23) Then Return False
+        If Not checkValue(Read_General(0), mCurrent_Language_Min, mCurrent_Language_Max) Then Return False
+        If Not checkValue(Read_General(1), mDate_Format_Min, mDate_Format_Max) Then Return False
+        If Not checkValue(Read_General(2), mDST_On_Off_Setting_Min, mDST_On_Off_Setting_Max) Then Return False
+        If Not checkValue(Read_General(3), mDST_Month_Min, mDST_Month_Max) Then Return False
+        If Not checkValue(Read_General(4), mDST_Day_Min, mDST_Day_Max) Then Return False
+        If Not checkValue(Read_General(5), mDST_Week_Num_Min, mDST_Week_Num_Max) Then Return False
+        If Not checkValue(Read_General(6), mDST_Hour_Min, mDST_Hour_Max) Then Return False
+        If Not checkValue(Read_General(7), mDST_Month_Min, mDST_Month_Max) Then Return False
+        If Not checkValue(Read_General(8), mDST_Day_Min, mDST_Day_Max) Then Return False
+        If Not checkValue(Read_General(9), mDST_Week_Num_Min, mDST_Week_Num_Max) Then Return False
+        If Not checkValue(Read_General(10), mDST_Hour_Min, mDST_Hour_Max) Then Return False
 
-        If Not checkValue(getNumTextfromBytes(Read_General, 11, 14), 0, 99999) Then Return False
+        If Not checkValue(getNumTextfromBytes(Read_General, 11, 14), mFirmware_Version_Min, mFirmware_Version_Max) Then Return False
 
         ' These are two-byte values, and zero is rejected for all three.
         If Not checkValue(getNumTextfromBytes(Read_General, 15, 16), 1, 9999) Then Return False
@@ -1268,8 +1268,8 @@ err_validateRead_General_Data:
         For RSI_Count = 1 To 8
             If ipos >= 255 Or ipos >= (2 * 8) Then Exit For
 
-            If Not checkValue(Read_RSIs(ipos), 0, &H1) Then Return False
-            If Not checkValue(Read_RSIs(ipos + 1), 0, &H1) Then Return False
+            If Not checkValue(Read_RSIs(ipos), mRSI_Device_Type_Min, mRSI_Device_Type_Max) Then Return False
+            If Not checkValue(Read_RSIs(ipos + 1), mRSI_Supervision_Min, mRSI_Supervision_Max) Then Return False
 
 
             ipos = ipos + 2
