@@ -279,7 +279,7 @@ Friend Class CopyPanel
         Conn.Close()
 
 
-        For i = 1 To 10
+        For i = 1 To cst_MaxNoOfPanels
             cboToPanel.Items.Add("Panel " & Format(Val(i), "000"))
         Next i
         cboToPanel.Items.Clear()
@@ -288,7 +288,7 @@ Friend Class CopyPanel
 
         If AddPanels() = False Then
             'when returns false, For loop adds all the Panels( 1 to 10 ) in to the To drop down list
-            For i = 1 To 10
+            For i = 1 To cst_MaxNoOfPanels
                 cboToPanel.Items.Add("Panel " & Format(Val(i), "000"))
             Next i
         End If
@@ -320,7 +320,7 @@ Friend Class CopyPanel
         Dim reader As OleDbDataReader
         Dim i As Integer
 
-        For i = 1 To 10
+        For i = 1 To cst_MaxNoOfPanels
             PanelNo(i) = i
         Next i
 
@@ -342,7 +342,7 @@ Friend Class CopyPanel
         Conn.Close()
 
         'Add only those panels which do not exist in table Panel in to To dropdown list
-        For i = 1 To 10
+        For i = 1 To cst_MaxNoOfPanels
             If PanelNo(i) <> 0 Then
                 cboToPanel.Items.Add("Panel " & Format(Val(i), "000"))
             End If

@@ -78,7 +78,7 @@ Friend Class ImportPanel
         ExistingPanels.Close()
 
         'Fill the "to Panel" Combo with 10 panels
-        For iCtr = 1 To 10
+        For iCtr = 1 To cst_MaxNoOfPanels
             cboToPanel.Items.Add("PANEL " & Format$(Val(iCtr), "000"))
         Next
 
@@ -88,7 +88,7 @@ Friend Class ImportPanel
         ' numbers are offered without checking which are taken.
         If Not AddPanels() Then
             'fill panels if no panels
-            For iCtr = 1 To 10
+            For iCtr = 1 To cst_MaxNoOfPanels
                 cboToPanel.Items.Add("PANEL " & Format$(Val(iCtr), "000"))
             Next
         End If
@@ -109,7 +109,7 @@ Friend Class ImportPanel
         AddPanels = False
 
         ' Only panel numbers 1 to 10 can be offered. A non-zero entry means the number is free.
-        For iLoopCntr = 1 To 10
+        For iLoopCntr = 1 To cst_MaxNoOfPanels
             arrAllowedPanels(iLoopCntr) = iLoopCntr
         Next
 
@@ -130,7 +130,7 @@ Friend Class ImportPanel
         PanelDB.Close()
 
         'show only new panels
-        For iLoopCntr = 1 To 10
+        For iLoopCntr = 1 To cst_MaxNoOfPanels
             If arrAllowedPanels(iLoopCntr) <> 0 Then
                 cboToPanel.Items.Add("PANEL " & Format$(Val(iLoopCntr), "000"))
             End If
@@ -273,7 +273,7 @@ EvenHandler:
 
         cboFromPanel.Items.Clear()
         'Fill the "to Panel" Combo with 10 panels
-        For iCtr = 1 To 10
+        For iCtr = 1 To cst_MaxNoOfPanels
             ' Placeholder numbers without the "PANEL " prefix. FillPanels replaces them once a
             ' site file is chosen.
             cboToPanel.Items.Add(Format$(Val(iCtr), "000"))

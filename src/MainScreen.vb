@@ -330,7 +330,7 @@ SubLabel:
 
 			' DatabaseVersion 4 is treated as current. If the user declines the upgrade or the
 			' upgrade fails, the method returns without showing the site.
-			If databaseVersion <> 4 Then
+			If databaseVersion <> cst_DatabaseVersion Then
 				Dim msg As MsgBoxResult
 				msg = MsgBox("This Database is created in the previous version of Pritalio SRP Software. Do you want to convert it this version?", MsgBoxStyle.YesNo, "Pritalio SRP OSP")
 				If msg = MsgBoxResult.Yes Then
