@@ -280,7 +280,7 @@ Friend Class CopyPanel
 
 
         For i = 1 To cst_MaxNoOfPanels
-            cboToPanel.Items.Add("Panel " & Format(Val(i), "000"))
+            cboToPanel.Items.Add("Panel " & Format(i, "000"))
         Next i
         cboToPanel.Items.Clear()
 
@@ -289,7 +289,7 @@ Friend Class CopyPanel
         If AddPanels() = False Then
             'when returns false, For loop adds all the Panels( 1 to 10 ) in to the To drop down list
             For i = 1 To cst_MaxNoOfPanels
-                cboToPanel.Items.Add("Panel " & Format(Val(i), "000"))
+                cboToPanel.Items.Add("Panel " & Format(i, "000"))
             Next i
         End If
 
@@ -344,7 +344,7 @@ Friend Class CopyPanel
         'Add only those panels which do not exist in table Panel in to To dropdown list
         For i = 1 To cst_MaxNoOfPanels
             If PanelNo(i) <> 0 Then
-                cboToPanel.Items.Add("Panel " & Format(Val(i), "000"))
+                cboToPanel.Items.Add("Panel " & Format(i, "000"))
             End If
         Next i
 

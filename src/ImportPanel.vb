@@ -79,7 +79,7 @@ Friend Class ImportPanel
 
         'Fill the "to Panel" Combo with 10 panels
         For iCtr = 1 To cst_MaxNoOfPanels
-            cboToPanel.Items.Add("PANEL " & Format$(Val(iCtr), "000"))
+            cboToPanel.Items.Add("PANEL " & Format$(iCtr, "000"))
         Next
 
         'Add the existing panels to Destination combo box
@@ -89,7 +89,7 @@ Friend Class ImportPanel
         If Not AddPanels() Then
             'fill panels if no panels
             For iCtr = 1 To cst_MaxNoOfPanels
-                cboToPanel.Items.Add("PANEL " & Format$(Val(iCtr), "000"))
+                cboToPanel.Items.Add("PANEL " & Format$(iCtr, "000"))
             Next
         End If
         'set the combo value to 1st item
@@ -132,7 +132,7 @@ Friend Class ImportPanel
         'show only new panels
         For iLoopCntr = 1 To cst_MaxNoOfPanels
             If arrAllowedPanels(iLoopCntr) <> 0 Then
-                cboToPanel.Items.Add("PANEL " & Format$(Val(iLoopCntr), "000"))
+                cboToPanel.Items.Add("PANEL " & Format$(iLoopCntr, "000"))
             End If
         Next iLoopCntr
         ' True even when all ten numbers are taken. The destination list is then empty and
@@ -210,7 +210,7 @@ Friend Class ImportPanel
             With objDataReader
                 ' The destination panel number goes first in place of the source PanelId. Every
                 ' other field is copied as a quoted text value in this fixed order.
-                sqlQry = CStr(Val(Mid(cboToPanel.Text, 7, 3))) & ",'" & _
+                sqlQry = Val(Mid(cboToPanel.Text, 7, 3)) & ",'" & _
                     SqlText(.Item("PanelSoftwareVersion")) & "','" & SqlText(.Item("PanelSerialNumber")) & "','" & SqlText(.Item("PanelMode")) & "','" & _
                     SqlText(.Item("PanelType")) & "','" & SqlText(.Item("FactoryLevelCode")) & "','" & SqlText(.Item("PanelName")) & "','" & _
                     SqlText(.Item("UserText1")) & "','" & SqlText(.Item("UserText2")) & "','" & SqlText(.Item("UserText3")) & "','" & _
@@ -276,7 +276,7 @@ EvenHandler:
         For iCtr = 1 To cst_MaxNoOfPanels
             ' Placeholder numbers without the "PANEL " prefix. FillPanels replaces them once a
             ' site file is chosen.
-            cboToPanel.Items.Add(Format$(Val(iCtr), "000"))
+            cboToPanel.Items.Add(Format$(iCtr, "000"))
         Next
     End Sub
 

@@ -183,7 +183,7 @@ SubLabel:
 	Private Sub MainScreen_Load(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		selectedOptionIndex = -1
 		' The minor version is padded to two digits, so version 1.5 shows as "V1.05".
-		Me.Text = "Pritalio SRP On-Site Programmer V" & My.Application.Info.Version.Major & "." & Format(Val(My.Application.Info.Version.Minor), "00")
+		Me.Text = "Pritalio SRP On-Site Programmer V" & My.Application.Info.Version.Major & "." & Format(My.Application.Info.Version.Minor, "00")
 		' The port list is filled before the timer starts, so the first tick compares against a
 		' populated list.
 		getCOMPort()

@@ -423,7 +423,7 @@ err_readConfigValues:
             ExportText = ExportText & (panelWeeklyTestDay & vbTab)
 
             ' WeeklyTestTime holds HHMM after trimming, so "0930" becomes "09:30".
-            ExportText = ExportText & (DataReader1("WeeklyTestTime").ToString.Trim.Substring(0, 2).ToString & ":" & DataReader1("WeeklyTestTime").ToString.Trim.Substring(2, 2).ToString & vbTab)
+            ExportText = ExportText & (DataReader1("WeeklyTestTime").ToString.Trim.Substring(0, 2) & ":" & DataReader1("WeeklyTestTime").ToString.Trim.Substring(2, 2) & vbTab)
             '**********attaching RTC timer status***************************
 
             If DataReader1("IsRTCEnabledOn").ToString = "N" Then
@@ -552,7 +552,7 @@ err_readConfigValues:
 
             '*************Zone Status*********************
             For CurrentZoneDesc = 1 To (CInt(DataReader1("PanelType").ToString))
-                ExportText = ExportText & "#ZN" & Format(Val(CurrentZoneDesc), "0000") & vbTab
+                ExportText = ExportText & "#ZN" & Format(CurrentZoneDesc, "0000") & vbTab
                 CurrentZoneUsed = "Zone" & CurrentZoneDesc.ToString & "Name"
                 ExportText = ExportText & ((DataReader1(CurrentZoneUsed).ToString.Trim) & vbTab)
                 '*********attaching Zone Used data**************************************************
@@ -735,7 +735,7 @@ err_get_export_data:
         End If
         ' CInt raises on empty or non-numeric text and nothing here catches it, so run checkBlank
         ' and checkNumeric first. CInt rounds, so "0.4" counts as zero.
-        If CInt(CStr(cntrl.Text.Trim)) = 0 Then
+        If CInt(cntrl.Text.Trim) = 0 Then
             MessageBox.Show(expectedStr + " value should not be zero", "Pritalio SRP OSP", MessageBoxButtons.OK, MessageBoxIcon.Information)
             cntrl.Focus()
             Return False
@@ -753,7 +753,7 @@ err_get_export_data:
             expectedStr2 = cntrl2.Tag.ToString().Trim()
         End If
         ' The comparison is case-sensitive on trimmed text. True means the two texts differ.
-        If (CStr(cntrl1.Text.Trim) = CStr(cntrl2.Text.Trim)) Then
+        If (cntrl1.Text.Trim = cntrl2.Text.Trim) Then
             MessageBox.Show(expectedStr1 + " value should not be same " + expectedStr2, "Pritalio SRP OSP", MessageBoxButtons.OK, MessageBoxIcon.Information)
             cntrl1.Focus()
             Return False
@@ -840,7 +840,7 @@ err_get_export_data:
 
         ' Empty text counts as valid. Text of only spaces passes this length test, but CInt then
         ' raises on the trimmed "".
-        If CInt(DirectCast(fieldName, TextBox).Text.Length) = 0 Then
+        If DirectCast(fieldName, TextBox).Text.Length = 0 Then
             Return True
         Else
             checkVal = CInt(DirectCast(fieldName, TextBox).Text.Trim())
@@ -996,7 +996,7 @@ Err_IsNumber:
         System.IO.File.AppendAllText(filename, Remark1 & vbCrLf & vbCrLf & Remark2 & vbCrLf)
         For i = 0 To Data_Array.Length - 1
             If (i Mod 16) = 0 Then System.IO.File.AppendAllText(filename, vbCrLf)
-            System.IO.File.AppendAllText(filename, Hex(Data_Array(i)).ToString.PadLeft(2, "0"c) & " ")
+            System.IO.File.AppendAllText(filename, Hex(Data_Array(i)).PadLeft(2, "0"c) & " ")
         Next
     End Sub
 #End Region
