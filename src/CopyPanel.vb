@@ -16,8 +16,6 @@ Friend Class CopyPanel
     Private Sub cmdCopy_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCopy.Click
         'This Procedure is used to copy  the complete data of one panel to other panel
 
-        Dim newPanelID As module_DatabaseConnection.PanelTable
-
         ' This needs the "Panel NNN" text that SearchPanels builds. Substring(6, 3) takes the
         ' three digits after "Panel ", so "Panel 007" gives 7. A shorter text, such as an empty
         ' combo, skips this check and is stopped by isValidData.
@@ -168,9 +166,8 @@ Friend Class CopyPanel
         reader.Close()
         Conn.Close()
 
-        ' newPanelID is passed uninitialised. The target number is already the first entry in
-        ' strValues.
-        Call Insert_in_Table(selected_site_path, strValues, "Panel", newPanelID, "PanelId")
+        ' The target number is the first entry in strValues, at position PanelTable.PanelId.
+        Call Insert_in_Table(selected_site_path, strValues, "Panel", PanelTable.PanelId, "PanelId")
 
         ' This refreshes the panel list on PanelDetails so the new panel shows before this form
         ' closes.

@@ -140,12 +140,12 @@ Friend Class MainScreen
 							loggerExePath = Explorer_File.FileName
 							' This passes the chosen path as the third argument, the same call
 							' form used to record the selected COM port.
-							Dim strPath1 As String = get_Config_Values(ApplicationDataPath & "Files\OSPConfig.srp", "LoggerPath", loggerExePath & "")
+							get_Config_Values(ApplicationDataPath & "Files\OSPConfig.srp", "LoggerPath", loggerExePath & "")
 							If System.IO.File.Exists(loggerExePath) Then System.Diagnostics.Process.Start(loggerExePath, "")
 						End With
 					Else
 						If System.IO.File.Exists(strPath) Then System.Diagnostics.Process.Start(strPath, "")
-						Dim strPath1 As String = get_Config_Values(ApplicationDataPath & "Files\OSPConfig.srp", "LoggerPath", strPath & "")
+						get_Config_Values(ApplicationDataPath & "Files\OSPConfig.srp", "LoggerPath", strPath & "")
 					End If
 				Else
 					If System.IO.File.Exists(loggerExePath) Then System.Diagnostics.Process.Start(loggerExePath, "")
