@@ -196,7 +196,7 @@ Friend Class ImportPanel
         End If
 
         ' Jumps past all database work, so a failed check leaves the dialog open.
-        If isValidData() Then GoTo EvenHandler
+        If isValidData() Then GoTo SkipImport
 
         ' From here on any runtime error shows the failure message and closes the dialog.
         On Error GoTo S_Error
@@ -258,7 +258,7 @@ S_Error:
         ExistingPanelDB.Close()
         MsgBox("Cannot import selected panel.", MsgBoxStyle.Critical, "Pritalio SRP OSP")
         Me.Close()
-EvenHandler:
+SkipImport:
 
     End Sub
 
