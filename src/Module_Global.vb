@@ -1212,7 +1212,7 @@ err_validateRead_Relays_Data:
             ipos = ipos + 16
         Next All_zones_Count
 
-        If Not checkValue(Read_Zones(ipos), 0, 1) Then Return False
+        If Not checkValue(Read_Zones(ipos), mPritalio_Heat_Det_Setting_Min, mPritalio_Heat_Det_Setting_Max) Then Return False
 
         Return True
 
@@ -1239,15 +1239,15 @@ err_validateRead_Zones_Data:
         If Not checkValue(getNumTextfromBytes(Read_General, 11, 14), mFirmware_Version_Min, mFirmware_Version_Max) Then Return False
 
         ' These are two-byte values, and zero is rejected for all three.
-        If Not checkValue(getNumTextfromBytes(Read_General, 15, 16), 1, 9999) Then Return False
+        If Not checkValue(getNumTextfromBytes(Read_General, 15, 16), mUser_Access_Code_Min, mUser_Access_Code_Max) Then Return False
         If Not checkValue(getNumTextfromBytes(Read_General, 17, 18), 1, 9999) Then Return False
         If Not checkValue(getNumTextfromBytes(Read_General, 19, 20), 1, 9999) Then Return False
 
 
-        If Not checkValue(Read_General(63), &H55, &HAA) Then Return False 'alignment code
+        If Not checkValue(Read_General(63), mTell_Tale_LED_Flag_Min, mTell_Tale_LED_Flag_Max) Then Return False
 
-        If Not checkValue(Read_General(64), &H1, &H2) Then Return False 'protocol ver.
-        If Not checkValue(Read_General(65), &H1, &H2) Then Return False 'SW ver.
+        If Not checkValue(Read_General(64), mAux_Pwr_Switched_Min, mAux_Pwr_Switched_Max) Then Return False
+        If Not checkValue(Read_General(65), mAux_Pwr_Switched_Min, mAux_Pwr_Switched_Max) Then Return False
 
         Return True
 
