@@ -16,8 +16,6 @@ Friend Class CopyPanel
     Private Sub cmdCopy_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCopy.Click
         'This Procedure is used to copy  the complete data of one panel to other panel
 
-        Dim newPanelID As module_DatabaseConnection.PanelTable
-
         ' This needs the "Panel NNN" text that SearchPanels builds. Substring(6, 3) takes the
         ' three digits after "Panel ", so "Panel 007" gives 7. A shorter text, such as an empty
         ' combo, skips this check and is stopped by isValidData.
@@ -168,9 +166,8 @@ Friend Class CopyPanel
         reader.Close()
         Conn.Close()
 
-        ' newPanelID is passed uninitialised. The target number is already the first entry in
-        ' strValues.
-        Call Insert_in_Table(selected_site_path, strValues, "Panel", newPanelID, "PanelId")
+        ' The target number is the first entry in strValues, at position PanelTable.PanelId.
+        Call Insert_in_Table(selected_site_path, strValues, "Panel", PanelTable.PanelId, "PanelId")
 
         ' This refreshes the panel list on PanelDetails so the new panel shows before this form
         ' closes.
@@ -279,8 +276,8 @@ Friend Class CopyPanel
         Conn.Close()
 
 
-        For i = 1 To 10
-            cboToPanel.Items.Add("Panel " & Format(Val(i), "000"))
+        For i = 1 To cst_MaxNoOfPanels
+            cboToPanel.Items.Add("Panel " & Format(i, "000"))
         Next i
         cboToPanel.Items.Clear()
 
@@ -288,8 +285,8 @@ Friend Class CopyPanel
 
         If AddPanels() = False Then
             'when returns false, For loop adds all the Panels( 1 to 10 ) in to the To drop down list
-            For i = 1 To 10
-                cboToPanel.Items.Add("Panel " & Format(Val(i), "000"))
+            For i = 1 To cst_MaxNoOfPanels
+                cboToPanel.Items.Add("Panel " & Format(i, "000"))
             Next i
         End If
 
@@ -320,7 +317,7 @@ Friend Class CopyPanel
         Dim reader As OleDbDataReader
         Dim i As Integer
 
-        For i = 1 To 10
+        For i = 1 To cst_MaxNoOfPanels
             PanelNo(i) = i
         Next i
 
@@ -342,9 +339,9 @@ Friend Class CopyPanel
         Conn.Close()
 
         'Add only those panels which do not exist in table Panel in to To dropdown list
-        For i = 1 To 10
+        For i = 1 To cst_MaxNoOfPanels
             If PanelNo(i) <> 0 Then
-                cboToPanel.Items.Add("Panel " & Format(Val(i), "000"))
+                cboToPanel.Items.Add("Panel " & Format(i, "000"))
             End If
         Next i
 

@@ -78,8 +78,8 @@ Friend Class ImportPanel
         ExistingPanels.Close()
 
         'Fill the "to Panel" Combo with 10 panels
-        For iCtr = 1 To 10
-            cboToPanel.Items.Add("PANEL " & Format$(Val(iCtr), "000"))
+        For iCtr = 1 To cst_MaxNoOfPanels
+            cboToPanel.Items.Add("PANEL " & Format$(iCtr, "000"))
         Next
 
         'Add the existing panels to Destination combo box
@@ -88,8 +88,8 @@ Friend Class ImportPanel
         ' numbers are offered without checking which are taken.
         If Not AddPanels() Then
             'fill panels if no panels
-            For iCtr = 1 To 10
-                cboToPanel.Items.Add("PANEL " & Format$(Val(iCtr), "000"))
+            For iCtr = 1 To cst_MaxNoOfPanels
+                cboToPanel.Items.Add("PANEL " & Format$(iCtr, "000"))
             Next
         End If
         'set the combo value to 1st item
@@ -109,7 +109,7 @@ Friend Class ImportPanel
         AddPanels = False
 
         ' Only panel numbers 1 to 10 can be offered. A non-zero entry means the number is free.
-        For iLoopCntr = 1 To 10
+        For iLoopCntr = 1 To cst_MaxNoOfPanels
             arrAllowedPanels(iLoopCntr) = iLoopCntr
         Next
 
@@ -130,9 +130,9 @@ Friend Class ImportPanel
         PanelDB.Close()
 
         'show only new panels
-        For iLoopCntr = 1 To 10
+        For iLoopCntr = 1 To cst_MaxNoOfPanels
             If arrAllowedPanels(iLoopCntr) <> 0 Then
-                cboToPanel.Items.Add("PANEL " & Format$(Val(iLoopCntr), "000"))
+                cboToPanel.Items.Add("PANEL " & Format$(iLoopCntr, "000"))
             End If
         Next iLoopCntr
         ' True even when all ten numbers are taken. The destination list is then empty and
@@ -196,7 +196,7 @@ Friend Class ImportPanel
         End If
 
         ' Jumps past all database work, so a failed check leaves the dialog open.
-        If isValidData() Then GoTo EvenHandler
+        If isValidData() Then GoTo SkipImport
 
         ' From here on any runtime error shows the failure message and closes the dialog.
         On Error GoTo S_Error
@@ -210,7 +210,7 @@ Friend Class ImportPanel
             With objDataReader
                 ' The destination panel number goes first in place of the source PanelId. Every
                 ' other field is copied as a quoted text value in this fixed order.
-                sqlQry = CStr(Val(Mid(cboToPanel.Text, 7, 3))) & ",'" & _
+                sqlQry = Val(Mid(cboToPanel.Text, 7, 3)) & ",'" & _
                     SqlText(.Item("PanelSoftwareVersion")) & "','" & SqlText(.Item("PanelSerialNumber")) & "','" & SqlText(.Item("PanelMode")) & "','" & _
                     SqlText(.Item("PanelType")) & "','" & SqlText(.Item("FactoryLevelCode")) & "','" & SqlText(.Item("PanelName")) & "','" & _
                     SqlText(.Item("UserText1")) & "','" & SqlText(.Item("UserText2")) & "','" & SqlText(.Item("UserText3")) & "','" & _
@@ -258,7 +258,7 @@ S_Error:
         ExistingPanelDB.Close()
         MsgBox("Cannot import selected panel.", MsgBoxStyle.Critical, "Pritalio SRP OSP")
         Me.Close()
-EvenHandler:
+SkipImport:
 
     End Sub
 
@@ -273,10 +273,10 @@ EvenHandler:
 
         cboFromPanel.Items.Clear()
         'Fill the "to Panel" Combo with 10 panels
-        For iCtr = 1 To 10
+        For iCtr = 1 To cst_MaxNoOfPanels
             ' Placeholder numbers without the "PANEL " prefix. FillPanels replaces them once a
             ' site file is chosen.
-            cboToPanel.Items.Add(Format$(Val(iCtr), "000"))
+            cboToPanel.Items.Add(Format$(iCtr, "000"))
         Next
     End Sub
 

@@ -140,12 +140,12 @@ Friend Class MainScreen
 							loggerExePath = Explorer_File.FileName
 							' This passes the chosen path as the third argument, the same call
 							' form used to record the selected COM port.
-							Dim strPath1 As String = get_Config_Values(ApplicationDataPath & "Files\OSPConfig.srp", "LoggerPath", loggerExePath & "")
+							get_Config_Values(ApplicationDataPath & "Files\OSPConfig.srp", "LoggerPath", loggerExePath & "")
 							If System.IO.File.Exists(loggerExePath) Then System.Diagnostics.Process.Start(loggerExePath, "")
 						End With
 					Else
 						If System.IO.File.Exists(strPath) Then System.Diagnostics.Process.Start(strPath, "")
-						Dim strPath1 As String = get_Config_Values(ApplicationDataPath & "Files\OSPConfig.srp", "LoggerPath", strPath & "")
+						get_Config_Values(ApplicationDataPath & "Files\OSPConfig.srp", "LoggerPath", strPath & "")
 					End If
 				Else
 					If System.IO.File.Exists(loggerExePath) Then System.Diagnostics.Process.Start(loggerExePath, "")
@@ -183,7 +183,7 @@ SubLabel:
 	Private Sub MainScreen_Load(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		selectedOptionIndex = -1
 		' The minor version is padded to two digits, so version 1.5 shows as "V1.05".
-		Me.Text = "Pritalio SRP On-Site Programmer V" & My.Application.Info.Version.Major & "." & Format(Val(My.Application.Info.Version.Minor), "00")
+		Me.Text = "Pritalio SRP On-Site Programmer V" & My.Application.Info.Version.Major & "." & Format(My.Application.Info.Version.Minor, "00")
 		' The port list is filled before the timer starts, so the first tick compares against a
 		' populated list.
 		getCOMPort()
@@ -193,7 +193,7 @@ SubLabel:
 	End Sub
     Private Function CreateNewSite() As Boolean
 		Dim strPath, strName, siteName, sitePath As String
-		Dim lanuages() As lang_info
+		Dim languages() As lang_info
 		Dim Explorer_File As New Windows.Forms.SaveFileDialog()
 
         CreateNewSite = False
@@ -241,12 +241,12 @@ SubLabel:
 
 			' The first language returned becomes the new site's language, so the list must hold
 			' at least one entry.
-			lanuages = get_languages()
+			languages = get_languages()
 
-			currentLanguageInfo.LanguageId = lanuages(0).LanguageId
-			currentLanguageInfo.LanguageName = lanuages(0).LanguageName
-			currentLanguageInfo.RightToLeft = lanuages(0).RightToLeft
-			currentLanguageInfo.FontName = lanuages(0).FontName
+			currentLanguageInfo.LanguageId = languages(0).LanguageId
+			currentLanguageInfo.LanguageName = languages(0).LanguageName
+			currentLanguageInfo.RightToLeft = languages(0).RightToLeft
+			currentLanguageInfo.FontName = languages(0).FontName
 
 			' The site file is created before language strings are read and before the connection
 			' is tested. A failed open below leaves the new file in place.
@@ -330,7 +330,7 @@ SubLabel:
 
 			' DatabaseVersion 4 is treated as current. If the user declines the upgrade or the
 			' upgrade fails, the method returns without showing the site.
-			If databaseVersion <> 4 Then
+			If databaseVersion <> cst_DatabaseVersion Then
 				Dim msg As MsgBoxResult
 				msg = MsgBox("This Database is created in the previous version of Pritalio SRP Software. Do you want to convert it this version?", MsgBoxStyle.YesNo, "Pritalio SRP OSP")
 				If msg = MsgBoxResult.Yes Then
@@ -553,7 +553,7 @@ SubLabel:
 	''' list is rebuilt only when the number of ports changes, so swapping one port for another
 	''' leaves it as is.
 	''' </summary>
-	Private Sub timerLogger_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles timerSerialPort.Tick
+	Private Sub timerSerialPort_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles timerSerialPort.Tick
 		timerSerialPort.Enabled = False
 		If SerialPort.GetPortNames.Length <> Me.Toolbar_cmbPorts.Items.Count Then
 			Toolbar_cmbPorts_DropDown(Toolbar_cmbPorts, New System.EventArgs)

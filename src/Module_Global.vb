@@ -56,7 +56,7 @@ Module Module_Global
         Dim RightToLeft As Boolean
         Dim FontName As String
     End Structure
-    Friend panelSoftwarVersion As String
+    Friend panelSoftwareVersion As String
     Friend panelDataChanged As Boolean
     Friend Function saveConfigValues() As Boolean
         Dim ini_path As String
@@ -315,7 +315,7 @@ err_readConfigValues:
         Dim Hyperlink1 As String
 
         Dim PB_mess_rate As String
-        Dim PB_baut_rate As String
+        Dim PB_baud_rate As String
         Dim PB_IsOn As String
         Dim PB_RDU As String
         '**********opening database connections******************
@@ -423,7 +423,7 @@ err_readConfigValues:
             ExportText = ExportText & (panelWeeklyTestDay & vbTab)
 
             ' WeeklyTestTime holds HHMM after trimming, so "0930" becomes "09:30".
-            ExportText = ExportText & (DataReader1("WeeklyTestTime").ToString.Trim.Substring(0, 2).ToString & ":" & DataReader1("WeeklyTestTime").ToString.Trim.Substring(2, 2).ToString & vbTab)
+            ExportText = ExportText & (DataReader1("WeeklyTestTime").ToString.Trim.Substring(0, 2) & ":" & DataReader1("WeeklyTestTime").ToString.Trim.Substring(2, 2) & vbTab)
             '**********attaching RTC timer status***************************
 
             If DataReader1("IsRTCEnabledOn").ToString = "N" Then
@@ -552,7 +552,7 @@ err_readConfigValues:
 
             '*************Zone Status*********************
             For CurrentZoneDesc = 1 To (CInt(DataReader1("PanelType").ToString))
-                ExportText = ExportText & "#ZN" & Format(Val(CurrentZoneDesc), "0000") & vbTab
+                ExportText = ExportText & "#ZN" & Format(CurrentZoneDesc, "0000") & vbTab
                 CurrentZoneUsed = "Zone" & CurrentZoneDesc.ToString & "Name"
                 ExportText = ExportText & ((DataReader1(CurrentZoneUsed).ToString.Trim) & vbTab)
                 '*********attaching Zone Used data**************************************************
@@ -578,7 +578,7 @@ err_readConfigValues:
             '*************Panel Bus Start*********************
 
             PB_IsOn = ""
-            PB_baut_rate = ""
+            PB_baud_rate = ""
             PB_mess_rate = ""
             PB_RDU = ""
 
@@ -596,16 +596,16 @@ err_readConfigValues:
                     ' The field is the enum member name with its "BR_" prefix cut off, so
                     ' BR_028800 is written as "028800". An index that matches no member leaves the
                     ' field empty.
-                    PB_baut_rate = moduleConstants.PB_BaudRate.BR_028800.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_028800.ToString.Length - 3))
+                    PB_baud_rate = moduleConstants.PB_BaudRate.BR_028800.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_028800.ToString.Length - 3))
                 Case moduleConstants.PB_BaudRate.BR_038400
-                    PB_baut_rate = moduleConstants.PB_BaudRate.BR_038400.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_038400.ToString.Length - 3))
+                    PB_baud_rate = moduleConstants.PB_BaudRate.BR_038400.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_038400.ToString.Length - 3))
                 Case moduleConstants.PB_BaudRate.BR_057600
-                    PB_baut_rate = moduleConstants.PB_BaudRate.BR_057600.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_057600.ToString.Length - 3))
+                    PB_baud_rate = moduleConstants.PB_BaudRate.BR_057600.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_057600.ToString.Length - 3))
                 Case moduleConstants.PB_BaudRate.BR_115200
-                    PB_baut_rate = moduleConstants.PB_BaudRate.BR_115200.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_115200.ToString.Length - 3))
+                    PB_baud_rate = moduleConstants.PB_BaudRate.BR_115200.ToString.Substring(3, (moduleConstants.PB_BaudRate.BR_115200.ToString.Length - 3))
             End Select
 
-            ExportText = ExportText & (PB_baut_rate & vbTab)
+            ExportText = ExportText & (PB_baud_rate & vbTab)
 
 
             Select Case CInt(DataReader1("RS485_Mess_Rate_Index").ToString)
@@ -735,7 +735,7 @@ err_get_export_data:
         End If
         ' CInt raises on empty or non-numeric text and nothing here catches it, so run checkBlank
         ' and checkNumeric first. CInt rounds, so "0.4" counts as zero.
-        If CInt(CStr(cntrl.Text.Trim)) = 0 Then
+        If CInt(cntrl.Text.Trim) = 0 Then
             MessageBox.Show(expectedStr + " value should not be zero", "Pritalio SRP OSP", MessageBoxButtons.OK, MessageBoxIcon.Information)
             cntrl.Focus()
             Return False
@@ -753,7 +753,7 @@ err_get_export_data:
             expectedStr2 = cntrl2.Tag.ToString().Trim()
         End If
         ' The comparison is case-sensitive on trimmed text. True means the two texts differ.
-        If (CStr(cntrl1.Text.Trim) = CStr(cntrl2.Text.Trim)) Then
+        If (cntrl1.Text.Trim = cntrl2.Text.Trim) Then
             MessageBox.Show(expectedStr1 + " value should not be same " + expectedStr2, "Pritalio SRP OSP", MessageBoxButtons.OK, MessageBoxIcon.Information)
             cntrl1.Focus()
             Return False
@@ -840,7 +840,7 @@ err_get_export_data:
 
         ' Empty text counts as valid. Text of only spaces passes this length test, but CInt then
         ' raises on the trimmed "".
-        If CInt(DirectCast(fieldName, TextBox).Text.Length) = 0 Then
+        If DirectCast(fieldName, TextBox).Text.Length = 0 Then
             Return True
         Else
             checkVal = CInt(DirectCast(fieldName, TextBox).Text.Trim())
@@ -996,7 +996,7 @@ Err_IsNumber:
         System.IO.File.AppendAllText(filename, Remark1 & vbCrLf & vbCrLf & Remark2 & vbCrLf)
         For i = 0 To Data_Array.Length - 1
             If (i Mod 16) = 0 Then System.IO.File.AppendAllText(filename, vbCrLf)
-            System.IO.File.AppendAllText(filename, Hex(Data_Array(i)).ToString.PadLeft(2, "0"c) & " ")
+            System.IO.File.AppendAllText(filename, Hex(Data_Array(i)).PadLeft(2, "0"c) & " ")
         Next
     End Sub
 #End Region
@@ -1059,12 +1059,12 @@ err_validateConfigData:
         For All_outputs_Count = 1 To 3
             If ipos >= 255 Or ipos >= (19 * 3) Then Exit For
 
-            If Not checkValue(Read_Outputs(ipos), &H0, &H1) Then Return False
-            If Not checkValue(Read_Outputs(ipos + 1), &H0, &H3) Then Return False
+            If Not checkValue(Read_Outputs(ipos), mOutput_Function_Min, mOutput_Function_Max) Then Return False
+            If Not checkValue(Read_Outputs(ipos + 1), mOutput_State_Min, mOutput_State_Max) Then Return False
 
 
-            If Not checkValue(Read_Outputs(ipos + 2), &H0, &H7) Then Return False
-            If Not checkValue(Read_Outputs(ipos + 3), &H0, &H1) Then Return False
+            If Not checkValue(Read_Outputs(ipos + 2), mOutput_Pattern_Min, mOutput_Pattern_Max) Then Return False
+            If Not checkValue(Read_Outputs(ipos + 3), mOutput_Silencing_Min, mOutput_Silencing_Max) Then Return False
 
 
             ipos = ipos + 19
@@ -1091,11 +1091,11 @@ err_validateRead_Outputs_Data:
             For iCurrent = 1 To 16
                 If ipos >= 255 Or ipos >= (13 * 16) Then Exit For
 
-                If Not checkValue(getNumTextfromBytes(Read_Outputs, ipos, ipos + 3), 0, 1000000) Then Return False
-                If Not checkValue(getNumTextfromBytes(Read_Outputs, ipos + 4, ipos + 7), 0, 1000000) Then Return False
-                If Not checkValue(Read_Outputs(ipos + 8), &H55, &H55) Then Return False
+                If Not checkValue(getNumTextfromBytes(Read_Outputs, ipos, ipos + 3), mPulse_On_Time_Min, mPulse_On_Time_Max) Then Return False
+                If Not checkValue(getNumTextfromBytes(Read_Outputs, ipos + 4, ipos + 7), mPulse_Off_Time_Min, mPulse_Off_Time_Max) Then Return False
+                If Not checkValue(Read_Outputs(ipos + 8), mPulse_Starting_State_Min, mPulse_Starting_State_Max) Then Return False
 
-                If Not checkValue(getNumTextfromBytes(Read_Outputs, ipos + 9, ipos + 12), 0, 1000000) Then Return False
+                If Not checkValue(getNumTextfromBytes(Read_Outputs, ipos + 9, ipos + 12), mPulse_Iterations_Min, mPulse_Iterations_Max) Then Return False
                 ipos = ipos + 13
 
             Next iCurrent
@@ -1123,8 +1123,8 @@ err_validateRead_Outputs_Data:
         For All_inputs_Count = 1 To 5
             If ipos >= 255 Or ipos >= (17 * 5) Then Exit For
 
-            If Not checkValue(Read_Inputs(ipos), 0, &HF) Then Return False
-            If Not checkValue(Read_Inputs(ipos + 1), 0, &H1) Then Return False
+            If Not checkValue(Read_Inputs(ipos), mInput_Type_Min, mInput_Type_Max) Then Return False
+            If Not checkValue(Read_Inputs(ipos + 1), mInput_Conn_Type_Min, mInput_Conn_Type_Max) Then Return False
 
             ipos = ipos + 17
         Next All_inputs_Count
@@ -1143,21 +1143,21 @@ err_validateRead_Inputs_Data:
 
         ' One fixed record. Single bytes sit at 0–2, 11 and 20, and four-byte values at 3–6, 7–10,
         ' 12–15, 16–19 and 21–24.
-        If Not checkValue(Read_Release(ipos), 0, 4) Then Return False
-        If Not checkValue(Read_Release(ipos + 1), 5, 6) Then Return False
-        If Not checkValue(Read_Release(ipos + 2), 0, 8) Then Return False
+        If Not checkValue(Read_Release(ipos), mRelease_Type_Min, mRelease_Type_Max) Then Return False
+        If Not checkValue(Read_Release(ipos + 1), mHold_Type_Min, mHold_Type_Max) Then Return False
+        If Not checkValue(Read_Release(ipos + 2), mHold_Pattern_Min, mHold_Pattern_Max) Then Return False
 
-        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 3, ipos + 6), 0, 60) Then Return False
-        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 7, ipos + 10), 0, 1800) Then Return False
+        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 3, ipos + 6), mRelease_Delay_Time_Min, mRelease_Delay_Time_Max) Then Return False
+        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 7, ipos + 10), mReset_Inhibit_Time_Min, mReset_Inhibit_Time_Max) Then Return False
 
 
-        If Not checkValue(Read_Release(ipos + 11), 0, 1) Then Return False
+        If Not checkValue(Read_Release(ipos + 11), mManual_Release_Type_Min, mManual_Release_Type_Max) Then Return False
 
-        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 12, ipos + 15), 0, 9999) Then Return False
-        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 16, ipos + 19), 0, 9999) Then Return False
+        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 12, ipos + 15), mRelease_Pattern_On_Time_Min, mRelease_Pattern_On_Time_Max) Then Return False
+        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 16, ipos + 19), mRelease_Pattern_Off_Time_Min, mRelease_Pattern_Off_Time_Max) Then Return False
 
-        If Not checkValue(Read_Release(ipos + 20), 0, 1) Then Return False
-        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 21, ipos + 24), 0, 999) Then Return False
+        If Not checkValue(Read_Release(ipos + 20), mExtract_Activation_Type_Min, mExtract_Activation_Type_Max) Then Return False
+        If Not checkValue(getNumTextfromBytes(Read_Release, ipos + 21, ipos + 24), mExtract_On_Time_Min, mExtract_On_Time_Max) Then Return False
 
         Return True
 
@@ -1179,9 +1179,9 @@ err_validateRead_ReleaseHold_Data:
         For All_relays_Count = 1 To 4
             If ipos >= 255 Or ipos >= (18 * 4) Then Exit For
 
-            If Not checkValue(Read_Relays(ipos), 0, 9) Then Return False
-            If Not checkValue(Read_Relays(ipos + 1), 0, 5) Then Return False
-            If Not checkValue(Read_Relays(ipos + 2), 0, 2) Then Return False
+            If Not checkValue(Read_Relays(ipos), mRelay_State_To_Follow_Min, mRelay_State_To_Follow_Max) Then Return False
+            If Not checkValue(Read_Relays(ipos + 1), mRelay_Input_To_Follow_Min, mRelay_Input_To_Follow_Max) Then Return False
+            If Not checkValue(Read_Relays(ipos + 2), mRelay_Follow_Logic_Function_Min, mRelay_Follow_Logic_Function_Max) Then Return False
 
             ipos = ipos + 18
         Next All_relays_Count
@@ -1207,12 +1207,12 @@ err_validateRead_Relays_Data:
         For All_zones_Count = 1 To 4
             If ipos >= 255 Or ipos >= 63 Then Exit For
 
-            If Not checkValue(Read_Zones(ipos), 0, 4) Then Return False
+            If Not checkValue(Read_Zones(ipos), mZone_Type_Min, mZone_Type_Max) Then Return False
 
             ipos = ipos + 16
         Next All_zones_Count
 
-        If Not checkValue(Read_Zones(ipos), 0, 1) Then Return False
+        If Not checkValue(Read_Zones(ipos), mPritalio_Heat_Det_Setting_Min, mPritalio_Heat_Det_Setting_Max) Then Return False
 
         Return True
 
@@ -1224,30 +1224,30 @@ err_validateRead_Zones_Data:
         On Error GoTo err_validateRead_General_Data
 
         ' Bytes 3–6 and 7–10 form two groups with the same ranges. Bytes 21 to 62 are not checked.
-        If Not checkValue(Read_General(0), 0, 1) Then Return False
-        If Not checkValue(Read_General(1), 0, 2) Then Return False
-        If Not checkValue(Read_General(2), 0, 1) Then Return False
-        If Not checkValue(Read_General(3), 1, 12) Then Return False
-        If Not checkValue(Read_General(4), 1, 7) Then Return False
-        If Not checkValue(Read_General(5), 0, 4) Then Return False
-        If Not checkValue(Read_General(6), 0, 23) Then Return False
-        If Not checkValue(Read_General(7), 1, 12) Then Return False
-        If Not checkValue(Read_General(8), 1, 7) Then Return False
-        If Not checkValue(Read_General(9), 0, 4) Then Return False
-        If Not checkValue(Read_General(10), 0, 23) Then Return False
+        If Not checkValue(Read_General(0), mCurrent_Language_Min, mCurrent_Language_Max) Then Return False
+        If Not checkValue(Read_General(1), mDate_Format_Min, mDate_Format_Max) Then Return False
+        If Not checkValue(Read_General(2), mDST_On_Off_Setting_Min, mDST_On_Off_Setting_Max) Then Return False
+        If Not checkValue(Read_General(3), mDST_Month_Min, mDST_Month_Max) Then Return False
+        If Not checkValue(Read_General(4), mDST_Day_Min, mDST_Day_Max) Then Return False
+        If Not checkValue(Read_General(5), mDST_Week_Num_Min, mDST_Week_Num_Max) Then Return False
+        If Not checkValue(Read_General(6), mDST_Hour_Min, mDST_Hour_Max) Then Return False
+        If Not checkValue(Read_General(7), mDST_Month_Min, mDST_Month_Max) Then Return False
+        If Not checkValue(Read_General(8), mDST_Day_Min, mDST_Day_Max) Then Return False
+        If Not checkValue(Read_General(9), mDST_Week_Num_Min, mDST_Week_Num_Max) Then Return False
+        If Not checkValue(Read_General(10), mDST_Hour_Min, mDST_Hour_Max) Then Return False
 
-        If Not checkValue(getNumTextfromBytes(Read_General, 11, 14), 0, 99999) Then Return False
+        If Not checkValue(getNumTextfromBytes(Read_General, 11, 14), mFirmware_Version_Min, mFirmware_Version_Max) Then Return False
 
         ' These are two-byte values, and zero is rejected for all three.
-        If Not checkValue(getNumTextfromBytes(Read_General, 15, 16), 1, 9999) Then Return False
+        If Not checkValue(getNumTextfromBytes(Read_General, 15, 16), mUser_Access_Code_Min, mUser_Access_Code_Max) Then Return False
         If Not checkValue(getNumTextfromBytes(Read_General, 17, 18), 1, 9999) Then Return False
         If Not checkValue(getNumTextfromBytes(Read_General, 19, 20), 1, 9999) Then Return False
 
 
-        If Not checkValue(Read_General(63), &H55, &HAA) Then Return False 'alignment code
+        If Not checkValue(Read_General(63), mTell_Tale_LED_Flag_Min, mTell_Tale_LED_Flag_Max) Then Return False
 
-        If Not checkValue(Read_General(64), &H1, &H2) Then Return False 'protocol ver.
-        If Not checkValue(Read_General(65), &H1, &H2) Then Return False 'SW ver.
+        If Not checkValue(Read_General(64), mAux_Pwr_Switched_Min, mAux_Pwr_Switched_Max) Then Return False
+        If Not checkValue(Read_General(65), mAux_Pwr_Switched_Min, mAux_Pwr_Switched_Max) Then Return False
 
         Return True
 
@@ -1268,8 +1268,8 @@ err_validateRead_General_Data:
         For RSI_Count = 1 To 8
             If ipos >= 255 Or ipos >= (2 * 8) Then Exit For
 
-            If Not checkValue(Read_RSIs(ipos), 0, &H1) Then Return False
-            If Not checkValue(Read_RSIs(ipos + 1), 0, &H1) Then Return False
+            If Not checkValue(Read_RSIs(ipos), mRSI_Device_Type_Min, mRSI_Device_Type_Max) Then Return False
+            If Not checkValue(Read_RSIs(ipos + 1), mRSI_Supervision_Min, mRSI_Supervision_Max) Then Return False
 
 
             ipos = ipos + 2
