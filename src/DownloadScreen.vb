@@ -33,7 +33,7 @@ Friend Class DownloadScreen
         lblNackMessage.Text = "Cancelling operation..."
         lblNackMessage.Font = New System.Drawing.Font("Arial", 8, FontStyle.Bold)
 
-        PortStatus("Close", selected_COMM_port, 115200)
+        PortStatus("Close", selected_COMM_port, cst_baud_rate)
         Me.timerACKNAK.Enabled = False
         Me.timerTimeOut.Enabled = False
         serial_buffer = ""
@@ -125,7 +125,7 @@ send_write_config_frame_Error:
             Exit Sub
         End If
 
-        If PortStatus("Open", selected_COMM_port, 115200) = False Then
+        If PortStatus("Open", selected_COMM_port, cst_baud_rate) = False Then
             lblNackMessage.Text = "COM Port problem. Please try again later"
             Exit Sub
         End If

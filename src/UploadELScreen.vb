@@ -17,7 +17,7 @@ Friend Class UploadELScreen
         On Error GoTo cancel_upload_error
         blnStart = False ' stop communicating
         blnStop = True
-        PortStatus("Close", selected_COMM_port, 115200)
+        PortStatus("Close", selected_COMM_port, cst_baud_rate)
         MainScreen.uploading = False
         MainScreen.Toolbar1_btnClose.Enabled = True
         cmdCancelUpload.Enabled = False
@@ -57,7 +57,7 @@ cancel_upload_error:
 
         If isCheckRequired() Then Exit Sub
 
-        If Not PortStatus("Open", selected_COMM_port, 115200) Then Exit Sub
+        If Not PortStatus("Open", selected_COMM_port, cst_baud_rate) Then Exit Sub
 
         StartUpload()
 
@@ -413,7 +413,7 @@ timerLoggerFrame_error:
         tmrTimeOut.Enabled = False
         tmrLoggerFrame.Enabled = False
         ' The port is closed only after the user has answered the dialogs above.
-        PortStatus("Close", selected_COMM_port, 115200)
+        PortStatus("Close", selected_COMM_port, cst_baud_rate)
         cmdClose_Click()
 
         Exit Sub
@@ -439,7 +439,7 @@ endofELs_error:
             Me.Cursor = System.Windows.Forms.Cursors.Default
             blnStart = False
             blnStop = True
-            PortStatus("Close", selected_COMM_port, 115200)
+            PortStatus("Close", selected_COMM_port, cst_baud_rate)
             tmrTimeOut.Enabled = False
             MainScreen.uploading = False
             'reset the command buttons
@@ -476,7 +476,7 @@ tmrTimeOut_error:
         tmrTimeOut.Enabled = False
         tmrNoActivity.Enabled = False
         timerCancelUpload.Enabled = False
-        If PortStatus("Close", selected_COMM_port, 115200) = False Then
+        If PortStatus("Close", selected_COMM_port, cst_baud_rate) = False Then
 
         End If
 
@@ -514,7 +514,7 @@ tmrTimeOut_error:
         iTrycount = 0
         blnStart = False
         blnStop = True
-        PortStatus("Close", selected_COMM_port, 115200)
+        PortStatus("Close", selected_COMM_port, cst_baud_rate)
         tmrTimeOut.Enabled = False
         cmdUploadEvents.Enabled = True
         Exit Sub

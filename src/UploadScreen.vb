@@ -57,7 +57,7 @@ err_cmdAcceptUpload:
     Private Sub cmdCancelUpload_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancelUpload.Click
         On Error GoTo err_cmdCancelUpload
         If cmdCancelUpload.Text = "Cancel" Then
-            PortStatus("Close", selected_COMM_port, 115200)
+            PortStatus("Close", selected_COMM_port, cst_baud_rate)
             MainScreen.Toolbar1_btnClose.Enabled = True
             cmdCancelUpload.Enabled = False
 
@@ -99,10 +99,10 @@ err_cmdCancelUpload:
         On Error GoTo err_cmdUploadData
         screen_action = "UCD"
         If isCheckRequired() Then Exit Sub
-        If Not PortStatus("Open", selected_COMM_port, 115200) Then Exit Sub
+        If Not PortStatus("Open", selected_COMM_port, cst_baud_rate) Then Exit Sub
         response_type = MsgBox("This operation will overwrite the selected site configuration data." + vbCrLf + "Do you want to continue?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Pritalio SRP OSP")
         If response_type = MsgBoxResult.No Then
-            PortStatus("Close", selected_COMM_port, 115200)
+            PortStatus("Close", selected_COMM_port, cst_baud_rate)
             cmdClose_Click()
             Exit Sub
         End If
@@ -127,7 +127,7 @@ err_cmdUploadData:
             Exit Sub
         End If
         If isCheckRequired() Then Exit Sub
-        If Not PortStatus("Open", selected_COMM_port, 115200) Then Exit Sub
+        If Not PortStatus("Open", selected_COMM_port, cst_baud_rate) Then Exit Sub
         Call StartUpload()
     End Sub
 
@@ -450,7 +450,7 @@ get_read_config_frame_error:
         ' This function sends the read config frame to the panel
         On Error GoTo send_read_config_frame_error
         If isCheckRequired() Then Exit Sub
-        If Not PortStatus("Open", selected_COMM_port, 115200) Then Exit Sub
+        If Not PortStatus("Open", selected_COMM_port, cst_baud_rate) Then Exit Sub
         serial_buffer = ""
         packet = get_read_config_packet(frameno, packetNumber)
 
@@ -562,7 +562,7 @@ err_accept_uploadData:
         timerUploadEventLogTimeOut.Enabled = False
         lblUploadProcess.Text = ""
         lblEventLogCounter.Text = ""
-        If Not PortStatus("Close", selected_COMM_port, 115200) Then
+        If Not PortStatus("Close", selected_COMM_port, cst_baud_rate) Then
         End If
     End Sub
 
@@ -573,7 +573,7 @@ err_accept_uploadData:
 
         MainScreen.uploading = False
         'Close the comm port.
-        If Not PortStatus("Close", selected_COMM_port, 115200) Then
+        If Not PortStatus("Close", selected_COMM_port, cst_baud_rate) Then
             Exit Sub
         Else
             timerCommsDone.Enabled = True
