@@ -448,7 +448,7 @@ prepare_download_data_Error:
 
         ' 2926 = 11 × 266. That is five output packets plus one packet for each of the other six
         ' frames, and each acknowledged packet adds 266.
-        Me.ProgressDownload.Maximum = 2926
+        Me.ProgressDownload.Maximum = cst_DownloadMaxBytes
         Me.ProgressDownload.Value = 0
 
         cmdCancelDownload.Enabled = True
@@ -654,8 +654,8 @@ FillPanels_Error:
 
                         ' Near the end, the bar stops short instead of exceeding Maximum.
                         ' download_packets_over fills it when the download ends.
-                        If Me.ProgressDownload.Value + 266 < Me.ProgressDownload.Maximum Then
-                            Me.ProgressDownload.Value = Me.ProgressDownload.Value + 266
+                        If Me.ProgressDownload.Value + packetLength < Me.ProgressDownload.Maximum Then
+                            Me.ProgressDownload.Value = Me.ProgressDownload.Value + packetLength
                         End If
 
                         lblNackMessage.Text = frameName + " sent successfully"

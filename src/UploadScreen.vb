@@ -263,7 +263,7 @@ err_cmdUploadData:
                                 checkFramePacketNumbers(&H80)
 
                                 trycount = 0
-                                If progressUpload.Value + 266 < progressUpload.Maximum Then progressUpload.Value += 266
+                                If progressUpload.Value + packetLength < progressUpload.Maximum Then progressUpload.Value += packetLength
                                 resetSerialBuffer()
                                 send_response_frame(0)
                                 System.Threading.Thread.Sleep(100)
@@ -534,7 +534,7 @@ err_accept_uploadData:
         lblNackMessage.Font = New Font("Arial", 8, FontStyle.Regular)
         lblUploadProcess.Text = ""
         lblNackMessage.Text = ""
-        progressUpload.Maximum = 2926
+        progressUpload.Maximum = cst_UploadDataMaxLen
         progressUpload.Value = 0
         frame_number = 1
         packet_number = 1
@@ -555,7 +555,7 @@ err_accept_uploadData:
         cmdUploadData.Enabled = True
         cmdUploadEventLog.Enabled = True
         cboAcceptUploadSaveAs.Visible = False
-        progressUpload.Maximum = 2926
+        progressUpload.Maximum = cst_UploadDataMaxLen
         progressUpload.Value = 0
         timerData.Enabled = False
         timerUploadDataTimeOut.Enabled = False
@@ -657,8 +657,8 @@ ErrFillPanels:
     End Sub
 
     Private Sub IsValidConfigDataIntegrity()
-        progressUpload.Maximum = 2926
-        progressUpload.Value = 2926
+        progressUpload.Maximum = cst_UploadDataMaxLen
+        progressUpload.Value = cst_UploadDataMaxLen
         lblUploadProcess.Text = ""
         progressUpload.Value = 0
     End Sub
