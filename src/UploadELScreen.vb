@@ -75,14 +75,14 @@ cancel_upload_error:
 
         'clear serial port buffer
         serial_buffer = ""
-        command_out = send_logger_request_frame(64, 1)
+        command_out = send_logger_request_frame(startEventLog, 1)
         If Not IsNothing(command_out) Then
             MainScreen.SerialPort1.Write(command_out, 0, command_out.Length)
         End If
         command_out = Nothing
         ' This code must match the request sent above, because the error branch of
         ' tmrLoggerFrame_Tick resends commRequestCode.
-        commRequestCode = 64
+        commRequestCode = startEventLog
         trycount = 0
         iTrycount = 0
         MainScreen.Toolbar1_btnClose.Enabled = False
@@ -326,7 +326,7 @@ FillPanels_error:
 
                 'Communication protocol states that: During response events messages the master shall respond
                 'to each event record by sending a response-only message within (timeout) msec.
-            Case &H60
+            Case responseEventLog
                 tmrTimeOut.Enabled = False
                 commRequestMode = False
                 'code to format and save the current EL received.
@@ -349,7 +349,7 @@ FillPanels_error:
                 iTrycount = 1
                 tmrNoActivity.Enabled = True
 
-            Case &H61
+            Case responseEndofEventLog
                 tmrTimeOut.Enabled = False
                 commRequestMode = False
                 resetSerialBuffer()
@@ -486,7 +486,7 @@ tmrTimeOut_error:
         ' EL_Data_All must already be allocated, because Array.Clear throws on Nothing. ReDim then
         ' gives a fresh zero-filled array of 61184 elements.
         Array.Clear(EL_Data_All, 0, EL_Data_All.Length - 1)
-        ReDim EL_Data_All(61183)
+        ReDim EL_Data_All(MaxEvents - 1)
         ELno = 0
         MainScreen.Toolbar1_btnClose.Enabled = False
         MainScreen.COMPortDriverToolStripMenuItem.Enabled = False
