@@ -249,7 +249,7 @@ err_cmdUploadData:
                 End If
                 Exit Sub
             Case &HA0 To &HA6
-                If validFrame(2) = 1 And validFrame(3) = 10 Then
+                If validFrame(2) = packetLengthByte1 And validFrame(3) = packetLengthByte2 Then
                     timerUploadDataTimeOut.Enabled = False
 
                     'Check to see that the read config command correct
@@ -410,10 +410,10 @@ err_readConfigData:
 
         'Create an packet and copy the data
 
-        packet(0) = 85
+        packet(0) = packetHeaderByte
         packet(1) = frameno
-        packet(2) = 1
-        packet(3) = 10
+        packet(2) = packetLengthByte1
+        packet(3) = packetLengthByte2
         packet(4) = packet_number
         packet(5) = packetNo
         For idx As Integer = 6 To packet.Length - 1

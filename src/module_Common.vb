@@ -772,7 +772,7 @@ L0:
             If (dataPacket(0) = packetHeaderByte) And ((((dataPacket(1) >= responseCommandStartno) And (dataPacket(1) <= responseCommandEndno))) _
         Or ((dataPacket(1) >= responseEventLog) And (dataPacket(1) <= responseRealTime_ELData)) _
             Or ((dataPacket(1) >= sendClassStartNo) And (dataPacket(1) <= sendClassEndNo))) _
-            And (dataPacket(2) = &H1) And (dataPacket(3) = &HA) Then
+            And (dataPacket(2) = packetLengthByte1) And (dataPacket(3) = packetLengthByte2) Then
                 Return dataPacket
             End If
         End If
