@@ -364,8 +364,7 @@ L0:
             ConvertedStr = ConvertedStr & Hex(convertBytes(i)).PadLeft(2, "0")
         Next
         If ConvertedStr.Trim.Length <> 0 Then
-            ' PatternMaxNo is 16 here, so the text is parsed as hexadecimal.
-            convertedNum = Convert.ToInt64(ConvertedStr, PatternMaxNo)
+            convertedNum = Convert.ToInt64(ConvertedStr, 16)
         End If
         getNumTextfromBytes = convertedNum
         Exit Function
@@ -394,7 +393,7 @@ L0:
             ConvertedStr = ConvertedStr & Hex(convertBytes(i)).PadLeft(2, "0")
         Next
         If ConvertedStr.Trim.Length <> 0 Then
-            convertedNum = Convert.ToInt64(ConvertedStr, PatternMaxNo)
+            convertedNum = Convert.ToInt64(ConvertedStr, 16)
         End If
         convertBytesToNumText = convertedNum
         Exit Function
@@ -499,8 +498,8 @@ L0:
         getCheckSum = frame
     End Function
     ''' <summary>
-    ''' Two-byte form over bytes 0 through Length - 4: high byte = sum \ 256, low byte = sum mod 256
-    ''' (PayLoadLength is 256). 300 gives 0x01, 0x2C. A sum above 65535 no longer fits the high byte
+    ''' Two-byte form over bytes 0 through Length - 4: high byte = sum \ 256, low byte = sum mod 256.
+    ''' 300 gives 0x01, 0x2C. A sum above 65535 no longer fits the high byte
     ''' and ends in an error.
     ''' </summary>
     Friend Function getCheckSum_old(ByRef frame() As Byte) As Byte()
@@ -516,7 +515,7 @@ L0:
             lngcheckSUm = lngcheckSUm + frame(i)
         Next
         frame(frame.Length - 2) = Fix(lngcheckSUm / 256)
-        frame(frame.Length - 1) = Fix(lngcheckSUm Mod PayLoadLength)
+        frame(frame.Length - 1) = Fix(lngcheckSUm Mod 256)
         getCheckSum_old = frame
         Exit Function
 L0:
