@@ -633,7 +633,7 @@ FillPanels_Error:
         On Error GoTo TIMERACKNAK_Tick_Error
 
         If current_action = "ACKNAK" Then
-            reply = validePacket()
+            reply = validPacket()
 
             If IsNothing(reply) Then
                 timerACKNAK.Enabled = True

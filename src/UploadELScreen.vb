@@ -245,7 +245,7 @@ FillPanels_error:
         tmrLoggerFrame.Enabled = False
         On Error GoTo timerLoggerFrame_error
 
-        validate_packet = validePacket()
+        validate_packet = validPacket()
         If IsNothing(validate_packet) Then
             tmrLoggerFrame.Enabled = True
             Exit Sub

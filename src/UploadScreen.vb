@@ -194,7 +194,7 @@ err_cmdUploadData:
         Dim response As Boolean
         timerData.Enabled = False
         On Error GoTo err_timer_rx_data
-        validFrame = validePacket()
+        validFrame = validPacket()
 
         'is frame same as current frame??
         If IsNothing(validFrame) Then

@@ -94,7 +94,7 @@ Module module_Common
     Friend Const Header13 = "Zone Current"
     Friend Const fS = ","
     ''' <summary>
-    ''' Ranges are inclusive. validePacket accepts only the send class range as an incoming command.
+    ''' Ranges are inclusive. validPacket accepts only the send class range as an incoming command.
     ''' </summary>
     Friend Const writeClassStartNo = &H81
     Friend Const writeClassEndNo = &H8D
@@ -299,7 +299,7 @@ L0:
 
                 MainScreen.SerialPort1.PortName = "COM" & ipPortNumber
                 MainScreen.SerialPort1.BaudRate = sBaudrate
-                ' SerialPort uses this encoding for text reads and writes. validePacket turns
+                ' SerialPort uses this encoding for text reads and writes. validPacket turns
                 ' buffered characters back into bytes with Asc, so the two conversions must stay
                 ' matched.
                 MainScreen.SerialPort1.Encoding = System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage)
@@ -755,7 +755,7 @@ L0:
     ''' checked here, and nothing is removed from the buffer: callers drop a frame with
     ''' resetSerialBuffer.
     ''' </summary>
-    Friend Function validePacket() As Byte()
+    Friend Function validPacket() As Byte()
         On Error GoTo L0
         ' "U" is character 0x55, the header byte.
         If serial_buffer.ToString.IndexOf("U"c) = -1 Then
