@@ -57,7 +57,7 @@ Module module_Common
     Friend Const NFAck6 As String = "System Disabled"
     Friend Const NFAckOther As String = "Unknown Non-Fatal Error"
     Friend Const busyMessage As String = " is currently busy and is unavailable for "
-    Friend Const swithOnMessage As String = "Turn the Write Enable switch On and then Re-start"
+    Friend Const switchOnMessage As String = "Turn the Write Enable switch On and then Re-start"
     Friend Const invalidAccessOnMessage As String = "Set access to Engineer level and then Re-start"
     Friend Const systemDisabledMessage As String = "Enable the system and then Re-start"
     Friend Const systemBusyMessage As String = "Cannot perform this operation. Try again later."
@@ -1084,7 +1084,7 @@ L0:
                 nackMessage = NFAck3 & " retrying "
                 Return True
             Case NFAckno4
-                nackMessage = NFAck4 & vbCrLf & swithOnMessage & " " & commFunction
+                nackMessage = NFAck4 & vbCrLf & switchOnMessage & " " & commFunction
             Case NFAckno1 + NFAckno4
                 nackMessage = NFAck5 & vbCrLf & invalidAccessOnMessage & " " & commFunction
             Case NFAckno2 + NFAckno4
