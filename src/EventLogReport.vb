@@ -129,7 +129,7 @@ ErrorHandler:
         Dim RTBCharsFitted As Integer
         Dim RTBLinesFilled As Integer
         Dim PrintAreaHeight As Integer
-        Dim PrintArewidth As Integer
+        Dim PrintAreaWidth As Integer
         Dim PageLeft As Integer
         Dim PageTop As Integer
         Dim TempPaperHeight As Integer
@@ -138,7 +138,7 @@ ErrorHandler:
 
         With PrintDocument1.DefaultPageSettings
             PrintAreaHeight = .PaperSize.Height
-            PrintArewidth = .PaperSize.Width
+            PrintAreaWidth = .PaperSize.Width
         End With
 
         PageLeft = 0
@@ -148,20 +148,20 @@ ErrorHandler:
         ' landscape.
         If PrintDocument1.DefaultPageSettings.Landscape = True Then
             TempPaperHeight = PrintAreaHeight
-            PrintAreaHeight = PrintArewidth
-            PrintArewidth = TempPaperHeight
+            PrintAreaHeight = PrintAreaWidth
+            PrintAreaWidth = TempPaperHeight
         End If
         ' The text starts PageTop below the top of the paper, so only the rest is filled.
         PrintAreaHeight = PrintAreaHeight - PageTop
 
         RTBLinesFilled = CInt(PrintAreaHeight / Pagefont.Height)
-        Pagebounds = New RectangleF(PageLeft, PageTop, PrintArewidth, PrintAreaHeight)
+        Pagebounds = New RectangleF(PageLeft, PageTop, PrintAreaWidth, PrintAreaHeight)
 
         ' LineLimit draws whole lines only, so the character count from MeasureString matches what
         ' DrawString puts on the page.
         Dim PrintFormat As New StringFormat(StringFormatFlags.LineLimit)
         ' Mid is 1-based, so printIndex + 1 starts at the first character not yet printed.
-        e.Graphics.MeasureString(Mid(RTB1.Text, (printIndex + 1)), Pagefont, New SizeF(PrintArewidth, PrintAreaHeight), PrintFormat, RTBCharsFitted, RTBLinesFilled)
+        e.Graphics.MeasureString(Mid(RTB1.Text, (printIndex + 1)), Pagefont, New SizeF(PrintAreaWidth, PrintAreaHeight), PrintFormat, RTBCharsFitted, RTBLinesFilled)
 
         e.Graphics.DrawString(Mid(RTB1.Text, (printIndex + 1)), Pagefont, Brushes.Black, Pagebounds, PrintFormat)
         printIndex += RTBCharsFitted
