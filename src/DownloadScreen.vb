@@ -53,7 +53,7 @@ Friend Class DownloadScreen
     ''' (5100 ms) timers. packetNumber picks the 256-byte slice of the frame's buffer.
     ''' </summary>
     Private Sub send_write_config_frame(ByVal frameno As Integer, Optional ByVal packetNumber As Integer = 1)
-        Dim packet_no As Integer = 1
+        Dim totalPacket As Integer = 1
         Dim msgData(265) As Byte
         Dim returnData(255) As String
 
@@ -69,7 +69,7 @@ Friend Class DownloadScreen
                 frameName = "Monitored Output config data"
                 ' Only the output frame declares five packets. Every other frame is sent as packet
                 ' 1 of 1.
-                packet_no = 5
+                totalPacket = 5
             Case &H83
                 Array.ConstrainedCopy(Read_Inputs, (256 * packetNumber) - 256, msgData, 6, 256)
                 frameName = "Monitored Input config data"
@@ -90,7 +90,7 @@ Friend Class DownloadScreen
                 frameName = "RSI config data"
         End Select
 
-        attachHeader(msgData, frameno, packetNumber, packet_no)
+        attachHeader(msgData, frameno, packetNumber, totalPacket)
         msgData = getCheckSum(msgData)
         
         ' Emptied before the write so bytes left from an earlier exchange are not read as the

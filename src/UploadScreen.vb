@@ -404,9 +404,9 @@ err_readConfigData:
         ' The function returns the read config data frame.
         On Error GoTo get_read_config_frame_error
         Dim packet(265) As Byte
-        Dim packetNo As Integer
+        Dim totalPacket As Integer
 
-        packetNo = 1
+        totalPacket = 1
 
         'Create an packet and copy the data
 
@@ -415,7 +415,7 @@ err_readConfigData:
         packet(2) = packetLengthByte1
         packet(3) = packetLengthByte2
         packet(4) = packet_number
-        packet(5) = packetNo
+        packet(5) = totalPacket
         For idx As Integer = 6 To packet.Length - 1
             packet(idx) = 0
         Next
