@@ -75,7 +75,7 @@ cancel_upload_error:
 
         'clear serial port buffer
         serial_buffer = ""
-        command_out = send_logger_request_frame(startEventLog, 1)
+        command_out = get_logger_request_frame(startEventLog, 1)
         If Not IsNothing(command_out) Then
             MainScreen.SerialPort1.Write(command_out, 0, command_out.Length)
         End If
@@ -296,7 +296,7 @@ FillPanels_error:
                 ' that reason.
                 If trycount < 3 Then
                     'resend the para frame
-                    command_out = send_logger_request_frame(commRequestCode, 1)
+                    command_out = get_logger_request_frame(commRequestCode, 1)
                     If Not IsNothing(command_out) Then
                         MainScreen.SerialPort1.Write(command_out, 0, command_out.Length)
                     End If

@@ -229,7 +229,7 @@ L0:
     ''' Returns a 266-byte frame made of header, zero payload and checksum. Only one packet is
     ''' requested, since totalPacket is fixed at 1. Returns Nothing after an error.
     ''' </summary>
-    Friend Function send_logger_request_frame(ByVal frameno As Integer, Optional ByVal packetNumber As Integer = 1) As Byte()
+    Friend Function get_logger_request_frame(ByVal frameno As Integer, Optional ByVal packetNumber As Integer = 1) As Byte()
 
         'totalPacket total no of packets
         ''''''''''''''''''''''''''''''''''''
@@ -239,10 +239,10 @@ L0:
         ' Returns:     Array of packetLength bytes
         '''''''''''''''''''''''''''''''''''
         Dim totalPacket As Integer = 1
-        send_logger_request_frame = New Byte(packetLength - 1) {}
+        get_logger_request_frame = New Byte(packetLength - 1) {}
         On Error GoTo L0
-        attachHeader(send_logger_request_frame, frameno, packetNumber, totalPacket)
-        send_logger_request_frame = getCheckSum(send_logger_request_frame)
+        attachHeader(get_logger_request_frame, frameno, packetNumber, totalPacket)
+        get_logger_request_frame = getCheckSum(get_logger_request_frame)
         Exit Function
 L0:
         ErrorProcedure(Err(), "Send Logger Request Frame", Erl(), "Common Module")
