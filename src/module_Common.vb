@@ -1157,11 +1157,11 @@ L0:
     End Function
     Friend Sub createConfigFile(ByVal filenm As String)
         On Error GoTo L0
-        Dim xdoc As New System.Xml.XmlWriterSettings
-        xdoc.Indent = True
+        Dim xmlSettings As New System.Xml.XmlWriterSettings
+        xmlSettings.Indent = True
 
         ' Overwrites any existing file. WriteEndDocument also closes the open Settings element.
-        Using writer As System.Xml.XmlWriter = System.Xml.XmlWriter.Create(filenm, xdoc)
+        Using writer As System.Xml.XmlWriter = System.Xml.XmlWriter.Create(filenm, xmlSettings)
             writer.WriteStartDocument()
             writer.WriteStartElement("Settings")
             writer.WriteElementString("LoggerPath", "NA")
