@@ -103,7 +103,7 @@ cmdUploadData_click_error:
 
     End Sub
 
-    Private Sub UploadScreen_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub UploadELScreen_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
         ScreenResize(Me, frameResize)
         MainScreen.Toolbar1_btnClose.Enabled = True
@@ -140,13 +140,13 @@ cmdUploadData_click_error:
             cboAcceptUploadSaveAs.SelectedIndex = 9
         End If
     End Sub
-    Private Sub UploadScreen_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub UploadELScreen_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         currentOpenScreen = ""
         Me.Dispose()
 
     End Sub
 
-    Private Sub UploadScreen_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
+    Private Sub UploadELScreen_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
         prevent_form_move(Me)
     End Sub
     Private Sub listviewPanels_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles listViewPanels.Enter
