@@ -51,9 +51,9 @@ cancel_upload_error:
         MainScreen.COMPortDriverToolStripMenuItem.Enabled = True
     End Sub
 
-    Private Sub cmdUploadData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUploadEvents.Click
+    Private Sub cmdUploadEvents_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUploadEvents.Click
         Dim command_out() As Byte
-        On Error GoTo cmdUploadData_click_error
+        On Error GoTo cmdUploadEvents_click_error
 
         If isCheckRequired() Then Exit Sub
 
@@ -92,7 +92,7 @@ cancel_upload_error:
         tmrLoggerFrame.Enabled = True
         tmrNoActivity.Enabled = True
         Exit Sub
-cmdUploadData_click_error:
+cmdUploadEvents_click_error:
         ' Error 57 is the Visual Basic device I/O error, which goes to comportErr instead of the
         ' general handler.
         If Err.Number = 57 Then

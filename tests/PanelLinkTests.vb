@@ -164,7 +164,7 @@ Public Class PanelLinkTests
                                                               report = CType(box, EventLogReport).RTB1.Text
                                                               box.Close()
                                                           End Sub))
-                   Press("cmdUploadData_Click", screen:=EllaRix.My.Forms.UploadELScreen)
+                   Press("cmdUploadEvents_Click", screen:=EllaRix.My.Forms.UploadELScreen)
                    Ui.Wait(20000, Function() currentOpenScreen = "")
                    Assert.Single(Ui.Messages)
                    Assert.False(Main.uploading)
@@ -235,7 +235,7 @@ Public Class PanelLinkTests
                    Press("cmdClose_Click")
                    Press("cmdOptions_Click", Main.cmdOptions_2)
                    EllaRix.My.Forms.UploadELScreen.tmrTimeOut.Interval = 500
-                   Press("cmdUploadData_Click", screen:=EllaRix.My.Forms.UploadELScreen)
+                   Press("cmdUploadEvents_Click", screen:=EllaRix.My.Forms.UploadELScreen)
                    Ui.Wait(10000, Function() Ui.Messages.Count = 6)
                    Dim question As String = Ui.Messages(0)
                    Assert.Equal({question, "Read Data Communication Failed.", question, "Read Data Communication Failed.", "Send Data Communication Failed", "Communication Failed!"}, Ui.Messages)
@@ -263,7 +263,7 @@ Public Class PanelLinkTests
                    Assert.True(Main.Toolbar1_btnClose.Enabled And Main.COMPortDriverToolStripMenuItem.Enabled)
                    Press("cmdClose_Click")
                    Press("cmdOptions_Click", Main.cmdOptions_2)
-                   Press("cmdUploadData_Click", screen:=EllaRix.My.Forms.UploadELScreen)
+                   Press("cmdUploadEvents_Click", screen:=EllaRix.My.Forms.UploadELScreen)
                    StartPanel()
                    Reply(1)
                    Ui.Answers.Enqueue("No")
