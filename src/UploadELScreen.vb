@@ -332,7 +332,7 @@ FillPanels_error:
                 'code to format and save the current EL received.
                 parseELData(validate_packet, ELno)
                 ELno = ELno + 1
-                lblProgress.Text = CType(ELno.ToString & " Events Received out of ", String) & expectedEvents
+                lblProgress.Text = ELno.ToString & " Events Received out of " & expectedEvents
                 lblProgress.Refresh()
                 pbEvents.Maximum = expectedEvents
                 ' The value is kept one short of Maximum; endofELs fills the bar. With 5 expected

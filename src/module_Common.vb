@@ -806,7 +806,7 @@ L0:
             .Event_Number = getNumTextfromBytes(readArray, 6, 7).ToString
             ' Each packet overwrites the global expectedEvents; the value is -1 if the bytes
             ' cannot be read.
-            expectedEvents = CInt(getNumTextfromBytes(readArray, 8, 9).ToString)
+            expectedEvents = CInt(getNumTextfromBytes(readArray, 8, 9))
             ''''event set/clear flag
             Select Case readArray(10)
                 ' Codes not listed in these three Select blocks leave the field unchanged, so it
@@ -900,7 +900,7 @@ L0:
             ' anything else a dot.
             For i As Integer = 24 To 43
                 If readArray(i) >= 32 And readArray(i) <= 126 Then
-                    descString &= ChrW(CInt(readArray(i)))
+                    descString &= ChrW(readArray(i))
                 ElseIf readArray(i) = 0 Then
                     descString &= " "
                 Else
@@ -1138,7 +1138,7 @@ L0:
         Dim VarArray() As String
         Dim appDirName As String
         Dim appInstallFilePath As String
-        ConfigFileString = Application.StartupPath.ToString
+        ConfigFileString = Application.StartupPath
         VarArray = Split(ConfigFileString, IO.Path.DirectorySeparatorChar)
         appDirName = VarArray(VarArray.Length - 3)
         If appDirName.Contains("JALTANIX") Then
