@@ -109,7 +109,7 @@ cmdUploadEvents_click_error:
         MainScreen.Toolbar1_btnClose.Enabled = True
         currentOpenScreen = "UploadEL"
         ' The last four characters of the trimmed site path are replaced by the EventLogs folder,
-        ' for example "C:\Sites\Site1.mdb" becomes "C:\Sites\Site1\EventLogs\". A trimmed path
+        ' for example "C:\Sites\Site1.SRP" becomes "C:\Sites\Site1\EventLogs\". A trimmed path
         ' shorter than four characters makes Substring throw.
         sSelectedPath = selected_site_path.Trim.Substring(0, selected_site_path.Trim.Length - 4) & "\EventLogs\"
 
