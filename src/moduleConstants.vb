@@ -33,7 +33,7 @@ Module moduleConstants
     Public Enum Current_Language As Integer
         ''' <summary>
         ''' These values must stay within mCurrent_Language_Min and mCurrent_Language_Max (0 to 1).
-        ''' The default mCurrent_Language "1" selects Spanish.
+        ''' The panel gets the stored value less one, so the default mCurrent_Language "1" is English.
         ''' </summary>
         English = 0
         Spanish = 1
