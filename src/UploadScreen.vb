@@ -688,7 +688,7 @@ ErrFillPanels:
         Dim update_str As String
         Dim temp As Integer
         Dim i As Integer
-        Dim pulseon, pulsetime, pulsetimes As String
+        Dim pulseon, pulseoff, pulsetimes As String
         Dim ans As MsgBoxResult
         Dim str As String
 
@@ -738,18 +738,18 @@ ErrFillPanels:
                 z = getNumTextfromBytes(Read_Outputs, temp, temp + 3)
                 pulseon = z.ToString
                 z = getNumTextfromBytes(Read_Outputs, temp + 4, temp + 7)
-                pulsetime = z.ToString
+                pulseoff = z.ToString
                 z = getNumTextfromBytes(Read_Outputs, temp + 9, temp + 12)
                 pulsetimes = z.ToString
                 If pulseon = "4294967295" Then
                     pulseon = "FFFFFFFF"
                 End If
-                If pulsetime = "4294967295" Then
-                    pulsetime = "FFFFFFFF"
+                If pulseoff = "4294967295" Then
+                    pulseoff = "FFFFFFFF"
                 End If
 
                 update_str = update_str & "Pulse" & c & "_On_Time = '" & pulseon & "', "
-                update_str = update_str & "Pulse" & c & "_Off_Time = '" & pulsetime & "', "
+                update_str = update_str & "Pulse" & c & "_Off_Time = '" & pulseoff & "', "
                 update_str = update_str & "Pulse" & c & "_Starting_State = '" & Read_Outputs(temp + 8) & "', "
                 update_str = update_str & "Pulse" & c & "_Iterations = '" & pulsetimes & "', "
 
