@@ -33,7 +33,7 @@ Friend Class DownloadScreen
         lblNackMessage.Text = "Cancelling operation..."
         lblNackMessage.Font = New System.Drawing.Font("Arial", 8, FontStyle.Bold)
 
-        PortStatus("Close", selected_COMM_port, 115200)
+        PortStatus("Close", selected_COMM_port, cst_baud_rate)
         Me.timerACKNAK.Enabled = False
         Me.timerTimeOut.Enabled = False
         serial_buffer = ""
@@ -53,7 +53,7 @@ Friend Class DownloadScreen
     ''' (5100 ms) timers. packetNumber picks the 256-byte slice of the frame's buffer.
     ''' </summary>
     Private Sub send_write_config_frame(ByVal frameno As Integer, Optional ByVal packetNumber As Integer = 1)
-        Dim packet_no As Integer = 1
+        Dim totalPacket As Integer = 1
         Dim msgData(265) As Byte
         Dim returnData(255) As String
 
@@ -69,7 +69,7 @@ Friend Class DownloadScreen
                 frameName = "Monitored Output config data"
                 ' Only the output frame declares five packets. Every other frame is sent as packet
                 ' 1 of 1.
-                packet_no = 5
+                totalPacket = 5
             Case &H83
                 Array.ConstrainedCopy(Read_Inputs, (256 * packetNumber) - 256, msgData, 6, 256)
                 frameName = "Monitored Input config data"
@@ -90,7 +90,7 @@ Friend Class DownloadScreen
                 frameName = "RSI config data"
         End Select
 
-        attachHeader(msgData, frameno, packetNumber, packet_no)
+        attachHeader(msgData, frameno, packetNumber, totalPacket)
         msgData = getCheckSum(msgData)
         
         ' Emptied before the write so bytes left from an earlier exchange are not read as the
@@ -125,7 +125,7 @@ send_write_config_frame_Error:
             Exit Sub
         End If
 
-        If PortStatus("Open", selected_COMM_port, 115200) = False Then
+        If PortStatus("Open", selected_COMM_port, cst_baud_rate) = False Then
             lblNackMessage.Text = "COM Port problem. Please try again later"
             Exit Sub
         End If
@@ -448,7 +448,7 @@ prepare_download_data_Error:
 
         ' 2926 = 11 × 266. That is five output packets plus one packet for each of the other six
         ' frames, and each acknowledged packet adds 266.
-        Me.ProgressDownload.Maximum = 2926
+        Me.ProgressDownload.Maximum = cst_DownloadMaxBytes
         Me.ProgressDownload.Value = 0
 
         cmdCancelDownload.Enabled = True
@@ -633,7 +633,7 @@ FillPanels_Error:
         On Error GoTo TIMERACKNAK_Tick_Error
 
         If current_action = "ACKNAK" Then
-            reply = validePacket()
+            reply = validPacket()
 
             If IsNothing(reply) Then
                 timerACKNAK.Enabled = True
@@ -654,8 +654,8 @@ FillPanels_Error:
 
                         ' Near the end, the bar stops short instead of exceeding Maximum.
                         ' download_packets_over fills it when the download ends.
-                        If Me.ProgressDownload.Value + 266 < Me.ProgressDownload.Maximum Then
-                            Me.ProgressDownload.Value = Me.ProgressDownload.Value + 266
+                        If Me.ProgressDownload.Value + packetLength < Me.ProgressDownload.Maximum Then
+                            Me.ProgressDownload.Value = Me.ProgressDownload.Value + packetLength
                         End If
 
                         lblNackMessage.Text = frameName + " sent successfully"

@@ -17,7 +17,7 @@ Friend Class UploadELScreen
         On Error GoTo cancel_upload_error
         blnStart = False ' stop communicating
         blnStop = True
-        PortStatus("Close", selected_COMM_port, 115200)
+        PortStatus("Close", selected_COMM_port, cst_baud_rate)
         MainScreen.uploading = False
         MainScreen.Toolbar1_btnClose.Enabled = True
         cmdCancelUpload.Enabled = False
@@ -51,13 +51,13 @@ cancel_upload_error:
         MainScreen.COMPortDriverToolStripMenuItem.Enabled = True
     End Sub
 
-    Private Sub cmdUploadData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUploadEvents.Click
+    Private Sub cmdUploadEvents_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUploadEvents.Click
         Dim command_out() As Byte
-        On Error GoTo cmdUploadData_click_error
+        On Error GoTo cmdUploadEvents_click_error
 
         If isCheckRequired() Then Exit Sub
 
-        If Not PortStatus("Open", selected_COMM_port, 115200) Then Exit Sub
+        If Not PortStatus("Open", selected_COMM_port, cst_baud_rate) Then Exit Sub
 
         StartUpload()
 
@@ -75,14 +75,14 @@ cancel_upload_error:
 
         'clear serial port buffer
         serial_buffer = ""
-        command_out = send_logger_request_frame(64, 1)
+        command_out = get_logger_request_frame(startEventLog, 1)
         If Not IsNothing(command_out) Then
             MainScreen.SerialPort1.Write(command_out, 0, command_out.Length)
         End If
         command_out = Nothing
         ' This code must match the request sent above, because the error branch of
         ' tmrLoggerFrame_Tick resends commRequestCode.
-        commRequestCode = 64
+        commRequestCode = startEventLog
         trycount = 0
         iTrycount = 0
         MainScreen.Toolbar1_btnClose.Enabled = False
@@ -92,7 +92,7 @@ cancel_upload_error:
         tmrLoggerFrame.Enabled = True
         tmrNoActivity.Enabled = True
         Exit Sub
-cmdUploadData_click_error:
+cmdUploadEvents_click_error:
         ' Error 57 is the Visual Basic device I/O error, which goes to comportErr instead of the
         ' general handler.
         If Err.Number = 57 Then
@@ -103,13 +103,13 @@ cmdUploadData_click_error:
 
     End Sub
 
-    Private Sub UploadScreen_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub UploadELScreen_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
         ScreenResize(Me, frameResize)
         MainScreen.Toolbar1_btnClose.Enabled = True
         currentOpenScreen = "UploadEL"
         ' The last four characters of the trimmed site path are replaced by the EventLogs folder,
-        ' for example "C:\Sites\Site1.mdb" becomes "C:\Sites\Site1\EventLogs\". A trimmed path
+        ' for example "C:\Sites\Site1.SRP" becomes "C:\Sites\Site1\EventLogs\". A trimmed path
         ' shorter than four characters makes Substring throw.
         sSelectedPath = selected_site_path.Trim.Substring(0, selected_site_path.Trim.Length - 4) & "\EventLogs\"
 
@@ -140,13 +140,13 @@ cmdUploadData_click_error:
             cboAcceptUploadSaveAs.SelectedIndex = 9
         End If
     End Sub
-    Private Sub UploadScreen_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub UploadELScreen_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         currentOpenScreen = ""
         Me.Dispose()
 
     End Sub
 
-    Private Sub UploadScreen_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
+    Private Sub UploadELScreen_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
         prevent_form_move(Me)
     End Sub
     Private Sub listviewPanels_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles listViewPanels.Enter
@@ -245,7 +245,7 @@ FillPanels_error:
         tmrLoggerFrame.Enabled = False
         On Error GoTo timerLoggerFrame_error
 
-        validate_packet = validePacket()
+        validate_packet = validPacket()
         If IsNothing(validate_packet) Then
             tmrLoggerFrame.Enabled = True
             Exit Sub
@@ -296,7 +296,7 @@ FillPanels_error:
                 ' that reason.
                 If trycount < 3 Then
                     'resend the para frame
-                    command_out = send_logger_request_frame(commRequestCode, 1)
+                    command_out = get_logger_request_frame(commRequestCode, 1)
                     If Not IsNothing(command_out) Then
                         MainScreen.SerialPort1.Write(command_out, 0, command_out.Length)
                     End If
@@ -326,13 +326,13 @@ FillPanels_error:
 
                 'Communication protocol states that: During response events messages the master shall respond
                 'to each event record by sending a response-only message within (timeout) msec.
-            Case &H60
+            Case responseEventLog
                 tmrTimeOut.Enabled = False
                 commRequestMode = False
                 'code to format and save the current EL received.
                 parseELData(validate_packet, ELno)
                 ELno = ELno + 1
-                lblProgress.Text = CType(ELno.ToString & " Events Received out of ", String) & expectedEvents
+                lblProgress.Text = ELno.ToString & " Events Received out of " & expectedEvents
                 lblProgress.Refresh()
                 pbEvents.Maximum = expectedEvents
                 ' The value is kept one short of Maximum; endofELs fills the bar. With 5 expected
@@ -349,7 +349,7 @@ FillPanels_error:
                 iTrycount = 1
                 tmrNoActivity.Enabled = True
 
-            Case &H61
+            Case responseEndofEventLog
                 tmrTimeOut.Enabled = False
                 commRequestMode = False
                 resetSerialBuffer()
@@ -413,7 +413,7 @@ timerLoggerFrame_error:
         tmrTimeOut.Enabled = False
         tmrLoggerFrame.Enabled = False
         ' The port is closed only after the user has answered the dialogs above.
-        PortStatus("Close", selected_COMM_port, 115200)
+        PortStatus("Close", selected_COMM_port, cst_baud_rate)
         cmdClose_Click()
 
         Exit Sub
@@ -439,7 +439,7 @@ endofELs_error:
             Me.Cursor = System.Windows.Forms.Cursors.Default
             blnStart = False
             blnStop = True
-            PortStatus("Close", selected_COMM_port, 115200)
+            PortStatus("Close", selected_COMM_port, cst_baud_rate)
             tmrTimeOut.Enabled = False
             MainScreen.uploading = False
             'reset the command buttons
@@ -476,7 +476,7 @@ tmrTimeOut_error:
         tmrTimeOut.Enabled = False
         tmrNoActivity.Enabled = False
         timerCancelUpload.Enabled = False
-        If PortStatus("Close", selected_COMM_port, 115200) = False Then
+        If PortStatus("Close", selected_COMM_port, cst_baud_rate) = False Then
 
         End If
 
@@ -486,7 +486,7 @@ tmrTimeOut_error:
         ' EL_Data_All must already be allocated, because Array.Clear throws on Nothing. ReDim then
         ' gives a fresh zero-filled array of 61184 elements.
         Array.Clear(EL_Data_All, 0, EL_Data_All.Length - 1)
-        ReDim EL_Data_All(61183)
+        ReDim EL_Data_All(MaxEvents - 1)
         ELno = 0
         MainScreen.Toolbar1_btnClose.Enabled = False
         MainScreen.COMPortDriverToolStripMenuItem.Enabled = False
@@ -514,7 +514,7 @@ tmrTimeOut_error:
         iTrycount = 0
         blnStart = False
         blnStop = True
-        PortStatus("Close", selected_COMM_port, 115200)
+        PortStatus("Close", selected_COMM_port, cst_baud_rate)
         tmrTimeOut.Enabled = False
         cmdUploadEvents.Enabled = True
         Exit Sub

@@ -57,7 +57,7 @@ err_cmdAcceptUpload:
     Private Sub cmdCancelUpload_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancelUpload.Click
         On Error GoTo err_cmdCancelUpload
         If cmdCancelUpload.Text = "Cancel" Then
-            PortStatus("Close", selected_COMM_port, 115200)
+            PortStatus("Close", selected_COMM_port, cst_baud_rate)
             MainScreen.Toolbar1_btnClose.Enabled = True
             cmdCancelUpload.Enabled = False
 
@@ -99,10 +99,10 @@ err_cmdCancelUpload:
         On Error GoTo err_cmdUploadData
         screen_action = "UCD"
         If isCheckRequired() Then Exit Sub
-        If Not PortStatus("Open", selected_COMM_port, 115200) Then Exit Sub
+        If Not PortStatus("Open", selected_COMM_port, cst_baud_rate) Then Exit Sub
         response_type = MsgBox("This operation will overwrite the selected site configuration data." + vbCrLf + "Do you want to continue?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Pritalio SRP OSP")
         If response_type = MsgBoxResult.No Then
-            PortStatus("Close", selected_COMM_port, 115200)
+            PortStatus("Close", selected_COMM_port, cst_baud_rate)
             cmdClose_Click()
             Exit Sub
         End If
@@ -127,7 +127,7 @@ err_cmdUploadData:
             Exit Sub
         End If
         If isCheckRequired() Then Exit Sub
-        If Not PortStatus("Open", selected_COMM_port, 115200) Then Exit Sub
+        If Not PortStatus("Open", selected_COMM_port, cst_baud_rate) Then Exit Sub
         Call StartUpload()
     End Sub
 
@@ -194,7 +194,7 @@ err_cmdUploadData:
         Dim response As Boolean
         timerData.Enabled = False
         On Error GoTo err_timer_rx_data
-        validFrame = validePacket()
+        validFrame = validPacket()
 
         'is frame same as current frame??
         If IsNothing(validFrame) Then
@@ -249,7 +249,7 @@ err_cmdUploadData:
                 End If
                 Exit Sub
             Case &HA0 To &HA6
-                If validFrame(2) = 1 And validFrame(3) = 10 Then
+                If validFrame(2) = packetLengthByte1 And validFrame(3) = packetLengthByte2 Then
                     timerUploadDataTimeOut.Enabled = False
 
                     'Check to see that the read config command correct
@@ -263,7 +263,7 @@ err_cmdUploadData:
                                 checkFramePacketNumbers(&H80)
 
                                 trycount = 0
-                                If progressUpload.Value + 266 < progressUpload.Maximum Then progressUpload.Value += 266
+                                If progressUpload.Value + packetLength < progressUpload.Maximum Then progressUpload.Value += packetLength
                                 resetSerialBuffer()
                                 send_response_frame(0)
                                 System.Threading.Thread.Sleep(100)
@@ -404,18 +404,18 @@ err_readConfigData:
         ' The function returns the read config data frame.
         On Error GoTo get_read_config_frame_error
         Dim packet(265) As Byte
-        Dim packetNo As Integer
+        Dim totalPacket As Integer
 
-        packetNo = 1
+        totalPacket = 1
 
         'Create an packet and copy the data
 
-        packet(0) = 85
+        packet(0) = packetHeaderByte
         packet(1) = frameno
-        packet(2) = 1
-        packet(3) = 10
+        packet(2) = packetLengthByte1
+        packet(3) = packetLengthByte2
         packet(4) = packet_number
-        packet(5) = packetNo
+        packet(5) = totalPacket
         For idx As Integer = 6 To packet.Length - 1
             packet(idx) = 0
         Next
@@ -450,7 +450,7 @@ get_read_config_frame_error:
         ' This function sends the read config frame to the panel
         On Error GoTo send_read_config_frame_error
         If isCheckRequired() Then Exit Sub
-        If Not PortStatus("Open", selected_COMM_port, 115200) Then Exit Sub
+        If Not PortStatus("Open", selected_COMM_port, cst_baud_rate) Then Exit Sub
         serial_buffer = ""
         packet = get_read_config_packet(frameno, packetNumber)
 
@@ -534,7 +534,7 @@ err_accept_uploadData:
         lblNackMessage.Font = New Font("Arial", 8, FontStyle.Regular)
         lblUploadProcess.Text = ""
         lblNackMessage.Text = ""
-        progressUpload.Maximum = 2926
+        progressUpload.Maximum = cst_UploadDataMaxLen
         progressUpload.Value = 0
         frame_number = 1
         packet_number = 1
@@ -555,14 +555,14 @@ err_accept_uploadData:
         cmdUploadData.Enabled = True
         cmdUploadEventLog.Enabled = True
         cboAcceptUploadSaveAs.Visible = False
-        progressUpload.Maximum = 2926
+        progressUpload.Maximum = cst_UploadDataMaxLen
         progressUpload.Value = 0
         timerData.Enabled = False
         timerUploadDataTimeOut.Enabled = False
         timerUploadEventLogTimeOut.Enabled = False
         lblUploadProcess.Text = ""
         lblEventLogCounter.Text = ""
-        If Not PortStatus("Close", selected_COMM_port, 115200) Then
+        If Not PortStatus("Close", selected_COMM_port, cst_baud_rate) Then
         End If
     End Sub
 
@@ -573,7 +573,7 @@ err_accept_uploadData:
 
         MainScreen.uploading = False
         'Close the comm port.
-        If Not PortStatus("Close", selected_COMM_port, 115200) Then
+        If Not PortStatus("Close", selected_COMM_port, cst_baud_rate) Then
             Exit Sub
         Else
             timerCommsDone.Enabled = True
@@ -657,8 +657,8 @@ ErrFillPanels:
     End Sub
 
     Private Sub IsValidConfigDataIntegrity()
-        progressUpload.Maximum = 2926
-        progressUpload.Value = 2926
+        progressUpload.Maximum = cst_UploadDataMaxLen
+        progressUpload.Value = cst_UploadDataMaxLen
         lblUploadProcess.Text = ""
         progressUpload.Value = 0
     End Sub
@@ -688,7 +688,7 @@ ErrFillPanels:
         Dim update_str As String
         Dim temp As Integer
         Dim i As Integer
-        Dim pulseon, pulsetime, pulsetimes As String
+        Dim pulseon, pulseoff, pulsetimes As String
         Dim ans As MsgBoxResult
         Dim str As String
 
@@ -738,18 +738,18 @@ ErrFillPanels:
                 z = getNumTextfromBytes(Read_Outputs, temp, temp + 3)
                 pulseon = z.ToString
                 z = getNumTextfromBytes(Read_Outputs, temp + 4, temp + 7)
-                pulsetime = z.ToString
+                pulseoff = z.ToString
                 z = getNumTextfromBytes(Read_Outputs, temp + 9, temp + 12)
                 pulsetimes = z.ToString
                 If pulseon = "4294967295" Then
                     pulseon = "FFFFFFFF"
                 End If
-                If pulsetime = "4294967295" Then
-                    pulsetime = "FFFFFFFF"
+                If pulseoff = "4294967295" Then
+                    pulseoff = "FFFFFFFF"
                 End If
 
                 update_str = update_str & "Pulse" & c & "_On_Time = '" & pulseon & "', "
-                update_str = update_str & "Pulse" & c & "_Off_Time = '" & pulsetime & "', "
+                update_str = update_str & "Pulse" & c & "_Off_Time = '" & pulseoff & "', "
                 update_str = update_str & "Pulse" & c & "_Starting_State = '" & Read_Outputs(temp + 8) & "', "
                 update_str = update_str & "Pulse" & c & "_Iterations = '" & pulsetimes & "', "
 

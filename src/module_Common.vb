@@ -57,7 +57,7 @@ Module module_Common
     Friend Const NFAck6 As String = "System Disabled"
     Friend Const NFAckOther As String = "Unknown Non-Fatal Error"
     Friend Const busyMessage As String = " is currently busy and is unavailable for "
-    Friend Const swithOnMessage As String = "Turn the Write Enable switch On and then Re-start"
+    Friend Const switchOnMessage As String = "Turn the Write Enable switch On and then Re-start"
     Friend Const invalidAccessOnMessage As String = "Set access to Engineer level and then Re-start"
     Friend Const systemDisabledMessage As String = "Enable the system and then Re-start"
     Friend Const systemBusyMessage As String = "Cannot perform this operation. Try again later."
@@ -94,7 +94,7 @@ Module module_Common
     Friend Const Header13 = "Zone Current"
     Friend Const fS = ","
     ''' <summary>
-    ''' Ranges are inclusive. validePacket accepts only the send class range as an incoming command.
+    ''' Ranges are inclusive. validPacket accepts only the send class range as an incoming command.
     ''' </summary>
     Friend Const writeClassStartNo = &H81
     Friend Const writeClassEndNo = &H8D
@@ -229,7 +229,7 @@ L0:
     ''' Returns a 266-byte frame made of header, zero payload and checksum. Only one packet is
     ''' requested, since totalPacket is fixed at 1. Returns Nothing after an error.
     ''' </summary>
-    Friend Function send_logger_request_frame(ByVal frameno As Integer, Optional ByVal packetNumber As Integer = 1) As Byte()
+    Friend Function get_logger_request_frame(ByVal frameno As Integer, Optional ByVal packetNumber As Integer = 1) As Byte()
 
         'totalPacket total no of packets
         ''''''''''''''''''''''''''''''''''''
@@ -239,10 +239,10 @@ L0:
         ' Returns:     Array of packetLength bytes
         '''''''''''''''''''''''''''''''''''
         Dim totalPacket As Integer = 1
-        send_logger_request_frame = New Byte(packetLength - 1) {}
+        get_logger_request_frame = New Byte(packetLength - 1) {}
         On Error GoTo L0
-        attachHeader(send_logger_request_frame, frameno, packetNumber, totalPacket)
-        send_logger_request_frame = getCheckSum(send_logger_request_frame)
+        attachHeader(get_logger_request_frame, frameno, packetNumber, totalPacket)
+        get_logger_request_frame = getCheckSum(get_logger_request_frame)
         Exit Function
 L0:
         ErrorProcedure(Err(), "Send Logger Request Frame", Erl(), "Common Module")
@@ -299,7 +299,7 @@ L0:
 
                 MainScreen.SerialPort1.PortName = "COM" & ipPortNumber
                 MainScreen.SerialPort1.BaudRate = sBaudrate
-                ' SerialPort uses this encoding for text reads and writes. validePacket turns
+                ' SerialPort uses this encoding for text reads and writes. validPacket turns
                 ' buffered characters back into bytes with Asc, so the two conversions must stay
                 ' matched.
                 MainScreen.SerialPort1.Encoding = System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage)
@@ -364,8 +364,7 @@ L0:
             ConvertedStr = ConvertedStr & Hex(convertBytes(i)).PadLeft(2, "0")
         Next
         If ConvertedStr.Trim.Length <> 0 Then
-            ' PatternMaxNo is 16 here, so the text is parsed as hexadecimal.
-            convertedNum = Convert.ToInt64(ConvertedStr, PatternMaxNo)
+            convertedNum = Convert.ToInt64(ConvertedStr, 16)
         End If
         getNumTextfromBytes = convertedNum
         Exit Function
@@ -394,7 +393,7 @@ L0:
             ConvertedStr = ConvertedStr & Hex(convertBytes(i)).PadLeft(2, "0")
         Next
         If ConvertedStr.Trim.Length <> 0 Then
-            convertedNum = Convert.ToInt64(ConvertedStr, PatternMaxNo)
+            convertedNum = Convert.ToInt64(ConvertedStr, 16)
         End If
         convertBytesToNumText = convertedNum
         Exit Function
@@ -499,8 +498,8 @@ L0:
         getCheckSum = frame
     End Function
     ''' <summary>
-    ''' Two-byte form over bytes 0 through Length - 4: high byte = sum \ 256, low byte = sum mod 256
-    ''' (PayLoadLength is 256). 300 gives 0x01, 0x2C. A sum above 65535 no longer fits the high byte
+    ''' Two-byte form over bytes 0 through Length - 4: high byte = sum \ 256, low byte = sum mod 256.
+    ''' 300 gives 0x01, 0x2C. A sum above 65535 no longer fits the high byte
     ''' and ends in an error.
     ''' </summary>
     Friend Function getCheckSum_old(ByRef frame() As Byte) As Byte()
@@ -516,7 +515,7 @@ L0:
             lngcheckSUm = lngcheckSUm + frame(i)
         Next
         frame(frame.Length - 2) = Fix(lngcheckSUm / 256)
-        frame(frame.Length - 1) = Fix(lngcheckSUm Mod PayLoadLength)
+        frame(frame.Length - 1) = Fix(lngcheckSUm Mod 256)
         getCheckSum_old = frame
         Exit Function
 L0:
@@ -756,7 +755,7 @@ L0:
     ''' checked here, and nothing is removed from the buffer: callers drop a frame with
     ''' resetSerialBuffer.
     ''' </summary>
-    Friend Function validePacket() As Byte()
+    Friend Function validPacket() As Byte()
         On Error GoTo L0
         ' "U" is character 0x55, the header byte.
         If serial_buffer.ToString.IndexOf("U"c) = -1 Then
@@ -772,7 +771,7 @@ L0:
             If (dataPacket(0) = packetHeaderByte) And ((((dataPacket(1) >= responseCommandStartno) And (dataPacket(1) <= responseCommandEndno))) _
         Or ((dataPacket(1) >= responseEventLog) And (dataPacket(1) <= responseRealTime_ELData)) _
             Or ((dataPacket(1) >= sendClassStartNo) And (dataPacket(1) <= sendClassEndNo))) _
-            And (dataPacket(2) = &H1) And (dataPacket(3) = &HA) Then
+            And (dataPacket(2) = packetLengthByte1) And (dataPacket(3) = packetLengthByte2) Then
                 Return dataPacket
             End If
         End If
@@ -807,7 +806,7 @@ L0:
             .Event_Number = getNumTextfromBytes(readArray, 6, 7).ToString
             ' Each packet overwrites the global expectedEvents; the value is -1 if the bytes
             ' cannot be read.
-            expectedEvents = CInt(getNumTextfromBytes(readArray, 8, 9).ToString)
+            expectedEvents = CInt(getNumTextfromBytes(readArray, 8, 9))
             ''''event set/clear flag
             Select Case readArray(10)
                 ' Codes not listed in these three Select blocks leave the field unchanged, so it
@@ -901,7 +900,7 @@ L0:
             ' anything else a dot.
             For i As Integer = 24 To 43
                 If readArray(i) >= 32 And readArray(i) <= 126 Then
-                    descString &= ChrW(CInt(readArray(i)))
+                    descString &= ChrW(readArray(i))
                 ElseIf readArray(i) = 0 Then
                     descString &= " "
                 Else
@@ -1085,7 +1084,7 @@ L0:
                 nackMessage = NFAck3 & " retrying "
                 Return True
             Case NFAckno4
-                nackMessage = NFAck4 & vbCrLf & swithOnMessage & " " & commFunction
+                nackMessage = NFAck4 & vbCrLf & switchOnMessage & " " & commFunction
             Case NFAckno1 + NFAckno4
                 nackMessage = NFAck5 & vbCrLf & invalidAccessOnMessage & " " & commFunction
             Case NFAckno2 + NFAckno4
@@ -1139,7 +1138,7 @@ L0:
         Dim VarArray() As String
         Dim appDirName As String
         Dim appInstallFilePath As String
-        ConfigFileString = Application.StartupPath.ToString
+        ConfigFileString = Application.StartupPath
         VarArray = Split(ConfigFileString, IO.Path.DirectorySeparatorChar)
         appDirName = VarArray(VarArray.Length - 3)
         If appDirName.Contains("JALTANIX") Then
@@ -1158,11 +1157,11 @@ L0:
     End Function
     Friend Sub createConfigFile(ByVal filenm As String)
         On Error GoTo L0
-        Dim xdoc As New System.Xml.XmlWriterSettings
-        xdoc.Indent = True
+        Dim xmlSettings As New System.Xml.XmlWriterSettings
+        xmlSettings.Indent = True
 
         ' Overwrites any existing file. WriteEndDocument also closes the open Settings element.
-        Using writer As System.Xml.XmlWriter = System.Xml.XmlWriter.Create(filenm, xdoc)
+        Using writer As System.Xml.XmlWriter = System.Xml.XmlWriter.Create(filenm, xmlSettings)
             writer.WriteStartDocument()
             writer.WriteStartElement("Settings")
             writer.WriteElementString("LoggerPath", "NA")
