@@ -1,5 +1,3 @@
-Imports EllaRix.Modules
-
 Partial Class PanelDetails
     Inherits System.Windows.Forms.Form
 
