@@ -1,6 +1,6 @@
 ' Stand-in for Microsoft.VisualBasic.PowerPacks (not to be had on this machine): a ShapeContainer
 ' control that draws the LineShapes added to it, with the members the designers set.
-Namespace Microsoft.VisualBasic.PowerPacks
+Namespace Global.Microsoft.VisualBasic.PowerPacks
 
     Public MustInherit Class Shape
         Public Property Name As String
