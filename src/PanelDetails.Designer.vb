@@ -7,9 +7,9 @@ Partial Friend Class PanelDetails
 		Me.ssPanel_Tab_Details = New System.Windows.Forms.TabPage
 		Me.gbPanelDetails = New System.Windows.Forms.GroupBox
 		Me.Label56 = New System.Windows.Forms.Label
-		Me.cboAwx1PwrSwitched = New System.Windows.Forms.ComboBox
+		Me.cboAux1PwrSwitched = New System.Windows.Forms.ComboBox
 		Me.Label55 = New System.Windows.Forms.Label
-		Me.cboAwx2PwrSwitched = New System.Windows.Forms.ComboBox
+		Me.cboAux2PwrSwitched = New System.Windows.Forms.ComboBox
 		Me.gbDSTBack = New System.Windows.Forms.GroupBox
 		Me.txtDSTBackHour = New System.Windows.Forms.NumericUpDown
 		Me.Label54 = New System.Windows.Forms.Label
@@ -51,7 +51,7 @@ Partial Friend Class PanelDetails
 		Me.lblTellTaleFlag = New System.Windows.Forms.Label
 		Me.lblSoftwareVersion = New System.Windows.Forms.Label
 		Me.Label48 = New System.Windows.Forms.Label
-		Me.cboTellTalLEDFlag = New System.Windows.Forms.ComboBox
+		Me.cboTellTaleLEDFlag = New System.Windows.Forms.ComboBox
 		Me.txtSoftwareVersion = New System.Windows.Forms.TextBox
 		Me._Label1_0 = New System.Windows.Forms.Label
 		Me.ssPanel_Tab_Outputs = New System.Windows.Forms.TabPage
@@ -304,9 +304,9 @@ Partial Friend Class PanelDetails
 		'
 		Me.gbPanelDetails.BackColor = System.Drawing.SystemColors.Control
 		Me.gbPanelDetails.Controls.Add(Me.Label56)
-		Me.gbPanelDetails.Controls.Add(Me.cboAwx1PwrSwitched)
+		Me.gbPanelDetails.Controls.Add(Me.cboAux1PwrSwitched)
 		Me.gbPanelDetails.Controls.Add(Me.Label55)
-		Me.gbPanelDetails.Controls.Add(Me.cboAwx2PwrSwitched)
+		Me.gbPanelDetails.Controls.Add(Me.cboAux2PwrSwitched)
 		Me.gbPanelDetails.Controls.Add(Me.gbDSTBack)
 		Me.gbPanelDetails.Controls.Add(Me.gbDSTForward)
 		Me.gbPanelDetails.Controls.Add(Me.Label43)
@@ -351,20 +351,20 @@ Partial Friend Class PanelDetails
 		Me.Label56.TabIndex = 307
 		Me.Label56.Text = "Aux 1 Power On Reset"
 		'
-		'cboAwx1PwrSwitched
+		'cboAux1PwrSwitched
 		'
-		Me.cboAwx1PwrSwitched.BackColor = System.Drawing.SystemColors.Window
-		Me.cboAwx1PwrSwitched.Cursor = System.Windows.Forms.Cursors.Default
-		Me.cboAwx1PwrSwitched.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-		Me.cboAwx1PwrSwitched.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-		Me.cboAwx1PwrSwitched.ForeColor = System.Drawing.SystemColors.WindowText
-		Me.cboAwx1PwrSwitched.Items.AddRange(New Object() {"English", "Spanish"})
-		Me.cboAwx1PwrSwitched.Location = New System.Drawing.Point(131, 126)
-		Me.cboAwx1PwrSwitched.Name = "cboAwx1PwrSwitched"
-		Me.cboAwx1PwrSwitched.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.cboAwx1PwrSwitched.Size = New System.Drawing.Size(161, 21)
-		Me.cboAwx1PwrSwitched.TabIndex = 3
-		Me.cboAwx1PwrSwitched.Tag = "Aux 1 Power"
+		Me.cboAux1PwrSwitched.BackColor = System.Drawing.SystemColors.Window
+		Me.cboAux1PwrSwitched.Cursor = System.Windows.Forms.Cursors.Default
+		Me.cboAux1PwrSwitched.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+		Me.cboAux1PwrSwitched.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.cboAux1PwrSwitched.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.cboAux1PwrSwitched.Items.AddRange(New Object() {"English", "Spanish"})
+		Me.cboAux1PwrSwitched.Location = New System.Drawing.Point(131, 126)
+		Me.cboAux1PwrSwitched.Name = "cboAux1PwrSwitched"
+		Me.cboAux1PwrSwitched.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.cboAux1PwrSwitched.Size = New System.Drawing.Size(161, 21)
+		Me.cboAux1PwrSwitched.TabIndex = 3
+		Me.cboAux1PwrSwitched.Tag = "Aux 1 Power"
 		'
 		'Label55
 		'
@@ -379,19 +379,19 @@ Partial Friend Class PanelDetails
 		Me.Label55.TabIndex = 305
 		Me.Label55.Text = "Aux 2 Power On Reset"
 		'
-		'cboAwx2PwrSwitched
+		'cboAux2PwrSwitched
 		'
-		Me.cboAwx2PwrSwitched.BackColor = System.Drawing.SystemColors.Window
-		Me.cboAwx2PwrSwitched.Cursor = System.Windows.Forms.Cursors.Default
-		Me.cboAwx2PwrSwitched.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-		Me.cboAwx2PwrSwitched.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-		Me.cboAwx2PwrSwitched.ForeColor = System.Drawing.SystemColors.WindowText
-		Me.cboAwx2PwrSwitched.Location = New System.Drawing.Point(438, 126)
-		Me.cboAwx2PwrSwitched.Name = "cboAwx2PwrSwitched"
-		Me.cboAwx2PwrSwitched.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.cboAwx2PwrSwitched.Size = New System.Drawing.Size(161, 21)
-		Me.cboAwx2PwrSwitched.TabIndex = 4
-		Me.cboAwx2PwrSwitched.Tag = "Aux 2 Power"
+		Me.cboAux2PwrSwitched.BackColor = System.Drawing.SystemColors.Window
+		Me.cboAux2PwrSwitched.Cursor = System.Windows.Forms.Cursors.Default
+		Me.cboAux2PwrSwitched.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+		Me.cboAux2PwrSwitched.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.cboAux2PwrSwitched.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.cboAux2PwrSwitched.Location = New System.Drawing.Point(438, 126)
+		Me.cboAux2PwrSwitched.Name = "cboAux2PwrSwitched"
+		Me.cboAux2PwrSwitched.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.cboAux2PwrSwitched.Size = New System.Drawing.Size(161, 21)
+		Me.cboAux2PwrSwitched.TabIndex = 4
+		Me.cboAux2PwrSwitched.Tag = "Aux 2 Power"
 		'
 		'gbDSTBack
 		'
@@ -935,7 +935,7 @@ Partial Friend Class PanelDetails
 		Me.gbNonConfigFields.Controls.Add(Me.lblTellTaleFlag)
 		Me.gbNonConfigFields.Controls.Add(Me.lblSoftwareVersion)
 		Me.gbNonConfigFields.Controls.Add(Me.Label48)
-		Me.gbNonConfigFields.Controls.Add(Me.cboTellTalLEDFlag)
+		Me.gbNonConfigFields.Controls.Add(Me.cboTellTaleLEDFlag)
 		Me.gbNonConfigFields.Controls.Add(Me.txtSoftwareVersion)
 		Me.gbNonConfigFields.Controls.Add(Me._Label1_0)
 		Me.gbNonConfigFields.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))

@@ -288,7 +288,7 @@ ErrorHandler:
     Private Sub combos_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles cboHoldPattern.SelectionChangeCommitted, cboRSISupervision5.SelectionChangeCommitted, cboRSISupervision6.SelectionChangeCommitted, cboRSISupervision7.SelectionChangeCommitted, cboRSISupervision8.SelectionChangeCommitted, _
         cboRSISupervision1.SelectionChangeCommitted, cboRSISupervision2.SelectionChangeCommitted, cboRSISupervision3.SelectionChangeCommitted, cboRSISupervision4.SelectionChangeCommitted, _
-        cboAwx1PwrSwitched.SelectionChangeCommitted, cboAwx2PwrSwitched.SelectionChangeCommitted, cboExtractActivationType.SelectionChangeCommitted, cboHoldType.SelectionChangeCommitted, cboManualReleaseType.SelectionChangeCommitted, _
+        cboAux1PwrSwitched.SelectionChangeCommitted, cboAux2PwrSwitched.SelectionChangeCommitted, cboExtractActivationType.SelectionChangeCommitted, cboHoldType.SelectionChangeCommitted, cboManualReleaseType.SelectionChangeCommitted, _
         cboDSTBackMonth.SelectionChangeCommitted, cboDSTBackDay.SelectionChangeCommitted, cboDSTBackWeekNum.SelectionChangeCommitted, cboDSTForwMonth.SelectionChangeCommitted, cboDSTForwDay.SelectionChangeCommitted, cboDSTForwWeekNum.SelectionChangeCommitted, cboDSTOnOff.SelectionChangeCommitted, _
         cboMonInputType3.SelectionChangeCommitted, cboMonInputType4.SelectionChangeCommitted, cboMonInputType5.SelectionChangeCommitted, cboMonInputType2.SelectionChangeCommitted, cboMonInputType1.SelectionChangeCommitted, _
         cboHeatDetSetting.SelectionChangeCommitted, cboMonInputConn2.SelectionChangeCommitted, cboMonInputConn3.SelectionChangeCommitted, cboMonInputConn4.SelectionChangeCommitted, cboMonInputConn5.SelectionChangeCommitted, _
@@ -384,7 +384,7 @@ ErrorHandler:
         MainScreen.dataChanged_Event(True)
     End Sub
 
-    Private Sub cboTellTalLEDFlag_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboTellTalLEDFlag.KeyDown
+    Private Sub cboTellTaleLEDFlag_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboTellTaleLEDFlag.KeyDown
         ' SuppressKeyPress also marks the key handled, so the keyboard cannot change this combo's
         ' value and only the mouse can.
         e.SuppressKeyPress = True

@@ -125,7 +125,7 @@ ErrProc:
         Next
 
         prepareCombo(cboDSTOnOff, "DST_On_Off_Setting")
-        prepareCombo(cboTellTalLEDFlag, "LED_Flag")
+        prepareCombo(cboTellTaleLEDFlag, "LED_Flag")
 
         prepareCombo(cboDSTForwMonth, "DST_Forward_Month")
         prepareCombo(cboDSTForwDay, "DST_Forward_Day")
@@ -137,8 +137,8 @@ ErrProc:
         prepareCombo(cboDSTBackDay, "DST_Forward_Day")
         prepareCombo(cboDSTBackWeekNum, "DST_Forward_Week_Num")
 
-        prepareCombo(cboAwx1PwrSwitched, "Aux_Power")
-        prepareCombo(cboAwx2PwrSwitched, "Aux_Power")
+        prepareCombo(cboAux1PwrSwitched, "Aux_Power")
+        prepareCombo(cboAux2PwrSwitched, "Aux_Power")
 
 
         For intI = 1 To 8
@@ -291,10 +291,10 @@ ErrProc:
 
         cboDSTOnOff.Text = get_Field_String("DST_On_Off_Setting", dtrSite("DST_On_Off_Setting").ToString.Trim)
 
-        cboTellTalLEDFlag.Text = get_Field_String("LED_Flag", dtrSite("Tell_Tale_LED_Flag").ToString.Trim)
+        cboTellTaleLEDFlag.Text = get_Field_String("LED_Flag", dtrSite("Tell_Tale_LED_Flag").ToString.Trim)
         ' This must follow the combo assignment above, because the label copies whatever text the
         ' combo ended up with.
-        lblTellTaleFlag.Text = cboTellTalLEDFlag.Text
+        lblTellTaleFlag.Text = cboTellTaleLEDFlag.Text
 
         cboDSTForwMonth.Text = get_Field_String("DST_Forward_Month", dtrSite("DST_Forward_Month").ToString.Trim)
         cboDSTForwDay.Text = get_Field_String("DST_Forward_Day", dtrSite("DST_Forward_Day").ToString.Trim)
@@ -306,8 +306,8 @@ ErrProc:
         cboDSTBackWeekNum.Text = get_Field_String("DST_Forward_Week_Num", dtrSite("DST_Back_Week").ToString.Trim)
         txtDSTBackHour.Value = CDec(dtrSite("DST_Back_Hour").ToString.Trim.PadLeft(2, "0"c))
 
-        cboAwx1PwrSwitched.Text = get_Field_String("Aux_Power", dtrSite("Aux_1_Pwr_Switched").ToString.Trim)
-        cboAwx2PwrSwitched.Text = get_Field_String("Aux_Power", dtrSite("Aux_2_Pwr_Switched").ToString.Trim)
+        cboAux1PwrSwitched.Text = get_Field_String("Aux_Power", dtrSite("Aux_1_Pwr_Switched").ToString.Trim)
+        cboAux2PwrSwitched.Text = get_Field_String("Aux_Power", dtrSite("Aux_2_Pwr_Switched").ToString.Trim)
 
         For intI = 1 To 8
             CType(ssPanel_Tab_RSI.Controls("gbRSI").Controls("cboRSIDeviceType" & intI), ComboBox).Text = get_Field_String("RSI_Device_Type", dtrSite("RSI_" & intI & "_Device_Type").ToString.Trim)

@@ -57,22 +57,22 @@ Partial Class PanelDetails
         Me.Label48.TabIndex = 304
         Me.Label48.Text = "Tell Tale LED State"
         '
-        'cboTellTalLEDFlag
+        'cboTellTaleLEDFlag
         '
-        Me.cboTellTalLEDFlag.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
-        Me.cboTellTalLEDFlag.Cursor = System.Windows.Forms.Cursors.Default
-        Me.cboTellTalLEDFlag.DropDownStyle = System.Windows.Forms.ComboBoxStyle.Simple
-        Me.cboTellTalLEDFlag.Enabled = False
-        Me.cboTellTalLEDFlag.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cboTellTalLEDFlag.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.cboTellTalLEDFlag.Items.AddRange(New Object() {"English", "Spanish"})
-        Me.cboTellTalLEDFlag.Location = New System.Drawing.Point(123, 74)
-        Me.cboTellTalLEDFlag.Name = "cboTellTalLEDFlag"
-        Me.cboTellTalLEDFlag.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.cboTellTalLEDFlag.Size = New System.Drawing.Size(161, 21)
-        Me.cboTellTalLEDFlag.TabIndex = 302
-        Me.cboTellTalLEDFlag.Tag = "Tell Tale LED State"
-        Me.cboTellTalLEDFlag.Visible = False
+        Me.cboTellTaleLEDFlag.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.cboTellTaleLEDFlag.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cboTellTaleLEDFlag.DropDownStyle = System.Windows.Forms.ComboBoxStyle.Simple
+        Me.cboTellTaleLEDFlag.Enabled = False
+        Me.cboTellTaleLEDFlag.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cboTellTaleLEDFlag.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cboTellTaleLEDFlag.Items.AddRange(New Object() {"English", "Spanish"})
+        Me.cboTellTaleLEDFlag.Location = New System.Drawing.Point(123, 74)
+        Me.cboTellTaleLEDFlag.Name = "cboTellTaleLEDFlag"
+        Me.cboTellTaleLEDFlag.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cboTellTaleLEDFlag.Size = New System.Drawing.Size(161, 21)
+        Me.cboTellTaleLEDFlag.TabIndex = 302
+        Me.cboTellTaleLEDFlag.Tag = "Tell Tale LED State"
+        Me.cboTellTaleLEDFlag.Visible = False
         '
         'txtSoftwareVersion
         '

@@ -24,9 +24,9 @@ Partial Class PanelDetails
     Public WithEvents cboExtractActivationType As System.Windows.Forms.ComboBox
     Public WithEvents Label22 As System.Windows.Forms.Label
     Public WithEvents Label55 As System.Windows.Forms.Label
-    Public WithEvents cboAwx2PwrSwitched As System.Windows.Forms.ComboBox
+    Public WithEvents cboAux2PwrSwitched As System.Windows.Forms.ComboBox
     Public WithEvents Label56 As System.Windows.Forms.Label
-    Public WithEvents cboAwx1PwrSwitched As System.Windows.Forms.ComboBox
+    Public WithEvents cboAux1PwrSwitched As System.Windows.Forms.ComboBox
     Friend WithEvents ssPanel_Tab_RSI As System.Windows.Forms.TabPage
     Public WithEvents gbRSI As System.Windows.Forms.GroupBox
     Public WithEvents cboRSIDeviceType4 As System.Windows.Forms.ComboBox
@@ -59,7 +59,7 @@ Partial Class PanelDetails
     Public WithEvents cboHoldPattern As System.Windows.Forms.ComboBox
     Friend WithEvents gbNonConfigFields As System.Windows.Forms.GroupBox
     Public WithEvents Label48 As System.Windows.Forms.Label
-    Public WithEvents cboTellTalLEDFlag As System.Windows.Forms.ComboBox
+    Public WithEvents cboTellTaleLEDFlag As System.Windows.Forms.ComboBox
     Public WithEvents txtSoftwareVersion As System.Windows.Forms.TextBox
     Public WithEvents _Label1_0 As System.Windows.Forms.Label
     Public WithEvents txtDSTForwHour As System.Windows.Forms.NumericUpDown

@@ -240,8 +240,8 @@ ErrorHandler: 'come here on error
         Dim man_rel As String = ""
         Dim ext_act_type As String = ""
         Dim sensitivity As String = ""
-        Dim awx1 As String = ""
-        Dim awx2 As String = ""
+        Dim aux1 As String = ""
+        Dim aux2 As String = ""
 
         'RSI defines
         Dim rsi_dev_type1 As String = ""
@@ -337,10 +337,10 @@ ErrorHandler: 'come here on error
         dstbday = get_String_Value("DST_Forward_Day", Me.cboDSTBackDay.Text, True)
         dstbwnum = get_String_Value("DST_Forward_Week_Num", Me.cboDSTBackWeekNum.Text, True)
 
-        tt_led_flag = get_String_Value("LED_Flag", Me.cboTellTalLEDFlag.Text, True)
+        tt_led_flag = get_String_Value("LED_Flag", Me.cboTellTaleLEDFlag.Text, True)
 
-        awx1 = get_String_Value("Aux_Power", Me.cboAwx1PwrSwitched.Text, True)
-        awx2 = get_String_Value("Aux_Power", Me.cboAwx2PwrSwitched.Text, True)
+        aux1 = get_String_Value("Aux_Power", Me.cboAux1PwrSwitched.Text, True)
+        aux2 = get_String_Value("Aux_Power", Me.cboAux2PwrSwitched.Text, True)
 
         'rsi v 3.00
         rsi_dev_type1 = get_String_Value("RSI_Device_Type", Me.cboRSIDeviceType1.Text, True)
@@ -412,8 +412,8 @@ ErrorHandler: 'come here on error
                                             & "Release_Pattern_Off_Time = '" & Me.txtReleasePatternOffTime.Value.ToString.Trim & "', " _
                                             & "Extract_Activation_Type = '" & ext_act_type & "', " _
                                             & "Extract_On_Time = '" & Me.txtExtractOnTime.Value.ToString.Trim & "', " _
-                                            & "Aux_1_Pwr_Switched = '" & awx1 & "', " _
-                                            & "Aux_2_Pwr_Switched = '" & awx2 & "'  " _
+                                            & "Aux_1_Pwr_Switched = '" & aux1 & "', " _
+                                            & "Aux_2_Pwr_Switched = '" & aux2 & "'  " _
                                             & "Where panelid = " & CStr(Val(Mid(Me.cboSelectedPanels.Text, 1, 3)))
 
         ' The panel row is written in three separate UPDATE statements with no transaction. If the
