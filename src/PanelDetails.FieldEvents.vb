@@ -308,14 +308,14 @@ ErrorHandler:
     ''' fraSelectedPanels group are not touched.
     ''' </summary>
     Private Sub isModifiedChanged(ByVal isChanged As Boolean)
-        Dim OmegaObj As Control, alphaObj As Control, txtObj As Control
+        Dim tabObj As Control, groupObj As Control, txtObj As Control
 
         On Error GoTo ErrorHandler
-        For Each OmegaObj In ssPanel.Controls 'Getting the parent object ssPanel.ssPanelTabPage(Tab(1 - n))
-            If TypeOf OmegaObj Is TabPage Then
-                For Each alphaObj In OmegaObj.Controls 'Getting the group boxes
-                    If TypeOf alphaObj Is GroupBox And alphaObj.Name <> "fraSelectedPanels" Then
-                        For Each txtObj In alphaObj.Controls 'Getting the textboxes
+        For Each tabObj In ssPanel.Controls 'Getting the parent object ssPanel.ssPanelTabPage(Tab(1 - n))
+            If TypeOf tabObj Is TabPage Then
+                For Each groupObj In tabObj.Controls 'Getting the group boxes
+                    If TypeOf groupObj Is GroupBox And groupObj.Name <> "fraSelectedPanels" Then
+                        For Each txtObj In groupObj.Controls 'Getting the textboxes
                             If TypeOf txtObj Is TextBox Then
                                 DirectCast(txtObj, TextBox).Modified = isChanged
                             End If
@@ -336,7 +336,7 @@ ErrorHandler:
         On Error GoTo ErrorHandler
 
         Dim ch As Integer
-        Dim allowedChar As Integer
+        Dim i As Integer
         Dim textArray As Char() = DirectCast(checkField, TextBox).Text.ToCharArray()
         ' BinarySearch needs a sorted array, so the sort runs before any search and reorders
         ' specialChars in place. The array must be filled before the first call, or Sort throws
@@ -354,8 +354,8 @@ ErrorHandler:
         If checkSpecialChars Then
             ' The message lists every forbidden character, not only those found; with 36 and 37 in
             ' the array it reads "$ %".
-            For allowedChar = 0 To specialChars.Length - 1
-                errorCharList = errorCharList & " " & ChrW(specialChars(allowedChar))
+            For i = 0 To specialChars.Length - 1
+                errorCharList = errorCharList & " " & ChrW(specialChars(i))
             Next
             ' Tag must be set on every box checked here, since Tag.ToString on Nothing throws.
             MsgBox(DirectCast(checkField, TextBox).Tag.ToString & " contains some Special Char(s)" & vbCrLf & errorCharList.Trim & " these chars not allowed.", MsgBoxStyle.Exclamation, "Pritalio SRP OSP")

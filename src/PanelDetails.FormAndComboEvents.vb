@@ -7,8 +7,8 @@ Partial Friend Class PanelDetails
 
     Private Sub cboSelectedPanels_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboSelectedPanels.SelectedIndexChanged
         On Error GoTo ErrorHandler
-        Dim cnGetEmp As New OleDbConnection
-        Dim cmdGetEmp As New OleDbCommand
+        Dim cnPanel As New OleDbConnection
+        Dim cmdPanel As New OleDbCommand
         Dim I As Integer
 
         ' The panel number is the first three characters of the combo text, e.g. "012 Panel" gives
@@ -16,14 +16,14 @@ Partial Friend Class PanelDetails
         selected_panel_no = Val(Mid(cboSelectedPanels.Text, 1, 3))
         If selected_panel_no = 0 Then Exit Sub 'Exit if Panel combo is empty.
 
-        If Not OpenDatabaseConn(cnGetEmp, selected_site_path) Then Exit Sub
+        If Not OpenDatabaseConn(cnPanel, selected_site_path) Then Exit Sub
 
-        cmdGetEmp.Connection = cnGetEmp
-        cmdGetEmp.CommandText = "Select * from Panel where PanelId = " & selected_panel_no & " "
+        cmdPanel.Connection = cnPanel
+        cmdPanel.CommandText = "Select * from Panel where PanelId = " & selected_panel_no & " "
 
-        Dim rdrGetEmp As OleDbDataReader = cmdGetEmp.ExecuteReader()
+        Dim rdrPanel As OleDbDataReader = cmdPanel.ExecuteReader()
 
-        If rdrGetEmp.Read Then 'A panel exists
+        If rdrPanel.Read Then 'A panel exists
 
             ' Starts at 1 so the first tab always stays enabled. The other tabs are enabled only
             ' when the panel row exists.
@@ -41,15 +41,15 @@ Partial Friend Class PanelDetails
             ssPanel.SelectedIndex = 0
         End If
 
-        rdrGetEmp.Close()
+        rdrPanel.Close()
 
 
-        cnGetEmp.Close()
+        cnPanel.Close()
         Exit Sub
 ErrorHandler:
         ErrorProcedure(Err(), frmName & "cboSelectedPanels_IndexChanged", Erl(), Me.Text)
-        If rdrGetEmp IsNot Nothing Then rdrGetEmp.Close()
-        cnGetEmp.Close()
+        If rdrPanel IsNot Nothing Then rdrPanel.Close()
+        cnPanel.Close()
     End Sub
 
     Private Sub cmdAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)

@@ -35,16 +35,15 @@ Partial Friend Class UserPatterns
     End Function
 
     Private Sub sortPatterns()
-        Dim vertical As Integer = 6
-        Dim horizontal As Integer = 3
-        Dim height As Integer = 55
+        Dim x As Integer = 6
+        Dim y As Integer = 3
+        Dim rowHeight As Integer = 55
         Try
             ' All 16 boxes are hidden and moved to the first row, so a pattern that is no longer
             ' active leaves no gap.
             For i As Integer = 1 To 16 Step 1
                 CType(gbUser1Patterns.Controls.Item("gbU1P" & i), GroupBox).Visible = False
-                ' Here vertical is used as the X offset and horizontal as the Y offset.
-                CType(gbUser1Patterns.Controls.Item("gbU1P" & i), GroupBox).Location = New Point(vertical, horizontal)
+                CType(gbUser1Patterns.Controls.Item("gbU1P" & i), GroupBox).Location = New Point(x, y)
             Next
 
             gbUser1Patterns.Height = 0
@@ -57,12 +56,12 @@ Partial Friend Class UserPatterns
             ' patterns give Y = 3, 55 and 110, and the container height becomes 165. With none
             ' active, the height stays 3.
             For i As Integer = 0 To vis_Pat.Length - 1
-                CType(gbUser1Patterns.Controls.Item("gbU1P" & vis_Pat(i).patt_no.ToString), GroupBox).Location = New Point(vertical, horizontal)
+                CType(gbUser1Patterns.Controls.Item("gbU1P" & vis_Pat(i).patt_no.ToString), GroupBox).Location = New Point(x, y)
                 CType(gbUser1Patterns.Controls.Item("gbU1P" & vis_Pat(i).patt_no.ToString), GroupBox).Visible = True
-                horizontal = (i + 1) * height
+                y = (i + 1) * rowHeight
             Next
-            gbUser1Patterns.Height = horizontal
-            pnScroll.AutoScrollPosition = New Point(vertical, horizontal)
+            gbUser1Patterns.Height = y
+            pnScroll.AutoScrollPosition = New Point(x, y)
         Catch ex As Exception
             ErrorProcedure(Err, frmName & "sortPatterns", Erl, Me.Text)
         End Try
@@ -87,9 +86,9 @@ Partial Friend Class UserPatterns
         For Each MainCtrl As Control In frmResize.Controls
 
             If TypeOf (MainCtrl) Is GroupBox Then
-                For Each buttonCtrl As Control In MainCtrl.Controls
-                    If TypeOf (buttonCtrl) Is GroupBox Then
-                        For Each ctrl As Control In buttonCtrl.Controls
+                For Each groupCtrl As Control In MainCtrl.Controls
+                    If TypeOf (groupCtrl) Is GroupBox Then
+                        For Each ctrl As Control In groupCtrl.Controls
                             If TypeOf (ctrl) Is TextBox Then
                                 ctrl.Text = ""
                             End If

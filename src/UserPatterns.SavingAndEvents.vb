@@ -291,13 +291,13 @@ ErrorHandler:
 
     Private Sub cboSelectedPattern_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSelectedPattern.SelectedIndexChanged
         If cboSelectedPattern.SelectedIndex = -1 Then Exit Sub
-        Dim strArr As String
-        Dim intSplit() As String
-        strArr = cboSelectedPattern.SelectedItem.ToString
+        Dim itemText As String
+        Dim itemParts() As String
+        itemText = cboSelectedPattern.SelectedItem.ToString
         ' Everything between the first and second "e" of the item text must convert to the pattern
         ' number. Otherwise the assignment below throws.
-        intSplit = strArr.Split("e")
-        gbNum = intSplit(1).ToString
+        itemParts = itemText.Split("e")
+        gbNum = itemParts(1).ToString
         btnShowHide()
     End Sub
 
