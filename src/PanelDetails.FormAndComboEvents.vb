@@ -240,7 +240,7 @@ ErrorHandler:
     Private Sub visiblecheckHold_Pattern()
         On Error GoTo ErrorHandler
         Dim displayHoldPattern As Boolean
-        For i As Integer = 1 To 3
+        For i As Integer = 1 To OutputMaxNo
             If DirectCast(ssPanel_Tab_Outputs.Controls("gbPanelOutput").Controls("cboOutputFunction" & i), System.Windows.Forms.ComboBox).Items.Count > 0 _
             And DirectCast(ssPanel_Tab_Outputs.Controls("gbPanelOutput").Controls("cboOutputState" & i), System.Windows.Forms.ComboBox).Items.Count > 0 Then
                 Dim functionValue As String = get_String_Value("Output_Function", _

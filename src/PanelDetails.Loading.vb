@@ -92,7 +92,7 @@ ErrProc:
 
         ' Fill Entry Field Combos
         '------------------------
-        For intI = 1 To 5
+        For intI = 1 To InputMaxNo
             ' Control names are built from a prefix plus an index, for example "cboMonInputType3".
             ' Each group must contain controls with exactly these names for every index in the
             ' loop.
@@ -100,14 +100,14 @@ ErrProc:
             prepareCombo(CType(gbMonInput.Controls("cboMonInputConn" & intI), ComboBox), "Input_Connection_Type")
         Next
 
-        For intI = 1 To 3
+        For intI = 1 To OutputMaxNo
             prepareCombo(CType(gbPanelOutput.Controls("cboOutputFunction" & intI), ComboBox), "Output_Function")
             prepareCombo(CType(gbPanelOutput.Controls("cboOutputState" & intI), ComboBox), "Output_State")
             prepareCombo(CType(gbPanelOutput.Controls("cboOutputSilencingType" & intI), ComboBox), "Output_Silenceable")
             prepareCombo(CType(gbPanelOutput.Controls("cboOutputPatternType" & intI), ComboBox), "Output_Pattern")
         Next
 
-        For intI = 1 To 4
+        For intI = 1 To ZoneMaxNo
             prepareCombo(CType(gbZone.Controls("cboZoneType" & intI), ComboBox), "Zone_Type")
         Next
 
@@ -118,7 +118,7 @@ ErrProc:
         prepareCombo(cboManualReleaseType, "Manual_Release_Type")
         prepareCombo(cboExtractActivationType, "Extract_Activation_Type")
 
-        For intI = 1 To 4
+        For intI = 1 To RelayMaxNo
             prepareCombo(CType(gbRelay.Controls("cboRelayInput" & intI), ComboBox), "Relay_Input_To_Follow")
             prepareCombo(CType(gbRelay.Controls("cboRelayState" & intI), ComboBox), "Relay_State_To_Follow")
             prepareCombo(CType(gbRelay.Controls("cboRelayFollow" & intI), ComboBox), "Relay_Follow_Logic_Function")
@@ -141,7 +141,7 @@ ErrProc:
         prepareCombo(cboAux2PwrSwitched, "Aux_Power")
 
 
-        For intI = 1 To 8
+        For intI = 1 To RSIMaxNo
             prepareCombo(CType(gbRSI.Controls("cboRSIDeviceType" & intI), ComboBox), "RSI_Device_Type")
             prepareCombo(CType(gbRSI.Controls("cboRSISupervision" & intI), ComboBox), "RSI_Supervision")
         Next
@@ -219,7 +219,7 @@ ErrProc:
         txtEngr_Access_Code.Text = dtrSite.Item("Engr_Access_Code").ToString.Trim.PadLeft(4, "0"c)
 
 
-        For intI = 1 To 5
+        For intI = 1 To InputMaxNo
             ' Each combo's text is looked up under the same category name that FillCombos passed
             ' to prepareCombo for that combo, so the two lists must stay in step.
             CType(ssPanel_Tab_Inputs.Controls("gbMonInput").Controls("cboMonInputType" & intI), ComboBox).Text = get_Field_String("Input_Type", dtrSite("Input_" & intI & "_Type").ToString.Trim)
@@ -228,7 +228,7 @@ ErrProc:
         Next
 
 
-        For intI = 1 To 3
+        For intI = 1 To OutputMaxNo
             CType(ssPanel_Tab_Outputs.Controls("gbPanelOutput").Controls("cboOutputFunction" & intI), ComboBox).Text = get_Field_String("Output_Function", dtrSite("Output_" & intI & "_Function").ToString.Trim)
             CType(ssPanel_Tab_Outputs.Controls("gbPanelOutput").Controls("cboOutputState" & intI), ComboBox).Text = get_Field_String("Output_State", dtrSite("Output_" & intI & "_State").ToString.Trim)
             CType(ssPanel_Tab_Outputs.Controls("gbPanelOutput").Controls("cboOutputSilencingType" & intI), ComboBox).Text = get_Field_String("Output_Silenceable", dtrSite("Output_" & intI & "_Silenceable_Setting").ToString.Trim)
@@ -239,7 +239,7 @@ ErrProc:
 
         visiblecheckHold_Pattern()
 
-        For intI = 1 To 4
+        For intI = 1 To ZoneMaxNo
             CType(ssPanel_Tab_Zones.Controls("gbZone").Controls("cboZoneType" & intI), ComboBox).Text = get_Field_String("Zone_Type", dtrSite("Zone_" & intI & "_Type").ToString.Trim)
             CType(ssPanel_Tab_Zones.Controls("gbZone").Controls("txtZoneName" & intI), TextBox).Text = dtrSite("Zone_" & intI & "_Nickname").ToString
         Next
@@ -281,7 +281,7 @@ ErrProc:
 
         txtExtractOnTime.Value = CDec(dtrSite("Extract_On_Time").ToString.Trim)
 
-        For intI = 1 To 4
+        For intI = 1 To RelayMaxNo
             CType(ssPanel_Tab_Relays.Controls("gbRelay").Controls("cboRelayState" & intI), ComboBox).Text = get_Field_String("Relay_State_To_Follow", dtrSite("Relay_" & intI & "_State_To_Follow").ToString.Trim)
             CType(ssPanel_Tab_Relays.Controls("gbRelay").Controls("cboRelayInput" & intI), ComboBox).Text = get_Field_String("Relay_Input_To_Follow", dtrSite("Relay_" & intI & "_Input_To_Follow").ToString.Trim)
             CType(ssPanel_Tab_Relays.Controls("gbRelay").Controls("cboRelayFollow" & intI), ComboBox).Text = get_Field_String("Relay_Follow_Logic_Function", dtrSite("Relay_" & intI & "_Follow_Logic_Function").ToString.Trim)
@@ -309,7 +309,7 @@ ErrProc:
         cboAux1PwrSwitched.Text = get_Field_String("Aux_Power", dtrSite("Aux_1_Pwr_Switched").ToString.Trim)
         cboAux2PwrSwitched.Text = get_Field_String("Aux_Power", dtrSite("Aux_2_Pwr_Switched").ToString.Trim)
 
-        For intI = 1 To 8
+        For intI = 1 To RSIMaxNo
             CType(ssPanel_Tab_RSI.Controls("gbRSI").Controls("cboRSIDeviceType" & intI), ComboBox).Text = get_Field_String("RSI_Device_Type", dtrSite("RSI_" & intI & "_Device_Type").ToString.Trim)
             CType(ssPanel_Tab_RSI.Controls("gbRSI").Controls("cboRSISupervision" & intI), ComboBox).Text = get_Field_String("RSI_Supervision", dtrSite("RSI_" & intI & "_Supervision").ToString.Trim)
         Next

@@ -108,25 +108,25 @@ Partial Class PanelDetails
 
         ' The loop bounds (3 outputs, 5 inputs, 4 relays, 4 zones) must match the numbered control
         ' names inside each group box. Controls(name) gives Nothing for a missing name.
-        For i = 1 To 3
+        For i = 1 To OutputMaxNo
             If checkSpecialChars(Me.ssPanel_Tab_Outputs.Controls("gbPanelOutput").Controls("txtOutputName" & CStr(i))) = True Then
                 Return False
             End If
         Next
 
-        For i = 1 To 5
+        For i = 1 To InputMaxNo
             If checkSpecialChars(Me.ssPanel_Tab_Inputs.Controls("gbMonInput").Controls("txtMonInputName" & CStr(i))) = True Then
                 Return False
             End If
         Next
 
-        For i = 1 To 4
+        For i = 1 To RelayMaxNo
             If checkSpecialChars(Me.ssPanel_Tab_Relays.Controls("gbRelay").Controls("txtRelayName" & CStr(i))) = True Then
                 Return False
             End If
         Next
 
-        For i = 1 To 4
+        For i = 1 To ZoneMaxNo
             If checkSpecialChars(Me.ssPanel_Tab_Zones.Controls("gbZone").Controls("txtZoneName" & CStr(i))) = True Then
                 Return False
             End If
@@ -149,7 +149,7 @@ ErrorHandler: 'come here on error
 
         Dim i As Integer
 
-        For i = 1 To 3 'output functions
+        For i = 1 To OutputMaxNo 'output functions
             ' SelectedIndex 1 is the output function that forces the other three combos; the rule
             ' depends on the order of that combo's list. Setting SelectedIndex raises
             ' SelectedIndexChanged when the index actually changes, so any handlers on these

@@ -41,7 +41,7 @@ Partial Friend Class UserPatterns
         Try
             ' All 16 boxes are hidden and moved to the first row, so a pattern that is no longer
             ' active leaves no gap.
-            For i As Integer = 1 To 16 Step 1
+            For i As Integer = 1 To PatternMaxNo Step 1
                 CType(gbUser1Patterns.Controls.Item("gbU1P" & i), GroupBox).Visible = False
                 CType(gbUser1Patterns.Controls.Item("gbU1P" & i), GroupBox).Location = New Point(x, y)
             Next
@@ -124,8 +124,8 @@ ErrorHandler:
             cboSelectedPattern.Items.Add("Pulse" & CStr(i))
         Next i
 
-        For i As Integer = 1 To 4 Step 1
-            For J As Integer = 1 To 16 Step 1
+        For i As Integer = 1 To UserMaxNo Step 1
+            For J As Integer = 1 To PatternMaxNo Step 1
                 prepareCombo(CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & J), GroupBox).Controls.Item("cboU1P" & J & "StartState"), ComboBox), "LED_Flag")
             Next
         Next
@@ -164,7 +164,7 @@ ErrorHandler:
             While SQLreader.Read
                 ' Each row sets all 16 patterns and marks each one inactive. If several rows
                 ' match, the last row read wins.
-                For i As Integer = 1 To 16 Step 1
+                For i As Integer = 1 To PatternMaxNo Step 1
                     ' A stored value of "FFFFFFFF" marks the on time as not used. The field then
                     ' shows 0, the not-used box is ticked, and 0 is kept in OnTimeValues.
                     If SQLreader("Pulse" & CStr(i) & "_On_Time").ToString = notUsedhex Then

@@ -80,9 +80,9 @@ ErrorHandler:
         StartState = ""
         OnTime = ""
         OffTime = ""
-        For pld As Integer = 1 To 16
+        For pld As Integer = 1 To PatternMaxNo
             ' The last pulse gets no comma, so the SET list ends cleanly before " where".
-            If pld = 16 Then delim = ""
+            If pld = PatternMaxNo Then delim = ""
             ' Each pulse's controls are found by name, as "gbU1P" plus the pulse number plus a
             ' suffix. Renaming any of them makes the CType fail, and the save ends in the error
             ' handler.
