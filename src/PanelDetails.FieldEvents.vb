@@ -109,17 +109,16 @@ ErrorHandler:
         If Me.rbReleasePatternOnTimeNever.Checked Then
             'If we selected NEVER for ON time, then this is obviously "off" and that can only be Never
             Me.rbReleasePatternOnTimeForever.Checked = False
-            ' The string is converted to Decimal on assignment. The on time box is not disabled
-            ' here, and its ValueChanged handler is empty, so the on check boxes are never
-            ' re-derived from the value.
-            Me.txtReleasePatternOnTime.Value = 0.ToString
+            ' The on time box is not disabled here, and its ValueChanged handler is empty, so the
+            ' on check boxes are never re-derived from the value.
+            Me.txtReleasePatternOnTime.Value = 0
         End If
     End Sub
     Private Sub rbReleasePatternOnTimeForever_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbReleasePatternOnTimeForever.CheckedChanged
         If Me.rbReleasePatternOnTimeForever.Checked Then
             'If we selected FOREVER for ON time, then ON time can not be Never
             Me.rbReleasePatternOnTimeNever.Checked = False
-        Me.txtReleasePatternOnTime.Value = 9999.ToString
+        Me.txtReleasePatternOnTime.Value = 9999
     End If
     End Sub
     Private Sub rbReleasePatternOffTimeNever_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbReleasePatternOffTimeNever.CheckedChanged
@@ -129,7 +128,7 @@ ErrorHandler:
         ' Setting Value raises txtReleasePatternOffTime_ValueChanged, which re-derives the check
         ' boxes from Minimum and Maximum. 0 and 9999 must equal those limits, or the box just
         ' ticked is cleared again, and values outside the limits throw.
-        Me.txtReleasePatternOffTime.Value = 0.ToString
+        Me.txtReleasePatternOffTime.Value = 0
         ' Disabling has to follow the line that unchecks Forever, because the Forever handler's
         ' unchecked branch re-enables this box.
         Me.txtReleasePatternOffTime.Enabled = False
@@ -142,7 +141,7 @@ ErrorHandler:
 
         ' The last character of the button name becomes the active user, so btnUP3 selects user
         ' "3". The handled button names must end in a single digit.
-        activeUser = (DirectCast(sender, Button).Name.Substring(DirectCast(sender, Button).Name.Length - 1, 1).ToString)
+        activeUser = DirectCast(sender, Button).Name.Substring(DirectCast(sender, Button).Name.Length - 1, 1)
         UserPatterns.Show()
     End Sub
 
@@ -207,7 +206,7 @@ ErrorHandler:
             'If we selected FOREVER for OFF time, then OFF time can not be Never
             Me.rbReleasePatternOffTimeNever.Checked = False
 
-            Me.txtReleasePatternOffTime.Value = 9999.ToString
+            Me.txtReleasePatternOffTime.Value = 9999
             ' Same ordering as the Never handler: unchecking Never runs its handler, which
             ' re-enables the box, so the box is disabled only afterwards.
             Me.txtReleasePatternOffTime.Enabled = False
@@ -373,7 +372,7 @@ ErrorHandler:
        txtMonInputName1.Leave, txtMonInputName2.Leave, txtMonInputName3.Leave, txtMonInputName4.Leave, txtMonInputName5.Leave, _
        txtDisplayLine2.Leave, txtDisplayLine3.Leave
         ' The result is not used, so focus moves on after the message.
-        checkSpecialChars((sender))
+        checkSpecialChars(sender)
     End Sub
 
     ''' <summary>

@@ -272,7 +272,7 @@ ErrorHandler:
 
     Private Sub cboOutputFunction1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboOutputFunction1.SelectedIndexChanged, _
         cboOutputFunction2.SelectedIndexChanged, cboOutputFunction3.SelectedIndexChanged
-        outputsFieldsGrey(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1).ToString(), DirectCast(sender, System.Windows.Forms.ComboBox).SelectedIndex)
+        outputsFieldsGrey(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1), DirectCast(sender, System.Windows.Forms.ComboBox).SelectedIndex)
         visiblecheckHold_Pattern()
     End Sub
 
@@ -367,7 +367,7 @@ ErrorHandler:
         cboRelayFollow2.SelectedIndexChanged, cboRelayFollow3.SelectedIndexChanged, cboRelayFollow4.SelectedIndexChanged
 
         ' Same rule for relays: names must end in a digit 1-4.
-        Dim Fno As Integer = DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1).ToString()
+        Dim Fno As Integer = DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1)
 
         validate_Follow_Logic_Function_Fields(Fno, DirectCast(sender, System.Windows.Forms.ComboBox).SelectedIndex, _
                                               DirectCast(ssPanel_Tab_Relays.Controls("gbRelay").Controls("cboRelayState" & Fno), System.Windows.Forms.ComboBox).SelectedIndex, _
@@ -379,7 +379,7 @@ ErrorHandler:
     Private Sub cboRelayState1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboRelayState1.SelectedIndexChanged, _
         cboRelayState2.SelectedIndexChanged, cboRelayState3.SelectedIndexChanged, cboRelayState4.SelectedIndexChanged
 
-        Dim Fno As Integer = DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1).ToString()
+        Dim Fno As Integer = DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1)
 
         validate_Follow_Logic_Function_Fields(Fno, DirectCast(ssPanel_Tab_Relays.Controls("gbRelay").Controls("cboRelayFollow" & Fno), System.Windows.Forms.ComboBox).SelectedIndex, _
                                               DirectCast(sender, System.Windows.Forms.ComboBox).SelectedIndex, _
@@ -392,7 +392,7 @@ ErrorHandler:
     Private Sub cboRelayInput1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboRelayInput1.SelectedIndexChanged, _
         cboRelayInput2.SelectedIndexChanged, cboRelayInput3.SelectedIndexChanged, cboRelayInput4.SelectedIndexChanged
 
-        Dim Fno As Integer = DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1).ToString()
+        Dim Fno As Integer = DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1)
 
         validate_Follow_Logic_Function_Fields(Fno, DirectCast(ssPanel_Tab_Relays.Controls("gbRelay").Controls("cboRelayFollow" & Fno), System.Windows.Forms.ComboBox).SelectedIndex, _
                                               DirectCast(ssPanel_Tab_Relays.Controls("gbRelay").Controls("cboRelayState" & Fno), System.Windows.Forms.ComboBox).SelectedIndex, _

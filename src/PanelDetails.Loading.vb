@@ -86,7 +86,7 @@ ErrProc:
 
         cboDateFormat.Items.Clear()
         For Each dateFormatElement In [Enum].GetNames(GetType(Date_Format))
-            cboDateFormat.Items.Add(dateFormatElement.ToString)
+            cboDateFormat.Items.Add(dateFormatElement)
         Next
 
 

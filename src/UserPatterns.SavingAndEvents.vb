@@ -244,24 +244,24 @@ ErrorHandler:
         End If
         patInt = 0
         If CType(sender, CheckBox).Checked = True And CType(sender, CheckBox).Name.Contains("OnTime") Then
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OnTime"), NumericUpDown).Value = patInt
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OnTime"), NumericUpDown).Value = patInt
             ' On and off boxes of one pulse exclude each other. Clearing the partner fires this
             ' handler again for it, which re-enables its field and restores its cached value.
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("rbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OffTime"), CheckBox).Checked = False
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OnTime"), NumericUpDown).Enabled = False
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("rbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OffTime"), CheckBox).Checked = False
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OnTime"), NumericUpDown).Enabled = False
         ElseIf CType(sender, CheckBox).Checked = False And CType(sender, CheckBox).Name.Contains("OnTime") Then
             ' The cache arrays are zero-based, so pulse n is read from index n - 1.
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OnTime"), NumericUpDown).Value = CDec(OnTimeValues(CType(CType(sender, CheckBox).Name.Substring(5, valLen).ToString, Integer) - 1))
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OnTime"), NumericUpDown).Enabled = True
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OnTime"), NumericUpDown).Value = CDec(OnTimeValues(CType(CType(sender, CheckBox).Name.Substring(5, valLen), Integer) - 1))
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OnTime"), NumericUpDown).Enabled = True
         End If
 
         If CType(sender, CheckBox).Checked = True And CType(sender, CheckBox).Name.Contains("OffTime") Then
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OffTime"), NumericUpDown).Value = patInt
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("rbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OnTime"), CheckBox).Checked = False
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OffTime"), NumericUpDown).Enabled = False
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OffTime"), NumericUpDown).Value = patInt
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("rbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OnTime"), CheckBox).Checked = False
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OffTime"), NumericUpDown).Enabled = False
         ElseIf CType(sender, CheckBox).Checked = False And CType(sender, CheckBox).Name.Contains("OffTime") Then
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OffTime"), NumericUpDown).Value = CDec(OffTimeValues(CType(CType(sender, CheckBox).Name.Substring(5, valLen).ToString, Integer) - 1))
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OffTime"), NumericUpDown).Enabled = True
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OffTime"), NumericUpDown).Value = CDec(OffTimeValues(CType(CType(sender, CheckBox).Name.Substring(5, valLen), Integer) - 1))
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OffTime"), NumericUpDown).Enabled = True
         End If
         Exit Sub
 ErrorHandler:
@@ -297,7 +297,7 @@ ErrorHandler:
         ' Everything between the first and second "e" of the item text must convert to the pattern
         ' number. Otherwise the assignment below throws.
         itemParts = itemText.Split("e")
-        gbNum = itemParts(1).ToString
+        gbNum = itemParts(1)
         btnShowHide()
     End Sub
 
