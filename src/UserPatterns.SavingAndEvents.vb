@@ -183,7 +183,7 @@ ErrorHandler:
     End Sub
 
 
-    Private Sub PanelDetails_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub UserPatterns_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         ScreenResize(Me, frmResize)
         MainScreen.Toolbar1_btnClose.Enabled = True
@@ -200,7 +200,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub PanelDetails_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub UserPatterns_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Puts the main screen's Save and Cancel state back to match pending panel changes, now
         ' that pattern changes are no longer tracked.
         If panelDataChanged = False Then
@@ -215,7 +215,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub PanelDetails_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
+    Private Sub UserPatterns_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
         prevent_form_move(Me)
     End Sub
 
