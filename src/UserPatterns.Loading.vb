@@ -153,14 +153,14 @@ ErrorHandler:
         End With
         SQLreader = SQLcmd.ExecuteReader
         Dim notUsedhex As String
-        Dim testOnTime As String
-        Dim testOffTime As String
-        Dim testZero As String
+        Dim onTime As String
+        Dim offTime As String
+        Dim zeroTime As String
         If SQLreader.HasRows Then
             notUsedhex = "FFFFFFFF"
-            testOnTime = ""
-            testOffTime = ""
-            testZero = "0"
+            onTime = ""
+            offTime = ""
+            zeroTime = "0"
             While SQLreader.Read
                 ' Each row sets all 16 patterns and marks each one inactive. If several rows
                 ' match, the last row read wins.
@@ -168,11 +168,11 @@ ErrorHandler:
                     ' A stored value of "FFFFFFFF" marks the on time as not used. The field then
                     ' shows 0, the not-used box is ticked, and 0 is kept in OnTimeValues.
                     If SQLreader("Pulse" & CStr(i) & "_On_Time").ToString = notUsedhex Then
-                        testOnTime = testZero
+                        onTime = zeroTime
                         CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("rbU1P" & i & "OnTime"), CheckBox).Checked = True
-                        OnTimeValues(i - 1) = testZero
+                        OnTimeValues(i - 1) = zeroTime
                     Else
-                        testOnTime = SQLreader("Pulse" & CStr(i) & "_On_Time").ToString
+                        onTime = SQLreader("Pulse" & CStr(i) & "_On_Time").ToString
                         OnTimeValues(i - 1) = SQLreader("Pulse" & CStr(i) & "_On_Time").ToString
                         CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("rbU1P" & i & "OnTime"), CheckBox).Checked = False
                     End If
@@ -180,11 +180,11 @@ ErrorHandler:
                     ' The off time uses the same "FFFFFFFF" rule: the field shows 0, the box is
                     ' ticked, and 0 is kept in OffTimeValues.
                     If SQLreader("Pulse" & CStr(i) & "_Off_Time").ToString = notUsedhex Then
-                        testOffTime = testZero
+                        offTime = zeroTime
                         CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("rbU1P" & i & "OffTime"), CheckBox).Checked = True
-                        OffTimeValues(i - 1) = testZero
+                        OffTimeValues(i - 1) = zeroTime
                     Else
-                        testOffTime = SQLreader("Pulse" & CStr(i) & "_Off_Time").ToString
+                        offTime = SQLreader("Pulse" & CStr(i) & "_Off_Time").ToString
                         OffTimeValues(i - 1) = SQLreader("Pulse" & CStr(i) & "_Off_Time").ToString
                         CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("rbU1P" & i & "OffTime"), CheckBox).Checked = False
                     End If
@@ -192,8 +192,8 @@ ErrorHandler:
                     ' The string is converted implicitly to the NumericUpDown value. A non-numeric
                     ' string, or a number outside the control's Minimum to Maximum range, raises
                     ' an error and jumps to ErrorHandler.
-                    CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("txtU1P" & i & "OnTime"), NumericUpDown).Value = testOnTime
-                    CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("txtU1P" & i & "OffTime"), NumericUpDown).Value = testOffTime
+                    CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("txtU1P" & i & "OnTime"), NumericUpDown).Value = onTime
+                    CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("txtU1P" & i & "OffTime"), NumericUpDown).Value = offTime
                     ' The trimmed stored code is mapped through the "LED_Flag" list, the same list
                     ' FillCombos loads into these boxes.
                     CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("cboU1P" & i & "StartState"), ComboBox).Text = get_Field_String("LED_Flag", SQLreader("Pulse" & CStr(i) & "_Starting_State").ToString.Trim)
