@@ -80,29 +80,29 @@ ErrorHandler:
         StartState = ""
         OnTime = ""
         OffTime = ""
-        For pld As Integer = 1 To PatternMaxNo
+        For pulseNo As Integer = 1 To PatternMaxNo
             ' The last pulse gets no comma, so the SET list ends cleanly before " where".
-            If pld = PatternMaxNo Then delim = ""
+            If pulseNo = PatternMaxNo Then delim = ""
             ' Each pulse's controls are found by name, as "gbU1P" plus the pulse number plus a
             ' suffix. Renaming any of them makes the CType fail, and the save ends in the error
             ' handler.
-            StartState = get_String_Value("LED_Flag", CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("cboU1P" & pld & "StartState"), ComboBox).Text, True)
+            StartState = get_String_Value("LED_Flag", CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("cboU1P" & pulseNo & "StartState"), ComboBox).Text, True)
             ' A ticked box always leaves its field at 0 (On_Off_TimeChecking sets it), so a ticked
             ' pulse stores the enableStr marker instead of a number. An unticked field set to 0 is
             ' stored as "0".
-            If CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("rbU1P" & pld & "OnTime"), CheckBox).Checked And CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("txtU1P" & pld & "OnTime"), NumericUpDown).Value = 0 Then
+            If CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("rbU1P" & pulseNo & "OnTime"), CheckBox).Checked And CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("txtU1P" & pulseNo & "OnTime"), NumericUpDown).Value = 0 Then
                 OnTime = enableStr
             Else
-                OnTime = CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("txtU1P" & pld & "OnTime"), NumericUpDown).Value.ToString()
+                OnTime = CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("txtU1P" & pulseNo & "OnTime"), NumericUpDown).Value.ToString()
             End If
-            If CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("rbU1P" & pld & "OffTime"), CheckBox).Checked And CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("txtU1P" & pld & "OffTime"), NumericUpDown).Value = 0 Then
+            If CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("rbU1P" & pulseNo & "OffTime"), CheckBox).Checked And CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("txtU1P" & pulseNo & "OffTime"), NumericUpDown).Value = 0 Then
                 OffTime = enableStr
             Else
-                OffTime = CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("txtU1P" & pld & "OffTime"), NumericUpDown).Value.ToString()
+                OffTime = CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("txtU1P" & pulseNo & "OffTime"), NumericUpDown).Value.ToString()
             End If
             ' Every value, numbers included, is written as a quoted string, one group of four
             ' columns per pulse.
-            SQLStr = SQLStr & "Pulse" & pld & "_On_Time='" & OnTime & "',Pulse" & pld & "_Off_Time='" & OffTime & "',Pulse" & pld & "_Starting_State='" & StartState & "',Pulse" & pld & "_Iterations='" & CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("txtU1P" & pld & "Iter"), NumericUpDown).Value.ToString & "'" & delim
+            SQLStr = SQLStr & "Pulse" & pulseNo & "_On_Time='" & OnTime & "',Pulse" & pulseNo & "_Off_Time='" & OffTime & "',Pulse" & pulseNo & "_Starting_State='" & StartState & "',Pulse" & pulseNo & "_Iterations='" & CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("txtU1P" & pulseNo & "Iter"), NumericUpDown).Value.ToString & "'" & delim
         Next
         SQLStr = ("Update Pattern Set " & SQLStr & " where PanelId = " & selected_panel_no & " and UserId= " & activeUser)
         cmd.CommandText = SQLStr
