@@ -109,17 +109,16 @@ ErrorHandler:
         If Me.rbReleasePatternOnTimeNever.Checked Then
             'If we selected NEVER for ON time, then this is obviously "off" and that can only be Never
             Me.rbReleasePatternOnTimeForever.Checked = False
-            ' The string is converted to Decimal on assignment. The on time box is not disabled
-            ' here, and its ValueChanged handler is empty, so the on check boxes are never
-            ' re-derived from the value.
-            Me.txtReleasePatternOnTime.Value = 0.ToString
+            ' The on time box is not disabled here, and its ValueChanged handler is empty, so the
+            ' on check boxes are never re-derived from the value.
+            Me.txtReleasePatternOnTime.Value = 0
         End If
     End Sub
     Private Sub rbReleasePatternOnTimeForever_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbReleasePatternOnTimeForever.CheckedChanged
         If Me.rbReleasePatternOnTimeForever.Checked Then
             'If we selected FOREVER for ON time, then ON time can not be Never
             Me.rbReleasePatternOnTimeNever.Checked = False
-        Me.txtReleasePatternOnTime.Value = 9999.ToString
+        Me.txtReleasePatternOnTime.Value = 9999
     End If
     End Sub
     Private Sub rbReleasePatternOffTimeNever_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbReleasePatternOffTimeNever.CheckedChanged
@@ -129,7 +128,7 @@ ErrorHandler:
         ' Setting Value raises txtReleasePatternOffTime_ValueChanged, which re-derives the check
         ' boxes from Minimum and Maximum. 0 and 9999 must equal those limits, or the box just
         ' ticked is cleared again, and values outside the limits throw.
-        Me.txtReleasePatternOffTime.Value = 0.ToString
+        Me.txtReleasePatternOffTime.Value = 0
         ' Disabling has to follow the line that unchecks Forever, because the Forever handler's
         ' unchecked branch re-enables this box.
         Me.txtReleasePatternOffTime.Enabled = False
@@ -142,7 +141,7 @@ ErrorHandler:
 
         ' The last character of the button name becomes the active user, so btnUP3 selects user
         ' "3". The handled button names must end in a single digit.
-        activeUser = (DirectCast(sender, Button).Name.Substring(DirectCast(sender, Button).Name.Length - 1, 1).ToString)
+        activeUser = DirectCast(sender, Button).Name.Substring(DirectCast(sender, Button).Name.Length - 1, 1)
         UserPatterns.Show()
     End Sub
 
@@ -207,7 +206,7 @@ ErrorHandler:
             'If we selected FOREVER for OFF time, then OFF time can not be Never
             Me.rbReleasePatternOffTimeNever.Checked = False
 
-            Me.txtReleasePatternOffTime.Value = 9999.ToString
+            Me.txtReleasePatternOffTime.Value = 9999
             ' Same ordering as the Never handler: unchecking Never runs its handler, which
             ' re-enables the box, so the box is disabled only afterwards.
             Me.txtReleasePatternOffTime.Enabled = False
@@ -288,7 +287,7 @@ ErrorHandler:
     Private Sub combos_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles cboHoldPattern.SelectionChangeCommitted, cboRSISupervision5.SelectionChangeCommitted, cboRSISupervision6.SelectionChangeCommitted, cboRSISupervision7.SelectionChangeCommitted, cboRSISupervision8.SelectionChangeCommitted, _
         cboRSISupervision1.SelectionChangeCommitted, cboRSISupervision2.SelectionChangeCommitted, cboRSISupervision3.SelectionChangeCommitted, cboRSISupervision4.SelectionChangeCommitted, _
-        cboAwx1PwrSwitched.SelectionChangeCommitted, cboAwx2PwrSwitched.SelectionChangeCommitted, cboExtractActivationType.SelectionChangeCommitted, cboHoldType.SelectionChangeCommitted, cboManualReleaseType.SelectionChangeCommitted, _
+        cboAux1PwrSwitched.SelectionChangeCommitted, cboAux2PwrSwitched.SelectionChangeCommitted, cboExtractActivationType.SelectionChangeCommitted, cboHoldType.SelectionChangeCommitted, cboManualReleaseType.SelectionChangeCommitted, _
         cboDSTBackMonth.SelectionChangeCommitted, cboDSTBackDay.SelectionChangeCommitted, cboDSTBackWeekNum.SelectionChangeCommitted, cboDSTForwMonth.SelectionChangeCommitted, cboDSTForwDay.SelectionChangeCommitted, cboDSTForwWeekNum.SelectionChangeCommitted, cboDSTOnOff.SelectionChangeCommitted, _
         cboMonInputType3.SelectionChangeCommitted, cboMonInputType4.SelectionChangeCommitted, cboMonInputType5.SelectionChangeCommitted, cboMonInputType2.SelectionChangeCommitted, cboMonInputType1.SelectionChangeCommitted, _
         cboHeatDetSetting.SelectionChangeCommitted, cboMonInputConn2.SelectionChangeCommitted, cboMonInputConn3.SelectionChangeCommitted, cboMonInputConn4.SelectionChangeCommitted, cboMonInputConn5.SelectionChangeCommitted, _
@@ -308,14 +307,14 @@ ErrorHandler:
     ''' fraSelectedPanels group are not touched.
     ''' </summary>
     Private Sub isModifiedChanged(ByVal isChanged As Boolean)
-        Dim OmegaObj As Control, alphaObj As Control, txtObj As Control
+        Dim tabObj As Control, groupObj As Control, txtObj As Control
 
         On Error GoTo ErrorHandler
-        For Each OmegaObj In ssPanel.Controls 'Getting the parent object ssPanel.ssPanelTabPage(Tab(1 - n))
-            If TypeOf OmegaObj Is TabPage Then
-                For Each alphaObj In OmegaObj.Controls 'Getting the group boxes
-                    If TypeOf alphaObj Is GroupBox And alphaObj.Name <> "fraSelectedPanels" Then
-                        For Each txtObj In alphaObj.Controls 'Getting the textboxes
+        For Each tabObj In ssPanel.Controls 'Getting the parent object ssPanel.ssPanelTabPage(Tab(1 - n))
+            If TypeOf tabObj Is TabPage Then
+                For Each groupObj In tabObj.Controls 'Getting the group boxes
+                    If TypeOf groupObj Is GroupBox And groupObj.Name <> "fraSelectedPanels" Then
+                        For Each txtObj In groupObj.Controls 'Getting the textboxes
                             If TypeOf txtObj Is TextBox Then
                                 DirectCast(txtObj, TextBox).Modified = isChanged
                             End If
@@ -336,7 +335,7 @@ ErrorHandler:
         On Error GoTo ErrorHandler
 
         Dim ch As Integer
-        Dim allowedChar As Integer
+        Dim i As Integer
         Dim textArray As Char() = DirectCast(checkField, TextBox).Text.ToCharArray()
         ' BinarySearch needs a sorted array, so the sort runs before any search and reorders
         ' specialChars in place. The array must be filled before the first call, or Sort throws
@@ -354,8 +353,8 @@ ErrorHandler:
         If checkSpecialChars Then
             ' The message lists every forbidden character, not only those found; with 36 and 37 in
             ' the array it reads "$ %".
-            For allowedChar = 0 To specialChars.Length - 1
-                errorCharList = errorCharList & " " & ChrW(specialChars(allowedChar))
+            For i = 0 To specialChars.Length - 1
+                errorCharList = errorCharList & " " & ChrW(specialChars(i))
             Next
             ' Tag must be set on every box checked here, since Tag.ToString on Nothing throws.
             MsgBox(DirectCast(checkField, TextBox).Tag.ToString & " contains some Special Char(s)" & vbCrLf & errorCharList.Trim & " these chars not allowed.", MsgBoxStyle.Exclamation, "Pritalio SRP OSP")
@@ -373,7 +372,7 @@ ErrorHandler:
        txtMonInputName1.Leave, txtMonInputName2.Leave, txtMonInputName3.Leave, txtMonInputName4.Leave, txtMonInputName5.Leave, _
        txtDisplayLine2.Leave, txtDisplayLine3.Leave
         ' The result is not used, so focus moves on after the message.
-        checkSpecialChars((sender))
+        checkSpecialChars(sender)
     End Sub
 
     ''' <summary>
@@ -384,7 +383,7 @@ ErrorHandler:
         MainScreen.dataChanged_Event(True)
     End Sub
 
-    Private Sub cboTellTalLEDFlag_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboTellTalLEDFlag.KeyDown
+    Private Sub cboTellTaleLEDFlag_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboTellTaleLEDFlag.KeyDown
         ' SuppressKeyPress also marks the key handled, so the keyboard cannot change this combo's
         ' value and only the mouse can.
         e.SuppressKeyPress = True

@@ -7,8 +7,8 @@ Partial Friend Class PanelDetails
 
     Private Sub cboSelectedPanels_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboSelectedPanels.SelectedIndexChanged
         On Error GoTo ErrorHandler
-        Dim cnGetEmp As New OleDbConnection
-        Dim cmdGetEmp As New OleDbCommand
+        Dim cnPanel As New OleDbConnection
+        Dim cmdPanel As New OleDbCommand
         Dim I As Integer
 
         ' The panel number is the first three characters of the combo text, e.g. "012 Panel" gives
@@ -16,14 +16,14 @@ Partial Friend Class PanelDetails
         selected_panel_no = Val(Mid(cboSelectedPanels.Text, 1, 3))
         If selected_panel_no = 0 Then Exit Sub 'Exit if Panel combo is empty.
 
-        If Not OpenDatabaseConn(cnGetEmp, selected_site_path) Then Exit Sub
+        If Not OpenDatabaseConn(cnPanel, selected_site_path) Then Exit Sub
 
-        cmdGetEmp.Connection = cnGetEmp
-        cmdGetEmp.CommandText = "Select * from Panel where PanelId = " & selected_panel_no & " "
+        cmdPanel.Connection = cnPanel
+        cmdPanel.CommandText = "Select * from Panel where PanelId = " & selected_panel_no & " "
 
-        Dim rdrGetEmp As OleDbDataReader = cmdGetEmp.ExecuteReader()
+        Dim rdrPanel As OleDbDataReader = cmdPanel.ExecuteReader()
 
-        If rdrGetEmp.Read Then 'A panel exists
+        If rdrPanel.Read Then 'A panel exists
 
             ' Starts at 1 so the first tab always stays enabled. The other tabs are enabled only
             ' when the panel row exists.
@@ -41,15 +41,15 @@ Partial Friend Class PanelDetails
             ssPanel.SelectedIndex = 0
         End If
 
-        rdrGetEmp.Close()
+        rdrPanel.Close()
 
 
-        cnGetEmp.Close()
+        cnPanel.Close()
         Exit Sub
 ErrorHandler:
         ErrorProcedure(Err(), frmName & "cboSelectedPanels_IndexChanged", Erl(), Me.Text)
-        If rdrGetEmp IsNot Nothing Then rdrGetEmp.Close()
-        cnGetEmp.Close()
+        If rdrPanel IsNot Nothing Then rdrPanel.Close()
+        cnPanel.Close()
     End Sub
 
     Private Sub cmdAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -240,7 +240,7 @@ ErrorHandler:
     Private Sub visiblecheckHold_Pattern()
         On Error GoTo ErrorHandler
         Dim displayHoldPattern As Boolean
-        For i As Integer = 1 To 3
+        For i As Integer = 1 To OutputMaxNo
             If DirectCast(ssPanel_Tab_Outputs.Controls("gbPanelOutput").Controls("cboOutputFunction" & i), System.Windows.Forms.ComboBox).Items.Count > 0 _
             And DirectCast(ssPanel_Tab_Outputs.Controls("gbPanelOutput").Controls("cboOutputState" & i), System.Windows.Forms.ComboBox).Items.Count > 0 Then
                 Dim functionValue As String = get_String_Value("Output_Function", _
@@ -272,7 +272,7 @@ ErrorHandler:
 
     Private Sub cboOutputFunction1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboOutputFunction1.SelectedIndexChanged, _
         cboOutputFunction2.SelectedIndexChanged, cboOutputFunction3.SelectedIndexChanged
-        outputsFieldsGrey(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1).ToString(), DirectCast(sender, System.Windows.Forms.ComboBox).SelectedIndex)
+        outputsFieldsGrey(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1), DirectCast(sender, System.Windows.Forms.ComboBox).SelectedIndex)
         visiblecheckHold_Pattern()
     End Sub
 
@@ -367,7 +367,7 @@ ErrorHandler:
         cboRelayFollow2.SelectedIndexChanged, cboRelayFollow3.SelectedIndexChanged, cboRelayFollow4.SelectedIndexChanged
 
         ' Same rule for relays: names must end in a digit 1-4.
-        Dim Fno As Integer = DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1).ToString()
+        Dim Fno As Integer = DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1)
 
         validate_Follow_Logic_Function_Fields(Fno, DirectCast(sender, System.Windows.Forms.ComboBox).SelectedIndex, _
                                               DirectCast(ssPanel_Tab_Relays.Controls("gbRelay").Controls("cboRelayState" & Fno), System.Windows.Forms.ComboBox).SelectedIndex, _
@@ -379,7 +379,7 @@ ErrorHandler:
     Private Sub cboRelayState1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboRelayState1.SelectedIndexChanged, _
         cboRelayState2.SelectedIndexChanged, cboRelayState3.SelectedIndexChanged, cboRelayState4.SelectedIndexChanged
 
-        Dim Fno As Integer = DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1).ToString()
+        Dim Fno As Integer = DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1)
 
         validate_Follow_Logic_Function_Fields(Fno, DirectCast(ssPanel_Tab_Relays.Controls("gbRelay").Controls("cboRelayFollow" & Fno), System.Windows.Forms.ComboBox).SelectedIndex, _
                                               DirectCast(sender, System.Windows.Forms.ComboBox).SelectedIndex, _
@@ -392,7 +392,7 @@ ErrorHandler:
     Private Sub cboRelayInput1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboRelayInput1.SelectedIndexChanged, _
         cboRelayInput2.SelectedIndexChanged, cboRelayInput3.SelectedIndexChanged, cboRelayInput4.SelectedIndexChanged
 
-        Dim Fno As Integer = DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1).ToString()
+        Dim Fno As Integer = DirectCast(sender, System.Windows.Forms.ComboBox).Name.Substring(DirectCast(sender, System.Windows.Forms.ComboBox).Name.Length() - 1, 1)
 
         validate_Follow_Logic_Function_Fields(Fno, DirectCast(ssPanel_Tab_Relays.Controls("gbRelay").Controls("cboRelayFollow" & Fno), System.Windows.Forms.ComboBox).SelectedIndex, _
                                               DirectCast(ssPanel_Tab_Relays.Controls("gbRelay").Controls("cboRelayState" & Fno), System.Windows.Forms.ComboBox).SelectedIndex, _

@@ -108,25 +108,25 @@ Partial Class PanelDetails
 
         ' The loop bounds (3 outputs, 5 inputs, 4 relays, 4 zones) must match the numbered control
         ' names inside each group box. Controls(name) gives Nothing for a missing name.
-        For i = 1 To 3
+        For i = 1 To OutputMaxNo
             If checkSpecialChars(Me.ssPanel_Tab_Outputs.Controls("gbPanelOutput").Controls("txtOutputName" & CStr(i))) = True Then
                 Return False
             End If
         Next
 
-        For i = 1 To 5
+        For i = 1 To InputMaxNo
             If checkSpecialChars(Me.ssPanel_Tab_Inputs.Controls("gbMonInput").Controls("txtMonInputName" & CStr(i))) = True Then
                 Return False
             End If
         Next
 
-        For i = 1 To 4
+        For i = 1 To RelayMaxNo
             If checkSpecialChars(Me.ssPanel_Tab_Relays.Controls("gbRelay").Controls("txtRelayName" & CStr(i))) = True Then
                 Return False
             End If
         Next
 
-        For i = 1 To 4
+        For i = 1 To ZoneMaxNo
             If checkSpecialChars(Me.ssPanel_Tab_Zones.Controls("gbZone").Controls("txtZoneName" & CStr(i))) = True Then
                 Return False
             End If
@@ -149,7 +149,7 @@ ErrorHandler: 'come here on error
 
         Dim i As Integer
 
-        For i = 1 To 3 'output functions
+        For i = 1 To OutputMaxNo 'output functions
             ' SelectedIndex 1 is the output function that forces the other three combos; the rule
             ' depends on the order of that combo's list. Setting SelectedIndex raises
             ' SelectedIndexChanged when the index actually changes, so any handlers on these
@@ -240,8 +240,8 @@ ErrorHandler: 'come here on error
         Dim man_rel As String = ""
         Dim ext_act_type As String = ""
         Dim sensitivity As String = ""
-        Dim awx1 As String = ""
-        Dim awx2 As String = ""
+        Dim aux1 As String = ""
+        Dim aux2 As String = ""
 
         'RSI defines
         Dim rsi_dev_type1 As String = ""
@@ -337,10 +337,10 @@ ErrorHandler: 'come here on error
         dstbday = get_String_Value("DST_Forward_Day", Me.cboDSTBackDay.Text, True)
         dstbwnum = get_String_Value("DST_Forward_Week_Num", Me.cboDSTBackWeekNum.Text, True)
 
-        tt_led_flag = get_String_Value("LED_Flag", Me.cboTellTalLEDFlag.Text, True)
+        tt_led_flag = get_String_Value("LED_Flag", Me.cboTellTaleLEDFlag.Text, True)
 
-        awx1 = get_String_Value("Aux_Power", Me.cboAwx1PwrSwitched.Text, True)
-        awx2 = get_String_Value("Aux_Power", Me.cboAwx2PwrSwitched.Text, True)
+        aux1 = get_String_Value("Aux_Power", Me.cboAux1PwrSwitched.Text, True)
+        aux2 = get_String_Value("Aux_Power", Me.cboAux2PwrSwitched.Text, True)
 
         'rsi v 3.00
         rsi_dev_type1 = get_String_Value("RSI_Device_Type", Me.cboRSIDeviceType1.Text, True)
@@ -412,8 +412,8 @@ ErrorHandler: 'come here on error
                                             & "Release_Pattern_Off_Time = '" & Me.txtReleasePatternOffTime.Value.ToString.Trim & "', " _
                                             & "Extract_Activation_Type = '" & ext_act_type & "', " _
                                             & "Extract_On_Time = '" & Me.txtExtractOnTime.Value.ToString.Trim & "', " _
-                                            & "Aux_1_Pwr_Switched = '" & awx1 & "', " _
-                                            & "Aux_2_Pwr_Switched = '" & awx2 & "'  " _
+                                            & "Aux_1_Pwr_Switched = '" & aux1 & "', " _
+                                            & "Aux_2_Pwr_Switched = '" & aux2 & "'  " _
                                             & "Where panelid = " & CStr(Val(Mid(Me.cboSelectedPanels.Text, 1, 3)))
 
         ' The panel row is written in three separate UPDATE statements with no transaction. If the

@@ -80,29 +80,29 @@ ErrorHandler:
         StartState = ""
         OnTime = ""
         OffTime = ""
-        For pld As Integer = 1 To 16
+        For pulseNo As Integer = 1 To PatternMaxNo
             ' The last pulse gets no comma, so the SET list ends cleanly before " where".
-            If pld = 16 Then delim = ""
+            If pulseNo = PatternMaxNo Then delim = ""
             ' Each pulse's controls are found by name, as "gbU1P" plus the pulse number plus a
             ' suffix. Renaming any of them makes the CType fail, and the save ends in the error
             ' handler.
-            StartState = get_String_Value("LED_Flag", CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("cboU1P" & pld & "StartState"), ComboBox).Text, True)
+            StartState = get_String_Value("LED_Flag", CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("cboU1P" & pulseNo & "StartState"), ComboBox).Text, True)
             ' A ticked box always leaves its field at 0 (On_Off_TimeChecking sets it), so a ticked
             ' pulse stores the enableStr marker instead of a number. An unticked field set to 0 is
             ' stored as "0".
-            If CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("rbU1P" & pld & "OnTime"), CheckBox).Checked And CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("txtU1P" & pld & "OnTime"), NumericUpDown).Value = 0 Then
+            If CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("rbU1P" & pulseNo & "OnTime"), CheckBox).Checked And CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("txtU1P" & pulseNo & "OnTime"), NumericUpDown).Value = 0 Then
                 OnTime = enableStr
             Else
-                OnTime = CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("txtU1P" & pld & "OnTime"), NumericUpDown).Value.ToString()
+                OnTime = CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("txtU1P" & pulseNo & "OnTime"), NumericUpDown).Value.ToString()
             End If
-            If CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("rbU1P" & pld & "OffTime"), CheckBox).Checked And CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("txtU1P" & pld & "OffTime"), NumericUpDown).Value = 0 Then
+            If CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("rbU1P" & pulseNo & "OffTime"), CheckBox).Checked And CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("txtU1P" & pulseNo & "OffTime"), NumericUpDown).Value = 0 Then
                 OffTime = enableStr
             Else
-                OffTime = CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("txtU1P" & pld & "OffTime"), NumericUpDown).Value.ToString()
+                OffTime = CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("txtU1P" & pulseNo & "OffTime"), NumericUpDown).Value.ToString()
             End If
             ' Every value, numbers included, is written as a quoted string, one group of four
             ' columns per pulse.
-            SQLStr = SQLStr & "Pulse" & pld & "_On_Time='" & OnTime & "',Pulse" & pld & "_Off_Time='" & OffTime & "',Pulse" & pld & "_Starting_State='" & StartState & "',Pulse" & pld & "_Iterations='" & CType(CType(gbUser1Patterns.Controls("gbU1P" & pld), GroupBox).Controls("txtU1P" & pld & "Iter"), NumericUpDown).Value.ToString & "'" & delim
+            SQLStr = SQLStr & "Pulse" & pulseNo & "_On_Time='" & OnTime & "',Pulse" & pulseNo & "_Off_Time='" & OffTime & "',Pulse" & pulseNo & "_Starting_State='" & StartState & "',Pulse" & pulseNo & "_Iterations='" & CType(CType(gbUser1Patterns.Controls("gbU1P" & pulseNo), GroupBox).Controls("txtU1P" & pulseNo & "Iter"), NumericUpDown).Value.ToString & "'" & delim
         Next
         SQLStr = ("Update Pattern Set " & SQLStr & " where PanelId = " & selected_panel_no & " and UserId= " & activeUser)
         cmd.CommandText = SQLStr
@@ -183,7 +183,7 @@ ErrorHandler:
     End Sub
 
 
-    Private Sub PanelDetails_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub UserPatterns_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         ScreenResize(Me, frmResize)
         MainScreen.Toolbar1_btnClose.Enabled = True
@@ -200,7 +200,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub PanelDetails_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub UserPatterns_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Puts the main screen's Save and Cancel state back to match pending panel changes, now
         ' that pattern changes are no longer tracked.
         If panelDataChanged = False Then
@@ -215,7 +215,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub PanelDetails_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
+    Private Sub UserPatterns_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
         prevent_form_move(Me)
     End Sub
 
@@ -244,24 +244,24 @@ ErrorHandler:
         End If
         patInt = 0
         If CType(sender, CheckBox).Checked = True And CType(sender, CheckBox).Name.Contains("OnTime") Then
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OnTime"), NumericUpDown).Value = patInt
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OnTime"), NumericUpDown).Value = patInt
             ' On and off boxes of one pulse exclude each other. Clearing the partner fires this
             ' handler again for it, which re-enables its field and restores its cached value.
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("rbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OffTime"), CheckBox).Checked = False
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OnTime"), NumericUpDown).Enabled = False
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("rbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OffTime"), CheckBox).Checked = False
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OnTime"), NumericUpDown).Enabled = False
         ElseIf CType(sender, CheckBox).Checked = False And CType(sender, CheckBox).Name.Contains("OnTime") Then
             ' The cache arrays are zero-based, so pulse n is read from index n - 1.
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OnTime"), NumericUpDown).Value = CDec(OnTimeValues(CType(CType(sender, CheckBox).Name.Substring(5, valLen).ToString, Integer) - 1))
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OnTime"), NumericUpDown).Enabled = True
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OnTime"), NumericUpDown).Value = CDec(OnTimeValues(CType(CType(sender, CheckBox).Name.Substring(5, valLen), Integer) - 1))
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OnTime"), NumericUpDown).Enabled = True
         End If
 
         If CType(sender, CheckBox).Checked = True And CType(sender, CheckBox).Name.Contains("OffTime") Then
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OffTime"), NumericUpDown).Value = patInt
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("rbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OnTime"), CheckBox).Checked = False
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OffTime"), NumericUpDown).Enabled = False
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OffTime"), NumericUpDown).Value = patInt
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("rbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OnTime"), CheckBox).Checked = False
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OffTime"), NumericUpDown).Enabled = False
         ElseIf CType(sender, CheckBox).Checked = False And CType(sender, CheckBox).Name.Contains("OffTime") Then
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OffTime"), NumericUpDown).Value = CDec(OffTimeValues(CType(CType(sender, CheckBox).Name.Substring(5, valLen).ToString, Integer) - 1))
-            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen).ToString & "OffTime"), NumericUpDown).Enabled = True
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OffTime"), NumericUpDown).Value = CDec(OffTimeValues(CType(CType(sender, CheckBox).Name.Substring(5, valLen), Integer) - 1))
+            CType(CType(gbUser1Patterns.Controls("gbU1P" & CType(sender, CheckBox).Name.Substring(5, valLen)), GroupBox).Controls("txtU1P" & CType(sender, CheckBox).Name.Substring(5, valLen) & "OffTime"), NumericUpDown).Enabled = True
         End If
         Exit Sub
 ErrorHandler:
@@ -291,13 +291,13 @@ ErrorHandler:
 
     Private Sub cboSelectedPattern_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSelectedPattern.SelectedIndexChanged
         If cboSelectedPattern.SelectedIndex = -1 Then Exit Sub
-        Dim strArr As String
-        Dim intSplit() As String
-        strArr = cboSelectedPattern.SelectedItem.ToString
+        Dim itemText As String
+        Dim itemParts() As String
+        itemText = cboSelectedPattern.SelectedItem.ToString
         ' Everything between the first and second "e" of the item text must convert to the pattern
         ' number. Otherwise the assignment below throws.
-        intSplit = strArr.Split("e")
-        gbNum = intSplit(1).ToString
+        itemParts = itemText.Split("e")
+        gbNum = itemParts(1)
         btnShowHide()
     End Sub
 

@@ -35,16 +35,15 @@ Partial Friend Class UserPatterns
     End Function
 
     Private Sub sortPatterns()
-        Dim vertical As Integer = 6
-        Dim horizontal As Integer = 3
-        Dim height As Integer = 55
+        Dim x As Integer = 6
+        Dim y As Integer = 3
+        Dim rowHeight As Integer = 55
         Try
             ' All 16 boxes are hidden and moved to the first row, so a pattern that is no longer
             ' active leaves no gap.
-            For i As Integer = 1 To 16 Step 1
+            For i As Integer = 1 To PatternMaxNo Step 1
                 CType(gbUser1Patterns.Controls.Item("gbU1P" & i), GroupBox).Visible = False
-                ' Here vertical is used as the X offset and horizontal as the Y offset.
-                CType(gbUser1Patterns.Controls.Item("gbU1P" & i), GroupBox).Location = New Point(vertical, horizontal)
+                CType(gbUser1Patterns.Controls.Item("gbU1P" & i), GroupBox).Location = New Point(x, y)
             Next
 
             gbUser1Patterns.Height = 0
@@ -57,12 +56,12 @@ Partial Friend Class UserPatterns
             ' patterns give Y = 3, 55 and 110, and the container height becomes 165. With none
             ' active, the height stays 3.
             For i As Integer = 0 To vis_Pat.Length - 1
-                CType(gbUser1Patterns.Controls.Item("gbU1P" & vis_Pat(i).patt_no.ToString), GroupBox).Location = New Point(vertical, horizontal)
+                CType(gbUser1Patterns.Controls.Item("gbU1P" & vis_Pat(i).patt_no.ToString), GroupBox).Location = New Point(x, y)
                 CType(gbUser1Patterns.Controls.Item("gbU1P" & vis_Pat(i).patt_no.ToString), GroupBox).Visible = True
-                horizontal = (i + 1) * height
+                y = (i + 1) * rowHeight
             Next
-            gbUser1Patterns.Height = horizontal
-            pnScroll.AutoScrollPosition = New Point(vertical, horizontal)
+            gbUser1Patterns.Height = y
+            pnScroll.AutoScrollPosition = New Point(x, y)
         Catch ex As Exception
             ErrorProcedure(Err, frmName & "sortPatterns", Erl, Me.Text)
         End Try
@@ -87,9 +86,9 @@ Partial Friend Class UserPatterns
         For Each MainCtrl As Control In frmResize.Controls
 
             If TypeOf (MainCtrl) Is GroupBox Then
-                For Each buttonCtrl As Control In MainCtrl.Controls
-                    If TypeOf (buttonCtrl) Is GroupBox Then
-                        For Each ctrl As Control In buttonCtrl.Controls
+                For Each groupCtrl As Control In MainCtrl.Controls
+                    If TypeOf (groupCtrl) Is GroupBox Then
+                        For Each ctrl As Control In groupCtrl.Controls
                             If TypeOf (ctrl) Is TextBox Then
                                 ctrl.Text = ""
                             End If
@@ -125,8 +124,8 @@ ErrorHandler:
             cboSelectedPattern.Items.Add("Pulse" & CStr(i))
         Next i
 
-        For i As Integer = 1 To 4 Step 1
-            For J As Integer = 1 To 16 Step 1
+        For i As Integer = 1 To UserMaxNo Step 1
+            For J As Integer = 1 To PatternMaxNo Step 1
                 prepareCombo(CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & J), GroupBox).Controls.Item("cboU1P" & J & "StartState"), ComboBox), "LED_Flag")
             Next
         Next
@@ -154,26 +153,26 @@ ErrorHandler:
         End With
         SQLreader = SQLcmd.ExecuteReader
         Dim notUsedhex As String
-        Dim testOnTime As String
-        Dim testOffTime As String
-        Dim testZero As String
+        Dim onTime As String
+        Dim offTime As String
+        Dim zeroTime As String
         If SQLreader.HasRows Then
             notUsedhex = "FFFFFFFF"
-            testOnTime = ""
-            testOffTime = ""
-            testZero = "0"
+            onTime = ""
+            offTime = ""
+            zeroTime = "0"
             While SQLreader.Read
                 ' Each row sets all 16 patterns and marks each one inactive. If several rows
                 ' match, the last row read wins.
-                For i As Integer = 1 To 16 Step 1
+                For i As Integer = 1 To PatternMaxNo Step 1
                     ' A stored value of "FFFFFFFF" marks the on time as not used. The field then
                     ' shows 0, the not-used box is ticked, and 0 is kept in OnTimeValues.
                     If SQLreader("Pulse" & CStr(i) & "_On_Time").ToString = notUsedhex Then
-                        testOnTime = testZero
+                        onTime = zeroTime
                         CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("rbU1P" & i & "OnTime"), CheckBox).Checked = True
-                        OnTimeValues(i - 1) = testZero
+                        OnTimeValues(i - 1) = zeroTime
                     Else
-                        testOnTime = SQLreader("Pulse" & CStr(i) & "_On_Time").ToString
+                        onTime = SQLreader("Pulse" & CStr(i) & "_On_Time").ToString
                         OnTimeValues(i - 1) = SQLreader("Pulse" & CStr(i) & "_On_Time").ToString
                         CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("rbU1P" & i & "OnTime"), CheckBox).Checked = False
                     End If
@@ -181,11 +180,11 @@ ErrorHandler:
                     ' The off time uses the same "FFFFFFFF" rule: the field shows 0, the box is
                     ' ticked, and 0 is kept in OffTimeValues.
                     If SQLreader("Pulse" & CStr(i) & "_Off_Time").ToString = notUsedhex Then
-                        testOffTime = testZero
+                        offTime = zeroTime
                         CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("rbU1P" & i & "OffTime"), CheckBox).Checked = True
-                        OffTimeValues(i - 1) = testZero
+                        OffTimeValues(i - 1) = zeroTime
                     Else
-                        testOffTime = SQLreader("Pulse" & CStr(i) & "_Off_Time").ToString
+                        offTime = SQLreader("Pulse" & CStr(i) & "_Off_Time").ToString
                         OffTimeValues(i - 1) = SQLreader("Pulse" & CStr(i) & "_Off_Time").ToString
                         CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("rbU1P" & i & "OffTime"), CheckBox).Checked = False
                     End If
@@ -193,8 +192,8 @@ ErrorHandler:
                     ' The string is converted implicitly to the NumericUpDown value. A non-numeric
                     ' string, or a number outside the control's Minimum to Maximum range, raises
                     ' an error and jumps to ErrorHandler.
-                    CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("txtU1P" & i & "OnTime"), NumericUpDown).Value = testOnTime
-                    CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("txtU1P" & i & "OffTime"), NumericUpDown).Value = testOffTime
+                    CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("txtU1P" & i & "OnTime"), NumericUpDown).Value = onTime
+                    CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("txtU1P" & i & "OffTime"), NumericUpDown).Value = offTime
                     ' The trimmed stored code is mapped through the "LED_Flag" list, the same list
                     ' FillCombos loads into these boxes.
                     CType(CType(gbUser1Patterns.Controls.Item("gbU1P" & CStr(i)), GroupBox).Controls.Item("cboU1P" & i & "StartState"), ComboBox).Text = get_Field_String("LED_Flag", SQLreader("Pulse" & CStr(i) & "_Starting_State").ToString.Trim)
